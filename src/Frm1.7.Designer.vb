@@ -1,0 +1,55 @@
+Partial Class Frm1
+    Inherits System.Windows.Forms.Form
+    Private WithEvents WaveformGraph1 As NationalInstruments.UI.WindowsForms.WaveformGraph
+    Private WithEvents WaveformPlot1 As NationalInstruments.UI.WaveformPlot
+    Private WithEvents XAxis1 As NationalInstruments.UI.XAxis
+    Private WithEvents YAxis1 As NationalInstruments.UI.YAxis
+    Private WithEvents WaveformPlot2 As NationalInstruments.UI.WaveformPlot
+    Private WithEvents WaveformPlot3 As NationalInstruments.UI.WaveformPlot
+    Private WithEvents Led10 As NationalInstruments.UI.WindowsForms.Led
+    Private WithEvents Led9 As NationalInstruments.UI.WindowsForms.Led
+    Private WithEvents Led8 As NationalInstruments.UI.WindowsForms.Led
+    Private WithEvents Led7 As NationalInstruments.UI.WindowsForms.Led
+    Private WithEvents Numericdt As NationalInstruments.UI.WindowsForms.NumericEdit
+    Private WithEvents WaveformPlot4 As NationalInstruments.UI.WaveformPlot
+    Private WithEvents NumericEdit1 As NationalInstruments.UI.WindowsForms.NumericEdit
+    Private WithEvents NumericEdit2 As NationalInstruments.UI.WindowsForms.NumericEdit
+    Private WithEvents XYGraph1 As NationalInstruments.UI.WindowsForms.ScatterGraph
+    Private WithEvents ScatterPlot1 As NationalInstruments.UI.ScatterPlot
+    Private WithEvents XAxis2 As NationalInstruments.UI.XAxis
+    Private WithEvents YAxis2 As NationalInstruments.UI.YAxis
+    Friend WithEvents WaveformPlot8 As NationalInstruments.UI.WaveformPlot
+    Friend WithEvents CheckBox5 As System.Windows.Forms.CheckBox
+    Friend WithEvents WaveformPlot5 As NationalInstruments.UI.WaveformPlot
+    Friend WithEvents 黑底曲线ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 白底曲线ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 切换到数据曲线示波器ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 读取当前车辆信息ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Labelgb99 As System.Windows.Forms.Label
+    Friend WithEvents ToolStripMenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents INTESTs数据文件inToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MicrosoftExcelxlsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents 打开OToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 保存SToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton8 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolStripSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 复制CToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSplitButton1 As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton7 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 帮助LToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripTextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
+
+End Class

@@ -1,0 +1,1399 @@
+Option Compare Text
+
+Partial Public Class Frm13
+    Inherits System.Windows.Forms.Form
+
+    '注意:  以下过程是 Windows 窗体设计器所必需的
+    '可以使用 Windows 窗体设计器修改它。  
+    '不要使用代码编辑器修改它。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frm13))
+        Dim DataGridViewCellStyle21 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim ChartArea2 As System.Windows.Forms.DataVisualization.Charting.ChartArea = New System.Windows.Forms.DataVisualization.Charting.ChartArea()
+        Dim Legend2 As System.Windows.Forms.DataVisualization.Charting.Legend = New System.Windows.Forms.DataVisualization.Charting.Legend()
+        Dim Series3 As System.Windows.Forms.DataVisualization.Charting.Series = New System.Windows.Forms.DataVisualization.Charting.Series()
+        Dim Series4 As System.Windows.Forms.DataVisualization.Charting.Series = New System.Windows.Forms.DataVisualization.Charting.Series()
+        Dim Title2 As System.Windows.Forms.DataVisualization.Charting.Title = New System.Windows.Forms.DataVisualization.Charting.Title()
+        Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
+        Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.ToolStripStatusLabel2 = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.ToolStripStatusLabel3 = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.WaveformGraph1 = New NationalInstruments.UI.WindowsForms.WaveformGraph()
+        Me.WaveformPlot1 = New NationalInstruments.UI.WaveformPlot()
+        Me.XAxis1 = New NationalInstruments.UI.XAxis()
+        Me.YAxis1 = New NationalInstruments.UI.YAxis()
+        Me.WaveformPlot2 = New NationalInstruments.UI.WaveformPlot()
+        Me.WaveformPlot3 = New NationalInstruments.UI.WaveformPlot()
+        Me.WaveformPlot4 = New NationalInstruments.UI.WaveformPlot()
+        Me.WaveformPlot5 = New NationalInstruments.UI.WaveformPlot()
+        Me.WaveformPlot6 = New NationalInstruments.UI.WaveformPlot()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.Led6 = New NationalInstruments.UI.WindowsForms.Led()
+        Me.Led5 = New NationalInstruments.UI.WindowsForms.Led()
+        Me.Led4 = New NationalInstruments.UI.WindowsForms.Led()
+        Me.Led3 = New NationalInstruments.UI.WindowsForms.Led()
+        Me.Led2 = New NationalInstruments.UI.WindowsForms.Led()
+        Me.Led1 = New NationalInstruments.UI.WindowsForms.Led()
+        Me.Button6 = New System.Windows.Forms.Button()
+        Me.Button5 = New System.Windows.Forms.Button()
+        Me.Button4 = New System.Windows.Forms.Button()
+        Me.Button3 = New System.Windows.Forms.Button()
+        Me.Button2 = New System.Windows.Forms.Button()
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.Button16 = New System.Windows.Forms.Button()
+        Me.Button15 = New System.Windows.Forms.Button()
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.Labelgb99 = New System.Windows.Forms.Label()
+        Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MainMenu = New System.Windows.Forms.MenuStrip()
+        Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.所有数据ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuItem11 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.INTESTs数据文件inToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MicrosoftExcelxlsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuItem7 = New System.Windows.Forms.ToolStripSeparator()
+        Me.读取当前车辆信息ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.方向盘转角随侧向加速度变化曲线ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.国标前后侧偏角之差随侧向加速度变化曲线ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.侧倾角随侧向加速度变化曲线ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.方向盘力矩随侧向加速度变化曲线ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.方向盘转角梯度ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.侧倾角梯度ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.方向盘力矩梯度ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.复制曲线ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.黑色底ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.白色底ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.打印曲线ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripMenuItem3 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.满幅显示ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripMenuItem4 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.XToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Y方向平移ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.XY平移ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.XToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Y放大ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.XYToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
+        Me.网格开关ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuItem5 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.XToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.自动范围ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.指定范围ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.YToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.自动ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.指定范围ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.曲线滤波ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.选择曲线ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuItem14 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.不启用曲线拟合ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.启用最小二乘法无常数项三次多项式拟合ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.中性转向点查找起始值ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Ms2ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Ms2ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Ms2ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Ms2ToolStripMenuItem3 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Ms2ToolStripMenuItem4 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.参与评分ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.保存ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.另存为ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuItem6 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.关于ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStrip2 = New System.Windows.Forms.ToolStrip()
+        Me.打开OToolStripButton = New System.Windows.Forms.ToolStripButton()
+        Me.保存SToolStripButton = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButton8 = New System.Windows.Forms.ToolStripButton()
+        Me.toolStripSeparator = New System.Windows.Forms.ToolStripSeparator()
+        Me.复制CToolStripButton = New System.Windows.Forms.ToolStripButton()
+        Me.toolStripSeparator7 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripButton5 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButton6 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSplitButton1 = New System.Windows.Forms.ToolStripSplitButton()
+        Me.ToolStripButton2 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButton3 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButton4 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButton1 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator9 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripButton7 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator8 = New System.Windows.Forms.ToolStripSeparator()
+        Me.帮助LToolStripButton = New System.Windows.Forms.ToolStripButton()
+        Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
+        Me.TextBox74 = New System.Windows.Forms.TextBox()
+        Me.Label13 = New System.Windows.Forms.Label()
+        Me.Label70 = New System.Windows.Forms.Label()
+        Me.TextBox225 = New System.Windows.Forms.TextBox()
+        Me.TextBox1 = New System.Windows.Forms.TextBox()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.TextBox4 = New System.Windows.Forms.TextBox()
+        Me.TextBox3 = New System.Windows.Forms.TextBox()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.TextBox2 = New System.Windows.Forms.TextBox()
+        Me.TabControl1 = New System.Windows.Forms.TabControl()
+        Me.TabPage1 = New System.Windows.Forms.TabPage()
+        Me.DataGridView1 = New System.Windows.Forms.DataGridView()
+        Me.Column1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column2 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column3 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column4 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column6 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column5 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column7 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column8 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column9 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column10 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.TabPage2 = New System.Windows.Forms.TabPage()
+        Me.Chart1 = New System.Windows.Forms.DataVisualization.Charting.Chart()
+        Me.RichTextBox1 = New System.Windows.Forms.RichTextBox()
+        Me.WaveformPlot10 = New NationalInstruments.UI.WaveformPlot()
+        Me.XAxis2 = New NationalInstruments.UI.XAxis()
+        Me.YAxis2 = New NationalInstruments.UI.YAxis()
+        Me.WaveformPlot9 = New NationalInstruments.UI.WaveformPlot()
+        Me.WaveformPlot8 = New NationalInstruments.UI.WaveformPlot()
+        Me.WaveformPlot7 = New NationalInstruments.UI.WaveformPlot()
+        Me.YAxis5 = New NationalInstruments.UI.YAxis()
+        Me.YAxis4 = New NationalInstruments.UI.YAxis()
+        Me.YAxis3 = New NationalInstruments.UI.YAxis()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.TextBox5 = New System.Windows.Forms.TextBox()
+        Me.Label34 = New System.Windows.Forms.Label()
+        Me.Numericdt = New NationalInstruments.UI.WindowsForms.NumericEdit()
+        Me.StatusStrip1.SuspendLayout()
+        CType(Me.WaveformGraph1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBox1.SuspendLayout()
+        CType(Me.Led6, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Led5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Led4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Led3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Led2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Led1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.ContextMenuStrip1.SuspendLayout()
+        Me.MainMenu.SuspendLayout()
+        Me.ToolStrip2.SuspendLayout()
+        Me.TabControl1.SuspendLayout()
+        Me.TabPage1.SuspendLayout()
+        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.TabPage2.SuspendLayout()
+        CType(Me.Chart1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Numericdt, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'StatusStrip1
+        '
+        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel1, Me.ToolStripStatusLabel2, Me.ToolStripStatusLabel3})
+        Me.StatusStrip1.Location = New System.Drawing.Point(0, 704)
+        Me.StatusStrip1.Name = "StatusStrip1"
+        Me.StatusStrip1.Size = New System.Drawing.Size(1037, 22)
+        Me.StatusStrip1.TabIndex = 2
+        Me.StatusStrip1.Text = "StatusStrip1"
+        '
+        'ToolStripStatusLabel1
+        '
+        Me.ToolStripStatusLabel1.AutoSize = False
+        Me.ToolStripStatusLabel1.Name = "ToolStripStatusLabel1"
+        Me.ToolStripStatusLabel1.Size = New System.Drawing.Size(413, 17)
+        Me.ToolStripStatusLabel1.Text = "ToolStripStatusLabel1"
+        '
+        'ToolStripStatusLabel2
+        '
+        Me.ToolStripStatusLabel2.Name = "ToolStripStatusLabel2"
+        Me.ToolStripStatusLabel2.Size = New System.Drawing.Size(475, 17)
+        Me.ToolStripStatusLabel2.Spring = True
+        Me.ToolStripStatusLabel2.Text = "示例测控设备有限公司"
+        '
+        'ToolStripStatusLabel3
+        '
+        Me.ToolStripStatusLabel3.Name = "ToolStripStatusLabel3"
+        Me.ToolStripStatusLabel3.Size = New System.Drawing.Size(134, 17)
+        Me.ToolStripStatusLabel3.Text = "ToolStripStatusLabel3"
+        '
+        'WaveformGraph1
+        '
+        Me.WaveformGraph1.Caption = "测试数据曲线"
+        Me.WaveformGraph1.CaptionFont = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.WaveformGraph1.Location = New System.Drawing.Point(12, 53)
+        Me.WaveformGraph1.Name = "WaveformGraph1"
+        Me.WaveformGraph1.Plots.AddRange(New NationalInstruments.UI.WaveformPlot() {Me.WaveformPlot1, Me.WaveformPlot2, Me.WaveformPlot3, Me.WaveformPlot4, Me.WaveformPlot5, Me.WaveformPlot6})
+        Me.WaveformGraph1.Size = New System.Drawing.Size(728, 260)
+        Me.WaveformGraph1.TabIndex = 146
+        Me.WaveformGraph1.XAxes.AddRange(New NationalInstruments.UI.XAxis() {Me.XAxis1})
+        Me.WaveformGraph1.YAxes.AddRange(New NationalInstruments.UI.YAxis() {Me.YAxis1})
+        '
+        'WaveformPlot1
+        '
+        Me.WaveformPlot1.XAxis = Me.XAxis1
+        Me.WaveformPlot1.YAxis = Me.YAxis1
+        '
+        'XAxis1
+        '
+        Me.XAxis1.MajorDivisions.GridColor = System.Drawing.Color.FromArgb(CType(CType(76, Byte), Integer), CType(CType(76, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.XAxis1.MajorDivisions.GridVisible = True
+        Me.XAxis1.MinorDivisions.GridVisible = True
+        Me.XAxis1.MinorDivisions.TickVisible = True
+        '
+        'YAxis1
+        '
+        Me.YAxis1.MajorDivisions.GridColor = System.Drawing.Color.FromArgb(CType(CType(76, Byte), Integer), CType(CType(76, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.YAxis1.MajorDivisions.GridVisible = True
+        Me.YAxis1.MinorDivisions.GridVisible = True
+        '
+        'WaveformPlot2
+        '
+        Me.WaveformPlot2.LineColor = System.Drawing.Color.Yellow
+        Me.WaveformPlot2.LineColorPrecedence = NationalInstruments.UI.ColorPrecedence.UserDefinedColor
+        Me.WaveformPlot2.XAxis = Me.XAxis1
+        Me.WaveformPlot2.YAxis = Me.YAxis1
+        '
+        'WaveformPlot3
+        '
+        Me.WaveformPlot3.LineColor = System.Drawing.Color.Red
+        Me.WaveformPlot3.LineColorPrecedence = NationalInstruments.UI.ColorPrecedence.UserDefinedColor
+        Me.WaveformPlot3.XAxis = Me.XAxis1
+        Me.WaveformPlot3.YAxis = Me.YAxis1
+        '
+        'WaveformPlot4
+        '
+        Me.WaveformPlot4.LineColor = System.Drawing.Color.Cyan
+        Me.WaveformPlot4.LineColorPrecedence = NationalInstruments.UI.ColorPrecedence.UserDefinedColor
+        Me.WaveformPlot4.XAxis = Me.XAxis1
+        Me.WaveformPlot4.YAxis = Me.YAxis1
+        '
+        'WaveformPlot5
+        '
+        Me.WaveformPlot5.LineColor = System.Drawing.Color.Fuchsia
+        Me.WaveformPlot5.LineColorPrecedence = NationalInstruments.UI.ColorPrecedence.UserDefinedColor
+        Me.WaveformPlot5.XAxis = Me.XAxis1
+        Me.WaveformPlot5.YAxis = Me.YAxis1
+        '
+        'WaveformPlot6
+        '
+        Me.WaveformPlot6.LineColor = System.Drawing.Color.Teal
+        Me.WaveformPlot6.LineColorPrecedence = NationalInstruments.UI.ColorPrecedence.UserDefinedColor
+        Me.WaveformPlot6.XAxis = Me.XAxis1
+        Me.WaveformPlot6.YAxis = Me.YAxis1
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Controls.Add(Me.Led6)
+        Me.GroupBox1.Controls.Add(Me.Led5)
+        Me.GroupBox1.Controls.Add(Me.Led4)
+        Me.GroupBox1.Controls.Add(Me.Led3)
+        Me.GroupBox1.Controls.Add(Me.Led2)
+        Me.GroupBox1.Controls.Add(Me.Led1)
+        Me.GroupBox1.Controls.Add(Me.Button6)
+        Me.GroupBox1.Controls.Add(Me.Button5)
+        Me.GroupBox1.Controls.Add(Me.Button4)
+        Me.GroupBox1.Controls.Add(Me.Button3)
+        Me.GroupBox1.Controls.Add(Me.Button2)
+        Me.GroupBox1.Controls.Add(Me.Button1)
+        Me.GroupBox1.Location = New System.Drawing.Point(756, 53)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(258, 241)
+        Me.GroupBox1.TabIndex = 170
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = "数据识别:"
+        '
+        'Led6
+        '
+        Me.Led6.InteractionMode = CType(2, NationalInstruments.UI.BooleanInteractionMode)
+        Me.Led6.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.Led6.Location = New System.Drawing.Point(25, 196)
+        Me.Led6.Name = "Led6"
+        Me.Led6.Size = New System.Drawing.Size(33, 33)
+        Me.Led6.TabIndex = 48
+        '
+        'Led5
+        '
+        Me.Led5.InteractionMode = CType(2, NationalInstruments.UI.BooleanInteractionMode)
+        Me.Led5.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.Led5.Location = New System.Drawing.Point(25, 160)
+        Me.Led5.Name = "Led5"
+        Me.Led5.Size = New System.Drawing.Size(33, 33)
+        Me.Led5.TabIndex = 50
+        '
+        'Led4
+        '
+        Me.Led4.InteractionMode = CType(2, NationalInstruments.UI.BooleanInteractionMode)
+        Me.Led4.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.Led4.Location = New System.Drawing.Point(25, 124)
+        Me.Led4.Name = "Led4"
+        Me.Led4.Size = New System.Drawing.Size(33, 33)
+        Me.Led4.TabIndex = 49
+        '
+        'Led3
+        '
+        Me.Led3.InteractionMode = CType(2, NationalInstruments.UI.BooleanInteractionMode)
+        Me.Led3.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.Led3.Location = New System.Drawing.Point(25, 88)
+        Me.Led3.Name = "Led3"
+        Me.Led3.Size = New System.Drawing.Size(33, 33)
+        Me.Led3.TabIndex = 51
+        '
+        'Led2
+        '
+        Me.Led2.InteractionMode = CType(2, NationalInstruments.UI.BooleanInteractionMode)
+        Me.Led2.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.Led2.Location = New System.Drawing.Point(25, 52)
+        Me.Led2.Name = "Led2"
+        Me.Led2.Size = New System.Drawing.Size(33, 33)
+        Me.Led2.TabIndex = 53
+        '
+        'Led1
+        '
+        Me.Led1.InteractionMode = CType(2, NationalInstruments.UI.BooleanInteractionMode)
+        Me.Led1.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.Led1.Location = New System.Drawing.Point(25, 20)
+        Me.Led1.Name = "Led1"
+        Me.Led1.Size = New System.Drawing.Size(33, 33)
+        Me.Led1.TabIndex = 52
+        '
+        'Button6
+        '
+        Me.Button6.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Button6.Location = New System.Drawing.Point(80, 199)
+        Me.Button6.Name = "Button6"
+        Me.Button6.Size = New System.Drawing.Size(141, 30)
+        Me.Button6.TabIndex = 44
+        Me.Button6.Text = "识别右向第三次数据"
+        Me.Button6.UseVisualStyleBackColor = True
+        '
+        'Button5
+        '
+        Me.Button5.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Button5.Location = New System.Drawing.Point(80, 164)
+        Me.Button5.Name = "Button5"
+        Me.Button5.Size = New System.Drawing.Size(141, 29)
+        Me.Button5.TabIndex = 43
+        Me.Button5.Text = "识别右向第二次数据"
+        Me.Button5.UseVisualStyleBackColor = True
+        '
+        'Button4
+        '
+        Me.Button4.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Button4.Location = New System.Drawing.Point(80, 128)
+        Me.Button4.Name = "Button4"
+        Me.Button4.Size = New System.Drawing.Size(141, 29)
+        Me.Button4.TabIndex = 42
+        Me.Button4.Text = "识别右向第一次数据"
+        Me.Button4.UseVisualStyleBackColor = True
+        '
+        'Button3
+        '
+        Me.Button3.Location = New System.Drawing.Point(80, 92)
+        Me.Button3.Name = "Button3"
+        Me.Button3.Size = New System.Drawing.Size(141, 29)
+        Me.Button3.TabIndex = 45
+        Me.Button3.Text = "识别左向第三次数据"
+        Me.Button3.UseVisualStyleBackColor = True
+        '
+        'Button2
+        '
+        Me.Button2.Location = New System.Drawing.Point(80, 56)
+        Me.Button2.Name = "Button2"
+        Me.Button2.Size = New System.Drawing.Size(141, 29)
+        Me.Button2.TabIndex = 47
+        Me.Button2.Text = "识别左向第二次数据"
+        Me.Button2.UseVisualStyleBackColor = True
+        '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(80, 20)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(141, 29)
+        Me.Button1.TabIndex = 46
+        Me.Button1.Text = "识别左向第一次数据"
+        Me.Button1.UseVisualStyleBackColor = True
+        '
+        'Button16
+        '
+        Me.Button16.Image = CType(resources.GetObject("Button16.Image"), System.Drawing.Image)
+        Me.Button16.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Button16.Location = New System.Drawing.Point(751, 305)
+        Me.Button16.Name = "Button16"
+        Me.Button16.Size = New System.Drawing.Size(263, 45)
+        Me.Button16.TabIndex = 43
+        Me.Button16.Text = "    生成报告"
+        Me.Button16.UseVisualStyleBackColor = True
+        '
+        'Button15
+        '
+        Me.Button15.Image = CType(resources.GetObject("Button15.Image"), System.Drawing.Image)
+        Me.Button15.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Button15.Location = New System.Drawing.Point(751, 359)
+        Me.Button15.Name = "Button15"
+        Me.Button15.Size = New System.Drawing.Size(263, 45)
+        Me.Button15.TabIndex = 148
+        Me.Button15.Text = "                 退出应用程序"
+        Me.Button15.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Button15.UseVisualStyleBackColor = True
+        '
+        'Timer1
+        '
+        Me.Timer1.Enabled = True
+        Me.Timer1.Interval = 1000
+        '
+        'Labelgb99
+        '
+        Me.Labelgb99.AutoSize = True
+        Me.Labelgb99.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Labelgb99.ForeColor = System.Drawing.Color.White
+        Me.Labelgb99.Location = New System.Drawing.Point(49, 97)
+        Me.Labelgb99.Name = "Labelgb99"
+        Me.Labelgb99.Size = New System.Drawing.Size(77, 12)
+        Me.Labelgb99.TabIndex = 151
+        Me.Labelgb99.Text = "各通道坐标值"
+        Me.Labelgb99.Visible = False
+        '
+        'ContextMenuStrip1
+        '
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem2})
+        Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
+        Me.ContextMenuStrip1.Size = New System.Drawing.Size(149, 26)
+        '
+        'ToolStripMenuItem2
+        '
+        Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
+        Me.ToolStripMenuItem2.Size = New System.Drawing.Size(148, 22)
+        Me.ToolStripMenuItem2.Text = "返回原始数据"
+        '
+        'MainMenu
+        '
+        Me.MainMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.ToolsToolStripMenuItem, Me.ToolStripMenuItem1, Me.曲线滤波ToolStripMenuItem, Me.ToolStripMenuItem14, Me.参与评分ToolStripMenuItem, Me.HelpToolStripMenuItem})
+        Me.MainMenu.Location = New System.Drawing.Point(0, 0)
+        Me.MainMenu.Name = "MainMenu"
+        Me.MainMenu.Size = New System.Drawing.Size(1037, 25)
+        Me.MainMenu.TabIndex = 172
+        Me.MainMenu.Text = "MenuStrip1"
+        '
+        'FileToolStripMenuItem
+        '
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.所有数据ToolStripMenuItem, Me.ToolStripMenuItem11, Me.ToolStripMenuItem7, Me.读取当前车辆信息ToolStripMenuItem})
+        Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
+        Me.FileToolStripMenuItem.Size = New System.Drawing.Size(58, 21)
+        Me.FileToolStripMenuItem.Text = "文件(&F)"
+        '
+        '所有数据ToolStripMenuItem
+        '
+        Me.所有数据ToolStripMenuItem.Name = "所有数据ToolStripMenuItem"
+        Me.所有数据ToolStripMenuItem.Size = New System.Drawing.Size(172, 22)
+        Me.所有数据ToolStripMenuItem.Text = "导入文件"
+        '
+        'ToolStripMenuItem11
+        '
+        Me.ToolStripMenuItem11.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.INTESTs数据文件inToolStripMenuItem, Me.MicrosoftExcelxlsToolStripMenuItem})
+        Me.ToolStripMenuItem11.Name = "ToolStripMenuItem11"
+        Me.ToolStripMenuItem11.Size = New System.Drawing.Size(172, 22)
+        Me.ToolStripMenuItem11.Text = "导出数据到文件"
+        Me.ToolStripMenuItem11.ToolTipText = "只导出光标间数据，没有显示光标则导出全部"
+        '
+        'INTESTs数据文件inToolStripMenuItem
+        '
+        Me.INTESTs数据文件inToolStripMenuItem.Name = "INTESTs数据文件inToolStripMenuItem"
+        Me.INTESTs数据文件inToolStripMenuItem.Size = New System.Drawing.Size(195, 22)
+        Me.INTESTs数据文件inToolStripMenuItem.Text = "intest数据文件(*.in)"
+        Me.INTESTs数据文件inToolStripMenuItem.ToolTipText = "只导出光标间数据，没有显示光标则导出全部"
+        '
+        'MicrosoftExcelxlsToolStripMenuItem
+        '
+        Me.MicrosoftExcelxlsToolStripMenuItem.Name = "MicrosoftExcelxlsToolStripMenuItem"
+        Me.MicrosoftExcelxlsToolStripMenuItem.Size = New System.Drawing.Size(195, 22)
+        Me.MicrosoftExcelxlsToolStripMenuItem.Text = "microsoft Excel(*.xls)"
+        Me.MicrosoftExcelxlsToolStripMenuItem.ToolTipText = "只导出光标间数据，没有显示光标则导出全部"
+        '
+        'ToolStripMenuItem7
+        '
+        Me.ToolStripMenuItem7.Name = "ToolStripMenuItem7"
+        Me.ToolStripMenuItem7.Size = New System.Drawing.Size(169, 6)
+        '
+        '读取当前车辆信息ToolStripMenuItem
+        '
+        Me.读取当前车辆信息ToolStripMenuItem.Name = "读取当前车辆信息ToolStripMenuItem"
+        Me.读取当前车辆信息ToolStripMenuItem.Size = New System.Drawing.Size(172, 22)
+        Me.读取当前车辆信息ToolStripMenuItem.Text = "读取环境变量信息"
+        '
+        'ToolsToolStripMenuItem
+        '
+        Me.ToolsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.方向盘转角随侧向加速度变化曲线ToolStripMenuItem, Me.国标前后侧偏角之差随侧向加速度变化曲线ToolStripMenuItem, Me.侧倾角随侧向加速度变化曲线ToolStripMenuItem, Me.方向盘力矩随侧向加速度变化曲线ToolStripMenuItem, Me.方向盘转角梯度ToolStripMenuItem, Me.侧倾角梯度ToolStripMenuItem, Me.方向盘力矩梯度ToolStripMenuItem})
+        Me.ToolsToolStripMenuItem.Name = "ToolsToolStripMenuItem"
+        Me.ToolsToolStripMenuItem.Size = New System.Drawing.Size(59, 21)
+        Me.ToolsToolStripMenuItem.Text = "工具(&T)"
+        '
+        '方向盘转角随侧向加速度变化曲线ToolStripMenuItem
+        '
+        Me.方向盘转角随侧向加速度变化曲线ToolStripMenuItem.Name = "方向盘转角随侧向加速度变化曲线ToolStripMenuItem"
+        Me.方向盘转角随侧向加速度变化曲线ToolStripMenuItem.Size = New System.Drawing.Size(304, 22)
+        Me.方向盘转角随侧向加速度变化曲线ToolStripMenuItem.Text = "方向盘转角随侧向加速度变化曲线"
+        '
+        '国标前后侧偏角之差随侧向加速度变化曲线ToolStripMenuItem
+        '
+        Me.国标前后侧偏角之差随侧向加速度变化曲线ToolStripMenuItem.Name = "国标前后侧偏角之差随侧向加速度变化曲线ToolStripMenuItem"
+        Me.国标前后侧偏角之差随侧向加速度变化曲线ToolStripMenuItem.Size = New System.Drawing.Size(304, 22)
+        Me.国标前后侧偏角之差随侧向加速度变化曲线ToolStripMenuItem.Text = "国标前后侧偏角之差随侧向加速度变化曲线"
+        '
+        '侧倾角随侧向加速度变化曲线ToolStripMenuItem
+        '
+        Me.侧倾角随侧向加速度变化曲线ToolStripMenuItem.Name = "侧倾角随侧向加速度变化曲线ToolStripMenuItem"
+        Me.侧倾角随侧向加速度变化曲线ToolStripMenuItem.Size = New System.Drawing.Size(304, 22)
+        Me.侧倾角随侧向加速度变化曲线ToolStripMenuItem.Text = "侧倾角随侧向加速度变化曲线"
+        '
+        '方向盘力矩随侧向加速度变化曲线ToolStripMenuItem
+        '
+        Me.方向盘力矩随侧向加速度变化曲线ToolStripMenuItem.Name = "方向盘力矩随侧向加速度变化曲线ToolStripMenuItem"
+        Me.方向盘力矩随侧向加速度变化曲线ToolStripMenuItem.Size = New System.Drawing.Size(304, 22)
+        Me.方向盘力矩随侧向加速度变化曲线ToolStripMenuItem.Text = "方向盘力矩随侧向加速度变化曲线"
+        '
+        '方向盘转角梯度ToolStripMenuItem
+        '
+        Me.方向盘转角梯度ToolStripMenuItem.Name = "方向盘转角梯度ToolStripMenuItem"
+        Me.方向盘转角梯度ToolStripMenuItem.Size = New System.Drawing.Size(304, 22)
+        Me.方向盘转角梯度ToolStripMenuItem.Text = "方向盘转角梯度随侧向加速度变化曲线"
+        '
+        '侧倾角梯度ToolStripMenuItem
+        '
+        Me.侧倾角梯度ToolStripMenuItem.Name = "侧倾角梯度ToolStripMenuItem"
+        Me.侧倾角梯度ToolStripMenuItem.Size = New System.Drawing.Size(304, 22)
+        Me.侧倾角梯度ToolStripMenuItem.Text = "侧倾角梯度随侧向加速度变化曲线"
+        '
+        '方向盘力矩梯度ToolStripMenuItem
+        '
+        Me.方向盘力矩梯度ToolStripMenuItem.Name = "方向盘力矩梯度ToolStripMenuItem"
+        Me.方向盘力矩梯度ToolStripMenuItem.Size = New System.Drawing.Size(304, 22)
+        Me.方向盘力矩梯度ToolStripMenuItem.Text = "方向盘力矩梯度随侧向加速度变化曲线"
+        '
+        'ToolStripMenuItem1
+        '
+        Me.ToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.复制曲线ToolStripMenuItem, Me.打印曲线ToolStripMenuItem, Me.ToolStripSeparator1, Me.ToolStripMenuItem3, Me.ToolStripSeparator2, Me.网格开关ToolStripMenuItem, Me.ToolStripMenuItem5, Me.XToolStripMenuItem, Me.YToolStripMenuItem})
+        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
+        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(61, 21)
+        Me.ToolStripMenuItem1.Text = "显示(&D)"
+        '
+        '复制曲线ToolStripMenuItem
+        '
+        Me.复制曲线ToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.黑色底ToolStripMenuItem, Me.白色底ToolStripMenuItem})
+        Me.复制曲线ToolStripMenuItem.Name = "复制曲线ToolStripMenuItem"
+        Me.复制曲线ToolStripMenuItem.Size = New System.Drawing.Size(124, 22)
+        Me.复制曲线ToolStripMenuItem.Text = "复制曲线"
+        '
+        '黑色底ToolStripMenuItem
+        '
+        Me.黑色底ToolStripMenuItem.Name = "黑色底ToolStripMenuItem"
+        Me.黑色底ToolStripMenuItem.Size = New System.Drawing.Size(124, 22)
+        Me.黑色底ToolStripMenuItem.Text = "黑色背景"
+        '
+        '白色底ToolStripMenuItem
+        '
+        Me.白色底ToolStripMenuItem.Name = "白色底ToolStripMenuItem"
+        Me.白色底ToolStripMenuItem.Size = New System.Drawing.Size(124, 22)
+        Me.白色底ToolStripMenuItem.Text = "白色背景"
+        '
+        '打印曲线ToolStripMenuItem
+        '
+        Me.打印曲线ToolStripMenuItem.Name = "打印曲线ToolStripMenuItem"
+        Me.打印曲线ToolStripMenuItem.Size = New System.Drawing.Size(124, 22)
+        Me.打印曲线ToolStripMenuItem.Text = "打印曲线"
+        '
+        'ToolStripSeparator1
+        '
+        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
+        Me.ToolStripSeparator1.Size = New System.Drawing.Size(121, 6)
+        '
+        'ToolStripMenuItem3
+        '
+        Me.ToolStripMenuItem3.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.满幅显示ToolStripMenuItem, Me.ToolStripSeparator3, Me.ToolStripMenuItem4, Me.XToolStripMenuItem1, Me.Y方向平移ToolStripMenuItem, Me.XY平移ToolStripMenuItem, Me.XToolStripMenuItem2, Me.Y放大ToolStripMenuItem, Me.XYToolStripMenuItem})
+        Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
+        Me.ToolStripMenuItem3.Size = New System.Drawing.Size(124, 22)
+        Me.ToolStripMenuItem3.Text = "显示工具"
+        '
+        '满幅显示ToolStripMenuItem
+        '
+        Me.满幅显示ToolStripMenuItem.Name = "满幅显示ToolStripMenuItem"
+        Me.满幅显示ToolStripMenuItem.Size = New System.Drawing.Size(148, 22)
+        Me.满幅显示ToolStripMenuItem.Text = "满幅显示"
+        '
+        'ToolStripSeparator3
+        '
+        Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
+        Me.ToolStripSeparator3.Size = New System.Drawing.Size(145, 6)
+        '
+        'ToolStripMenuItem4
+        '
+        Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
+        Me.ToolStripMenuItem4.Size = New System.Drawing.Size(148, 22)
+        Me.ToolStripMenuItem4.Text = "十字光标取点"
+        '
+        'XToolStripMenuItem1
+        '
+        Me.XToolStripMenuItem1.Name = "XToolStripMenuItem1"
+        Me.XToolStripMenuItem1.Size = New System.Drawing.Size(148, 22)
+        Me.XToolStripMenuItem1.Text = "X方向平移"
+        '
+        'Y方向平移ToolStripMenuItem
+        '
+        Me.Y方向平移ToolStripMenuItem.Name = "Y方向平移ToolStripMenuItem"
+        Me.Y方向平移ToolStripMenuItem.Size = New System.Drawing.Size(148, 22)
+        Me.Y方向平移ToolStripMenuItem.Text = "Y方向平移"
+        '
+        'XY平移ToolStripMenuItem
+        '
+        Me.XY平移ToolStripMenuItem.Name = "XY平移ToolStripMenuItem"
+        Me.XY平移ToolStripMenuItem.Size = New System.Drawing.Size(148, 22)
+        Me.XY平移ToolStripMenuItem.Text = "XY方向平移"
+        '
+        'XToolStripMenuItem2
+        '
+        Me.XToolStripMenuItem2.Name = "XToolStripMenuItem2"
+        Me.XToolStripMenuItem2.Size = New System.Drawing.Size(148, 22)
+        Me.XToolStripMenuItem2.Text = "X方向放大"
+        '
+        'Y放大ToolStripMenuItem
+        '
+        Me.Y放大ToolStripMenuItem.Name = "Y放大ToolStripMenuItem"
+        Me.Y放大ToolStripMenuItem.Size = New System.Drawing.Size(148, 22)
+        Me.Y放大ToolStripMenuItem.Text = "Y方向放大"
+        '
+        'XYToolStripMenuItem
+        '
+        Me.XYToolStripMenuItem.Name = "XYToolStripMenuItem"
+        Me.XYToolStripMenuItem.Size = New System.Drawing.Size(148, 22)
+        Me.XYToolStripMenuItem.Text = "XY方向放大"
+        '
+        'ToolStripSeparator2
+        '
+        Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
+        Me.ToolStripSeparator2.Size = New System.Drawing.Size(121, 6)
+        '
+        '网格开关ToolStripMenuItem
+        '
+        Me.网格开关ToolStripMenuItem.Name = "网格开关ToolStripMenuItem"
+        Me.网格开关ToolStripMenuItem.Size = New System.Drawing.Size(124, 22)
+        Me.网格开关ToolStripMenuItem.Text = "网格开关"
+        '
+        'ToolStripMenuItem5
+        '
+        Me.ToolStripMenuItem5.Name = "ToolStripMenuItem5"
+        Me.ToolStripMenuItem5.Size = New System.Drawing.Size(124, 22)
+        Me.ToolStripMenuItem5.Text = "清除曲线"
+        '
+        'XToolStripMenuItem
+        '
+        Me.XToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.自动范围ToolStripMenuItem, Me.指定范围ToolStripMenuItem})
+        Me.XToolStripMenuItem.Name = "XToolStripMenuItem"
+        Me.XToolStripMenuItem.Size = New System.Drawing.Size(124, 22)
+        Me.XToolStripMenuItem.Text = "X轴"
+        '
+        '自动范围ToolStripMenuItem
+        '
+        Me.自动范围ToolStripMenuItem.Name = "自动范围ToolStripMenuItem"
+        Me.自动范围ToolStripMenuItem.Size = New System.Drawing.Size(124, 22)
+        Me.自动范围ToolStripMenuItem.Text = "自动范围"
+        '
+        '指定范围ToolStripMenuItem
+        '
+        Me.指定范围ToolStripMenuItem.Name = "指定范围ToolStripMenuItem"
+        Me.指定范围ToolStripMenuItem.Size = New System.Drawing.Size(124, 22)
+        Me.指定范围ToolStripMenuItem.Text = "指定范围"
+        '
+        'YToolStripMenuItem
+        '
+        Me.YToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.自动ToolStripMenuItem, Me.指定范围ToolStripMenuItem1})
+        Me.YToolStripMenuItem.Name = "YToolStripMenuItem"
+        Me.YToolStripMenuItem.Size = New System.Drawing.Size(124, 22)
+        Me.YToolStripMenuItem.Text = "Y轴"
+        '
+        '自动ToolStripMenuItem
+        '
+        Me.自动ToolStripMenuItem.Name = "自动ToolStripMenuItem"
+        Me.自动ToolStripMenuItem.Size = New System.Drawing.Size(124, 22)
+        Me.自动ToolStripMenuItem.Text = "自动范围"
+        '
+        '指定范围ToolStripMenuItem1
+        '
+        Me.指定范围ToolStripMenuItem1.Name = "指定范围ToolStripMenuItem1"
+        Me.指定范围ToolStripMenuItem1.Size = New System.Drawing.Size(124, 22)
+        Me.指定范围ToolStripMenuItem1.Text = "指定范围"
+        '
+        '曲线滤波ToolStripMenuItem
+        '
+        Me.曲线滤波ToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.选择曲线ToolStripMenuItem})
+        Me.曲线滤波ToolStripMenuItem.Name = "曲线滤波ToolStripMenuItem"
+        Me.曲线滤波ToolStripMenuItem.Size = New System.Drawing.Size(88, 21)
+        Me.曲线滤波ToolStripMenuItem.Text = "曲线处理(&W)"
+        '
+        '选择曲线ToolStripMenuItem
+        '
+        Me.选择曲线ToolStripMenuItem.Name = "选择曲线ToolStripMenuItem"
+        Me.选择曲线ToolStripMenuItem.Size = New System.Drawing.Size(160, 22)
+        Me.选择曲线ToolStripMenuItem.Text = "曲线计算及滤波"
+        '
+        'ToolStripMenuItem14
+        '
+        Me.ToolStripMenuItem14.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.不启用曲线拟合ToolStripMenuItem, Me.启用最小二乘法无常数项三次多项式拟合ToolStripMenuItem, Me.中性转向点查找起始值ToolStripMenuItem})
+        Me.ToolStripMenuItem14.Name = "ToolStripMenuItem14"
+        Me.ToolStripMenuItem14.Size = New System.Drawing.Size(68, 21)
+        Me.ToolStripMenuItem14.Text = "算法设置"
+        Me.ToolStripMenuItem14.Visible = False
+        '
+        '不启用曲线拟合ToolStripMenuItem
+        '
+        Me.不启用曲线拟合ToolStripMenuItem.Name = "不启用曲线拟合ToolStripMenuItem"
+        Me.不启用曲线拟合ToolStripMenuItem.Size = New System.Drawing.Size(292, 22)
+        Me.不启用曲线拟合ToolStripMenuItem.Text = "不启用曲线拟合"
+        '
+        '启用最小二乘法无常数项三次多项式拟合ToolStripMenuItem
+        '
+        Me.启用最小二乘法无常数项三次多项式拟合ToolStripMenuItem.Checked = True
+        Me.启用最小二乘法无常数项三次多项式拟合ToolStripMenuItem.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.启用最小二乘法无常数项三次多项式拟合ToolStripMenuItem.Name = "启用最小二乘法无常数项三次多项式拟合ToolStripMenuItem"
+        Me.启用最小二乘法无常数项三次多项式拟合ToolStripMenuItem.Size = New System.Drawing.Size(292, 22)
+        Me.启用最小二乘法无常数项三次多项式拟合ToolStripMenuItem.Text = "启用最小二乘法无常数项三次多项式拟合"
+        '
+        '中性转向点查找起始值ToolStripMenuItem
+        '
+        Me.中性转向点查找起始值ToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Ms2ToolStripMenuItem, Me.Ms2ToolStripMenuItem1, Me.Ms2ToolStripMenuItem2, Me.Ms2ToolStripMenuItem3, Me.Ms2ToolStripMenuItem4})
+        Me.中性转向点查找起始值ToolStripMenuItem.Name = "中性转向点查找起始值ToolStripMenuItem"
+        Me.中性转向点查找起始值ToolStripMenuItem.Size = New System.Drawing.Size(292, 22)
+        Me.中性转向点查找起始值ToolStripMenuItem.Text = "中性转向点查找起始值"
+        '
+        'Ms2ToolStripMenuItem
+        '
+        Me.Ms2ToolStripMenuItem.Checked = True
+        Me.Ms2ToolStripMenuItem.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.Ms2ToolStripMenuItem.Name = "Ms2ToolStripMenuItem"
+        Me.Ms2ToolStripMenuItem.Size = New System.Drawing.Size(131, 22)
+        Me.Ms2ToolStripMenuItem.Text = "0.5m/s^2"
+        '
+        'Ms2ToolStripMenuItem1
+        '
+        Me.Ms2ToolStripMenuItem1.Name = "Ms2ToolStripMenuItem1"
+        Me.Ms2ToolStripMenuItem1.Size = New System.Drawing.Size(131, 22)
+        Me.Ms2ToolStripMenuItem1.Text = "1.0m/s^2"
+        '
+        'Ms2ToolStripMenuItem2
+        '
+        Me.Ms2ToolStripMenuItem2.Name = "Ms2ToolStripMenuItem2"
+        Me.Ms2ToolStripMenuItem2.Size = New System.Drawing.Size(131, 22)
+        Me.Ms2ToolStripMenuItem2.Text = "1.5m/s^2"
+        '
+        'Ms2ToolStripMenuItem3
+        '
+        Me.Ms2ToolStripMenuItem3.Name = "Ms2ToolStripMenuItem3"
+        Me.Ms2ToolStripMenuItem3.Size = New System.Drawing.Size(131, 22)
+        Me.Ms2ToolStripMenuItem3.Text = "2.0m/s^2"
+        '
+        'Ms2ToolStripMenuItem4
+        '
+        Me.Ms2ToolStripMenuItem4.Name = "Ms2ToolStripMenuItem4"
+        Me.Ms2ToolStripMenuItem4.Size = New System.Drawing.Size(131, 22)
+        Me.Ms2ToolStripMenuItem4.Text = "2.5m/s^2"
+        '
+        '参与评分ToolStripMenuItem
+        '
+        Me.参与评分ToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.保存ToolStripMenuItem, Me.另存为ToolStripMenuItem})
+        Me.参与评分ToolStripMenuItem.Enabled = False
+        Me.参与评分ToolStripMenuItem.Name = "参与评分ToolStripMenuItem"
+        Me.参与评分ToolStripMenuItem.Size = New System.Drawing.Size(59, 21)
+        Me.参与评分ToolStripMenuItem.Text = "评分(&S)"
+        Me.参与评分ToolStripMenuItem.Visible = False
+        '
+        '保存ToolStripMenuItem
+        '
+        Me.保存ToolStripMenuItem.Name = "保存ToolStripMenuItem"
+        Me.保存ToolStripMenuItem.Size = New System.Drawing.Size(148, 22)
+        Me.保存ToolStripMenuItem.Text = "保存评分参数"
+        '
+        '另存为ToolStripMenuItem
+        '
+        Me.另存为ToolStripMenuItem.Name = "另存为ToolStripMenuItem"
+        Me.另存为ToolStripMenuItem.Size = New System.Drawing.Size(148, 22)
+        Me.另存为ToolStripMenuItem.Text = "另存为"
+        '
+        'HelpToolStripMenuItem
+        '
+        Me.HelpToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem6, Me.关于ToolStripMenuItem})
+        Me.HelpToolStripMenuItem.Name = "HelpToolStripMenuItem"
+        Me.HelpToolStripMenuItem.Size = New System.Drawing.Size(61, 21)
+        Me.HelpToolStripMenuItem.Text = "帮助(&H)"
+        Me.HelpToolStripMenuItem.Visible = False
+        '
+        'ToolStripMenuItem6
+        '
+        Me.ToolStripMenuItem6.Name = "ToolStripMenuItem6"
+        Me.ToolStripMenuItem6.Size = New System.Drawing.Size(124, 22)
+        Me.ToolStripMenuItem6.Text = "标准参考"
+        '
+        '关于ToolStripMenuItem
+        '
+        Me.关于ToolStripMenuItem.Name = "关于ToolStripMenuItem"
+        Me.关于ToolStripMenuItem.Size = New System.Drawing.Size(124, 22)
+        Me.关于ToolStripMenuItem.Text = "关于"
+        '
+        'ToolStrip2
+        '
+        Me.ToolStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.打开OToolStripButton, Me.保存SToolStripButton, Me.ToolStripButton8, Me.toolStripSeparator, Me.复制CToolStripButton, Me.toolStripSeparator7, Me.ToolStripButton5, Me.ToolStripButton6, Me.ToolStripSplitButton1, Me.ToolStripButton1, Me.ToolStripSeparator9, Me.ToolStripButton7, Me.ToolStripSeparator8, Me.帮助LToolStripButton})
+        Me.ToolStrip2.Location = New System.Drawing.Point(0, 25)
+        Me.ToolStrip2.Name = "ToolStrip2"
+        Me.ToolStrip2.Size = New System.Drawing.Size(1037, 25)
+        Me.ToolStrip2.TabIndex = 173
+        Me.ToolStrip2.Text = "ToolStrip2"
+        '
+        '打开OToolStripButton
+        '
+        Me.打开OToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.打开OToolStripButton.Image = CType(resources.GetObject("打开OToolStripButton.Image"), System.Drawing.Image)
+        Me.打开OToolStripButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.打开OToolStripButton.Name = "打开OToolStripButton"
+        Me.打开OToolStripButton.Size = New System.Drawing.Size(23, 22)
+        Me.打开OToolStripButton.Text = "打开(&O)"
+        '
+        '保存SToolStripButton
+        '
+        Me.保存SToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.保存SToolStripButton.Image = CType(resources.GetObject("保存SToolStripButton.Image"), System.Drawing.Image)
+        Me.保存SToolStripButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.保存SToolStripButton.Name = "保存SToolStripButton"
+        Me.保存SToolStripButton.Size = New System.Drawing.Size(23, 22)
+        Me.保存SToolStripButton.Text = "保存为(*.in)"
+        '
+        'ToolStripButton8
+        '
+        Me.ToolStripButton8.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolStripButton8.Image = CType(resources.GetObject("ToolStripButton8.Image"), System.Drawing.Image)
+        Me.ToolStripButton8.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripButton8.Name = "ToolStripButton8"
+        Me.ToolStripButton8.Size = New System.Drawing.Size(23, 22)
+        Me.ToolStripButton8.Text = "导出至Excel文件"
+        '
+        'toolStripSeparator
+        '
+        Me.toolStripSeparator.Name = "toolStripSeparator"
+        Me.toolStripSeparator.Size = New System.Drawing.Size(6, 25)
+        '
+        '复制CToolStripButton
+        '
+        Me.复制CToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.复制CToolStripButton.Image = CType(resources.GetObject("复制CToolStripButton.Image"), System.Drawing.Image)
+        Me.复制CToolStripButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.复制CToolStripButton.Name = "复制CToolStripButton"
+        Me.复制CToolStripButton.Size = New System.Drawing.Size(23, 22)
+        Me.复制CToolStripButton.Text = "复制黑色背景曲线图(&C)"
+        '
+        'toolStripSeparator7
+        '
+        Me.toolStripSeparator7.Name = "toolStripSeparator7"
+        Me.toolStripSeparator7.Size = New System.Drawing.Size(6, 25)
+        '
+        'ToolStripButton5
+        '
+        Me.ToolStripButton5.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolStripButton5.Image = CType(resources.GetObject("ToolStripButton5.Image"), System.Drawing.Image)
+        Me.ToolStripButton5.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.ToolStripButton5.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripButton5.Name = "ToolStripButton5"
+        Me.ToolStripButton5.Size = New System.Drawing.Size(23, 22)
+        Me.ToolStripButton5.Text = "显示光标"
+        '
+        'ToolStripButton6
+        '
+        Me.ToolStripButton6.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolStripButton6.Image = CType(resources.GetObject("ToolStripButton6.Image"), System.Drawing.Image)
+        Me.ToolStripButton6.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripButton6.Name = "ToolStripButton6"
+        Me.ToolStripButton6.Size = New System.Drawing.Size(23, 22)
+        Me.ToolStripButton6.Text = "移动曲线"
+        '
+        'ToolStripSplitButton1
+        '
+        Me.ToolStripSplitButton1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolStripSplitButton1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton2, Me.ToolStripButton3, Me.ToolStripButton4})
+        Me.ToolStripSplitButton1.Image = CType(resources.GetObject("ToolStripSplitButton1.Image"), System.Drawing.Image)
+        Me.ToolStripSplitButton1.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripSplitButton1.Name = "ToolStripSplitButton1"
+        Me.ToolStripSplitButton1.Size = New System.Drawing.Size(32, 22)
+        Me.ToolStripSplitButton1.Text = "选择放大的方式"
+        '
+        'ToolStripButton2
+        '
+        Me.ToolStripButton2.Image = CType(resources.GetObject("ToolStripButton2.Image"), System.Drawing.Image)
+        Me.ToolStripButton2.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.ToolStripButton2.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripButton2.Name = "ToolStripButton2"
+        Me.ToolStripButton2.Size = New System.Drawing.Size(102, 23)
+        Me.ToolStripButton2.Text = " X轴向放大"
+        '
+        'ToolStripButton3
+        '
+        Me.ToolStripButton3.Image = CType(resources.GetObject("ToolStripButton3.Image"), System.Drawing.Image)
+        Me.ToolStripButton3.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.ToolStripButton3.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripButton3.Name = "ToolStripButton3"
+        Me.ToolStripButton3.Size = New System.Drawing.Size(101, 23)
+        Me.ToolStripButton3.Text = " Y轴向放大"
+        '
+        'ToolStripButton4
+        '
+        Me.ToolStripButton4.Image = CType(resources.GetObject("ToolStripButton4.Image"), System.Drawing.Image)
+        Me.ToolStripButton4.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.ToolStripButton4.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripButton4.Name = "ToolStripButton4"
+        Me.ToolStripButton4.Size = New System.Drawing.Size(109, 23)
+        Me.ToolStripButton4.Text = " XY轴向放大"
+        '
+        'ToolStripButton1
+        '
+        Me.ToolStripButton1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolStripButton1.Image = CType(resources.GetObject("ToolStripButton1.Image"), System.Drawing.Image)
+        Me.ToolStripButton1.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripButton1.Name = "ToolStripButton1"
+        Me.ToolStripButton1.Size = New System.Drawing.Size(23, 22)
+        Me.ToolStripButton1.Text = "整幅显示"
+        '
+        'ToolStripSeparator9
+        '
+        Me.ToolStripSeparator9.Name = "ToolStripSeparator9"
+        Me.ToolStripSeparator9.Size = New System.Drawing.Size(6, 25)
+        '
+        'ToolStripButton7
+        '
+        Me.ToolStripButton7.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolStripButton7.Image = CType(resources.GetObject("ToolStripButton7.Image"), System.Drawing.Image)
+        Me.ToolStripButton7.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.ToolStripButton7.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripButton7.Name = "ToolStripButton7"
+        Me.ToolStripButton7.Size = New System.Drawing.Size(23, 22)
+        Me.ToolStripButton7.Text = "曲线平滑"
+        '
+        'ToolStripSeparator8
+        '
+        Me.ToolStripSeparator8.Name = "ToolStripSeparator8"
+        Me.ToolStripSeparator8.Size = New System.Drawing.Size(6, 25)
+        '
+        '帮助LToolStripButton
+        '
+        Me.帮助LToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.帮助LToolStripButton.Image = CType(resources.GetObject("帮助LToolStripButton.Image"), System.Drawing.Image)
+        Me.帮助LToolStripButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.帮助LToolStripButton.Name = "帮助LToolStripButton"
+        Me.帮助LToolStripButton.Size = New System.Drawing.Size(23, 22)
+        Me.帮助LToolStripButton.Text = "帮助(&L)"
+        '
+        'TextBox74
+        '
+        Me.TextBox74.BackColor = System.Drawing.Color.Fuchsia
+        Me.TextBox74.Location = New System.Drawing.Point(372, 325)
+        Me.TextBox74.Name = "TextBox74"
+        Me.TextBox74.ReadOnly = True
+        Me.TextBox74.Size = New System.Drawing.Size(10, 21)
+        Me.TextBox74.TabIndex = 178
+        '
+        'Label13
+        '
+        Me.Label13.AutoSize = True
+        Me.Label13.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Label13.Location = New System.Drawing.Point(389, 329)
+        Me.Label13.Name = "Label13"
+        Me.Label13.Size = New System.Drawing.Size(65, 12)
+        Me.Label13.TabIndex = 180
+        Me.Label13.Text = "横摆角速度"
+        '
+        'Label70
+        '
+        Me.Label70.AutoSize = True
+        Me.Label70.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Label70.Location = New System.Drawing.Point(303, 329)
+        Me.Label70.Name = "Label70"
+        Me.Label70.Size = New System.Drawing.Size(65, 12)
+        Me.Label70.TabIndex = 181
+        Me.Label70.Text = "侧向加速度"
+        '
+        'TextBox225
+        '
+        Me.TextBox225.BackColor = System.Drawing.Color.Cyan
+        Me.TextBox225.Location = New System.Drawing.Point(286, 325)
+        Me.TextBox225.Name = "TextBox225"
+        Me.TextBox225.ReadOnly = True
+        Me.TextBox225.Size = New System.Drawing.Size(10, 21)
+        Me.TextBox225.TabIndex = 177
+        '
+        'TextBox1
+        '
+        Me.TextBox1.BackColor = System.Drawing.Color.Red
+        Me.TextBox1.Location = New System.Drawing.Point(198, 325)
+        Me.TextBox1.Name = "TextBox1"
+        Me.TextBox1.ReadOnly = True
+        Me.TextBox1.Size = New System.Drawing.Size(10, 21)
+        Me.TextBox1.TabIndex = 176
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Label4.Location = New System.Drawing.Point(215, 329)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(65, 12)
+        Me.Label4.TabIndex = 179
+        Me.Label4.Text = "转向盘力矩"
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Label5.Location = New System.Drawing.Point(129, 329)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(65, 12)
+        Me.Label5.TabIndex = 182
+        Me.Label5.Text = "转向盘转角"
+        '
+        'TextBox4
+        '
+        Me.TextBox4.BackColor = System.Drawing.Color.Yellow
+        Me.TextBox4.Location = New System.Drawing.Point(112, 325)
+        Me.TextBox4.Name = "TextBox4"
+        Me.TextBox4.ReadOnly = True
+        Me.TextBox4.Size = New System.Drawing.Size(10, 21)
+        Me.TextBox4.TabIndex = 174
+        '
+        'TextBox3
+        '
+        Me.TextBox3.BackColor = System.Drawing.Color.Teal
+        Me.TextBox3.Location = New System.Drawing.Point(455, 324)
+        Me.TextBox3.Name = "TextBox3"
+        Me.TextBox3.ReadOnly = True
+        Me.TextBox3.Size = New System.Drawing.Size(10, 21)
+        Me.TextBox3.TabIndex = 177
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Label2.Location = New System.Drawing.Point(472, 328)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(65, 12)
+        Me.Label2.TabIndex = 181
+        Me.Label2.Text = "车身侧倾角"
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Label1.Location = New System.Drawing.Point(29, 329)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(77, 12)
+        Me.Label1.TabIndex = 185
+        Me.Label1.Text = "汽车前进车速"
+        '
+        'TextBox2
+        '
+        Me.TextBox2.BackColor = System.Drawing.Color.Lime
+        Me.TextBox2.Location = New System.Drawing.Point(13, 325)
+        Me.TextBox2.Name = "TextBox2"
+        Me.TextBox2.ReadOnly = True
+        Me.TextBox2.Size = New System.Drawing.Size(10, 21)
+        Me.TextBox2.TabIndex = 184
+        '
+        'TabControl1
+        '
+        Me.TabControl1.Controls.Add(Me.TabPage1)
+        Me.TabControl1.Controls.Add(Me.TabPage2)
+        Me.TabControl1.Location = New System.Drawing.Point(12, 359)
+        Me.TabControl1.Name = "TabControl1"
+        Me.TabControl1.SelectedIndex = 0
+        Me.TabControl1.Size = New System.Drawing.Size(728, 342)
+        Me.TabControl1.TabIndex = 186
+        '
+        'TabPage1
+        '
+        Me.TabPage1.Controls.Add(Me.DataGridView1)
+        Me.TabPage1.Location = New System.Drawing.Point(4, 22)
+        Me.TabPage1.Name = "TabPage1"
+        Me.TabPage1.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPage1.Size = New System.Drawing.Size(720, 316)
+        Me.TabPage1.TabIndex = 0
+        Me.TabPage1.Text = "参数表格："
+        Me.TabPage1.UseVisualStyleBackColor = True
+        '
+        'DataGridView1
+        '
+        Me.DataGridView1.AllowUserToAddRows = False
+        Me.DataGridView1.AllowUserToDeleteRows = False
+        Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1, Me.Column2, Me.Column3, Me.Column4, Me.Column6, Me.Column5, Me.Column7, Me.Column8, Me.Column9, Me.Column10})
+        Me.DataGridView1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.DataGridView1.Location = New System.Drawing.Point(3, 3)
+        Me.DataGridView1.Name = "DataGridView1"
+        Me.DataGridView1.RowHeadersVisible = False
+        Me.DataGridView1.RowTemplate.Height = 23
+        Me.DataGridView1.Size = New System.Drawing.Size(714, 310)
+        Me.DataGridView1.TabIndex = 1
+        '
+        'Column1
+        '
+        DataGridViewCellStyle21.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.Column1.DefaultCellStyle = DataGridViewCellStyle21
+        Me.Column1.FillWeight = 200.0!
+        Me.Column1.HeaderText = "指标"
+        Me.Column1.Name = "Column1"
+        Me.Column1.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.Column1.Width = 200
+        '
+        'Column2
+        '
+        Me.Column2.FillWeight = 80.0!
+        Me.Column2.HeaderText = "左一"
+        Me.Column2.Name = "Column2"
+        Me.Column2.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.Column2.Width = 70
+        '
+        'Column3
+        '
+        Me.Column3.FillWeight = 80.0!
+        Me.Column3.HeaderText = "左二"
+        Me.Column3.Name = "Column3"
+        Me.Column3.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.Column3.Width = 70
+        '
+        'Column4
+        '
+        Me.Column4.FillWeight = 80.0!
+        Me.Column4.HeaderText = "左三"
+        Me.Column4.Name = "Column4"
+        Me.Column4.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.Column4.Width = 70
+        '
+        'Column6
+        '
+        Me.Column6.FillWeight = 80.0!
+        Me.Column6.HeaderText = "左平均"
+        Me.Column6.Name = "Column6"
+        Me.Column6.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.Column6.Width = 70
+        '
+        'Column5
+        '
+        Me.Column5.HeaderText = "右一"
+        Me.Column5.Name = "Column5"
+        Me.Column5.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.Column5.Width = 70
+        '
+        'Column7
+        '
+        Me.Column7.HeaderText = "右二"
+        Me.Column7.Name = "Column7"
+        Me.Column7.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.Column7.Width = 70
+        '
+        'Column8
+        '
+        Me.Column8.HeaderText = "右三"
+        Me.Column8.Name = "Column8"
+        Me.Column8.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.Column8.Width = 70
+        '
+        'Column9
+        '
+        Me.Column9.HeaderText = "右平均"
+        Me.Column9.Name = "Column9"
+        Me.Column9.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.Column9.Width = 70
+        '
+        'Column10
+        '
+        Me.Column10.HeaderText = "左右平均"
+        Me.Column10.Name = "Column10"
+        '
+        'TabPage2
+        '
+        Me.TabPage2.Controls.Add(Me.Chart1)
+        Me.TabPage2.Controls.Add(Me.RichTextBox1)
+        Me.TabPage2.Location = New System.Drawing.Point(4, 22)
+        Me.TabPage2.Name = "TabPage2"
+        Me.TabPage2.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPage2.Size = New System.Drawing.Size(720, 316)
+        Me.TabPage2.TabIndex = 1
+        Me.TabPage2.Text = "计算曲线"
+        Me.TabPage2.UseVisualStyleBackColor = True
+        '
+        'Chart1
+        '
+        ChartArea2.Name = "ChartArea1"
+        Me.Chart1.ChartAreas.Add(ChartArea2)
+        Me.Chart1.Dock = System.Windows.Forms.DockStyle.Fill
+        Legend2.Alignment = System.Drawing.StringAlignment.Far
+        Legend2.DockedToChartArea = "ChartArea1"
+        Legend2.Name = "Legend1"
+        Me.Chart1.Legends.Add(Legend2)
+        Me.Chart1.Location = New System.Drawing.Point(3, 3)
+        Me.Chart1.Name = "Chart1"
+        Series3.ChartArea = "ChartArea1"
+        Series3.ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Line
+        Series3.Legend = "Legend1"
+        Series3.Name = "Series1"
+        Series4.ChartArea = "ChartArea1"
+        Series4.ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Line
+        Series4.Legend = "Legend1"
+        Series4.Name = "Series2"
+        Me.Chart1.Series.Add(Series3)
+        Me.Chart1.Series.Add(Series4)
+        Me.Chart1.Size = New System.Drawing.Size(714, 310)
+        Me.Chart1.TabIndex = 1
+        Me.Chart1.Text = "Chart1"
+        Title2.Name = "Title1"
+        Me.Chart1.Titles.Add(Title2)
+        '
+        'RichTextBox1
+        '
+        Me.RichTextBox1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.RichTextBox1.Location = New System.Drawing.Point(3, 3)
+        Me.RichTextBox1.Name = "RichTextBox1"
+        Me.RichTextBox1.Size = New System.Drawing.Size(714, 310)
+        Me.RichTextBox1.TabIndex = 0
+        Me.RichTextBox1.Text = ""
+        '
+        'WaveformPlot10
+        '
+        Me.WaveformPlot10.XAxis = Me.XAxis2
+        Me.WaveformPlot10.YAxis = Me.YAxis2
+        '
+        'XAxis2
+        '
+        Me.XAxis2.Caption = "频率 Hz"
+        Me.XAxis2.MajorDivisions.GridVisible = True
+        '
+        'YAxis2
+        '
+        Me.YAxis2.LeftCaptionOrientation = CType(0, NationalInstruments.UI.VerticalCaptionOrientation)
+        Me.YAxis2.MajorDivisions.GridVisible = True
+        Me.YAxis2.MinorDivisions.GridVisible = True
+        '
+        'WaveformPlot9
+        '
+        Me.WaveformPlot9.LineColor = System.Drawing.Color.Yellow
+        Me.WaveformPlot9.LineColorPrecedence = NationalInstruments.UI.ColorPrecedence.UserDefinedColor
+        Me.WaveformPlot9.XAxis = Me.XAxis2
+        Me.WaveformPlot9.YAxis = Me.YAxis2
+        '
+        'WaveformPlot8
+        '
+        Me.WaveformPlot8.LineColor = System.Drawing.Color.Red
+        Me.WaveformPlot8.LineColorPrecedence = NationalInstruments.UI.ColorPrecedence.UserDefinedColor
+        Me.WaveformPlot8.XAxis = Me.XAxis2
+        Me.WaveformPlot8.YAxis = Me.YAxis2
+        '
+        'WaveformPlot7
+        '
+        Me.WaveformPlot7.LineColor = System.Drawing.Color.Blue
+        Me.WaveformPlot7.LineColorPrecedence = NationalInstruments.UI.ColorPrecedence.UserDefinedColor
+        Me.WaveformPlot7.XAxis = Me.XAxis2
+        Me.WaveformPlot7.YAxis = Me.YAxis2
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New System.Drawing.Point(751, 440)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(65, 12)
+        Me.Label3.TabIndex = 214
+        Me.Label3.Text = "试验说明："
+        '
+        'TextBox5
+        '
+        Me.TextBox5.Enabled = False
+        Me.TextBox5.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.TextBox5.Location = New System.Drawing.Point(751, 463)
+        Me.TextBox5.Multiline = True
+        Me.TextBox5.Name = "TextBox5"
+        Me.TextBox5.Size = New System.Drawing.Size(263, 99)
+        Me.TextBox5.TabIndex = 213
+        Me.TextBox5.Text = "a,以定半径完成实验" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "b,缓慢增加车速，修正方向盘转角是的车辆在固定半径上，侧向加速度的增速不大于0.02g/s,直到侧向加速度达到最大"
+        '
+        'Label34
+        '
+        Me.Label34.AutoSize = True
+        Me.Label34.Location = New System.Drawing.Point(768, 682)
+        Me.Label34.Name = "Label34"
+        Me.Label34.Size = New System.Drawing.Size(89, 12)
+        Me.Label34.TabIndex = 168
+        Me.Label34.Text = "采样时间间隔："
+        Me.Label34.Visible = False
+        '
+        'Numericdt
+        '
+        Me.Numericdt.FormatMode = NationalInstruments.UI.NumericFormatMode.CreateGenericMode("0.### 秒")
+        Me.Numericdt.InteractionMode = CType(2, NationalInstruments.UI.NumericEditInteractionModes)
+        Me.Numericdt.Location = New System.Drawing.Point(849, 673)
+        Me.Numericdt.Name = "Numericdt"
+        Me.Numericdt.Size = New System.Drawing.Size(114, 21)
+        Me.Numericdt.TabIndex = 157
+        Me.Numericdt.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.Numericdt.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
+        Me.Numericdt.Value = 0.001R
+        Me.Numericdt.Visible = False
+        '
+        'Frm13
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1037, 726)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.TextBox5)
+        Me.Controls.Add(Me.Numericdt)
+        Me.Controls.Add(Me.Label34)
+        Me.Controls.Add(Me.TabControl1)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.TextBox2)
+        Me.Controls.Add(Me.Button15)
+        Me.Controls.Add(Me.Button16)
+        Me.Controls.Add(Me.TextBox74)
+        Me.Controls.Add(Me.Label13)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Label70)
+        Me.Controls.Add(Me.TextBox3)
+        Me.Controls.Add(Me.TextBox225)
+        Me.Controls.Add(Me.TextBox1)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.Label5)
+        Me.Controls.Add(Me.TextBox4)
+        Me.Controls.Add(Me.ToolStrip2)
+        Me.Controls.Add(Me.MainMenu)
+        Me.Controls.Add(Me.Labelgb99)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.WaveformGraph1)
+        Me.Controls.Add(Me.StatusStrip1)
+        Me.MaximizeBox = False
+        Me.Name = "Frm13"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "  汽车操纵稳定性试验系列－稳态回转（定半径）-测试版"
+        Me.StatusStrip1.ResumeLayout(False)
+        Me.StatusStrip1.PerformLayout()
+        CType(Me.WaveformGraph1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox1.ResumeLayout(False)
+        CType(Me.Led6, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Led5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Led4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Led3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Led2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Led1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ContextMenuStrip1.ResumeLayout(False)
+        Me.MainMenu.ResumeLayout(False)
+        Me.MainMenu.PerformLayout()
+        Me.ToolStrip2.ResumeLayout(False)
+        Me.ToolStrip2.PerformLayout()
+        Me.TabControl1.ResumeLayout(False)
+        Me.TabPage1.ResumeLayout(False)
+        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TabPage2.ResumeLayout(False)
+        CType(Me.Chart1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Numericdt, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+End Class

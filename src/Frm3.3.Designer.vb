@@ -1,0 +1,51 @@
+Partial Class Frm3
+    Inherits System.Windows.Forms.Form
+
+    Private WithEvents WaveformGraph2 As NationalInstruments.UI.WindowsForms.WaveformGraph
+    Friend WithEvents Xf As NationalInstruments.UI.XAxis
+    Friend WithEvents Yamp As NationalInstruments.UI.YAxis
+    Friend WithEvents WaveformPlot12 As NationalInstruments.UI.WaveformPlot
+    Private WithEvents XAxis2 As NationalInstruments.UI.XAxis
+    Private WithEvents YAxis2 As NationalInstruments.UI.YAxis
+    Friend WithEvents WaveformPlot11 As NationalInstruments.UI.WaveformPlot
+    Friend WithEvents WaveformPlot6 As NationalInstruments.UI.WaveformPlot
+    Friend WithEvents 左向第一次ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 左向第二次ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 单次相频特性图ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 幅频ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 相频特性图ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 左向第三次ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 左向第四次ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 右向第二次ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 右向第三次ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 右向第一次ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 右向第一次ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 右向第一次ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 右向第一次ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 右向第一次ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 右向第一次ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 黑背景曲线ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 白背景曲线ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 左向ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 右向ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 左向ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 右先ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 读取当前车辆信息ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Labelgb99 As System.Windows.Forms.Label
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents 打开OToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 保存SToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton8 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolStripSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 复制CToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSplitButton1 As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+End Class
