@@ -33,6 +33,8 @@ Partial Public Class Frm1
     Private components As System.ComponentModel.IContainer
 
     Public distance As Double = 30.0
+    Dim Dt As Double '横坐标间隔
+    Dim jzR As Double
 
     Private saveswich As Integer = 0
     Dim isbrowse As Boolean = False

@@ -685,4 +685,6 @@ Public Class Frm15
     Private Sub 第三次ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 第三次ToolStripMenuItem.Click
         ShowResult(3)
     End Sub
+    Private Sub Button16_Click(sender As Object, e As EventArgs)
+    End Sub
 End Class

@@ -281,7 +281,7 @@ Partial Public Class Frm2
     ''' </summary>
     Private Function Save2in(ByVal pathsave As String) As Boolean
         Dim bi1 As Long
-        Dim saver As New TORMEREL.LANRODEX_lab_lib.Csave
+        Dim saver As New Csave
         Dim chunit(19) As String
         Dim k As Integer
         ' The channel count comes from WaveformGraph1, but samples are read from fenxi_graph, so
@@ -293,7 +293,7 @@ Partial Public Class Frm2
 
 
 
-            Dim s_CH() As TORMEREL.LANRODEX_lab_lib.ClassCH
+            Dim s_CH() As ClassCH
             Dim intensor() As Integer
             Dim kk As Integer
             Dim data_cnt As Long
@@ -308,7 +308,7 @@ Partial Public Class Frm2
             For bi1 = 0 To ch_cnt - 1
                 intensor(bi1) = bi1
 
-                s_CH(bi1) = New TORMEREL.LANRODEX_lab_lib.ClassCH()
+                s_CH(bi1) = New ClassCH()
 
             Next
             With s_CH(0)
@@ -425,7 +425,7 @@ Partial Public Class Frm2
     Private Sub MicrosoftExcelxlsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MicrosoftExcelxlsToolStripMenuItem.Click
         Dim my_dlg_res As System.Windows.Forms.DialogResult
         Dim mfilename As String
-        Dim saver As New TORMEREL.LANRODEX_lab_lib.Csave
+        Dim saver As New Csave
         Try
 
             If fenxi_graph.Plots(1).GetXData.GetLength(0) < 10 Then
@@ -485,7 +485,7 @@ Partial Public Class Frm2
         desc(8) = "样品编号："
         desc(9) = "试验备注："
 
-        Dim saver As New TORMEREL.LANRODEX_lab_lib.Csave
+        Dim saver As New Csave
         Dim chignum As Integer
         Dim rowcnt As Double
         Dim rownum, colnum As Long

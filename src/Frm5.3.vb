@@ -390,6 +390,10 @@ Partial Public Class Frm5
 
     End Sub
 
+    Private Function GenerateComplexData(ByVal realPart() As Double, ByVal imaginaryPart() As Double) As NationalInstruments.ComplexDouble()
+        Return NationalInstruments.ComplexDouble.ComposeArray(realPart, imaginaryPart)
+    End Function
+
     Private Function GenerateSineWave(ByVal numberOfSamples As Integer, ByVal amplitude As Double, ByVal frequency As Double, ByVal samplingRate As Double, ByVal phase As Double, ByRef initialPoint As Integer) As Double()
         If numberOfSamples < 0 Then
             Throw New ArgumentOutOfRangeException("xRange")

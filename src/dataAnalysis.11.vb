@@ -250,6 +250,11 @@ Partial Module dataAnalysis
         End Try
     End Function
 
+    ' 8 字节日期: Csave 用 FilePut 写入的 OLE 自动化日期 (Double)
+    Public Sub bytes2date(ByVal bytes() As Byte, ByRef d As Date)
+        d = Date.FromOADate(BitConverter.ToDouble(bytes, 0))
+    End Sub
+
     '************** 字节流转换成相应文字信息 ******************'
     '************** 该方法仅适用于 Windows XP以上版本 *********'
     '********** 包括字符串中的大小写英文/数字/可视字符 *********'
