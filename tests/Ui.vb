@@ -93,7 +93,9 @@ Public Module Ui
     Public Function Field(ByVal target As Object, ByVal name As String) As Object
         Dim t As Type = target.GetType()
         While t IsNot Nothing
-            Dim fi As FieldInfo = t.GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+            ' A WithEvents variable is kept in a field named with a leading underscore.
+            Dim fi As FieldInfo = If(t.GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public),
+                                     t.GetField("_" & name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public))
             If fi IsNot Nothing Then Return fi.GetValue(target)
             t = t.BaseType
         End While
@@ -117,10 +119,11 @@ Public Module Ui
     End Sub
 
     Private Sub Watch()
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If f Is pump OrElse Not f.Modal OrElse Not f.Visible OrElse f.IsDisposed Then Continue For
-            If Not seen.ContainsKey(f) Then seen(f) = Now : Continue For
-            If seen(f) = DateTime.MaxValue Then Continue For
+        ' Only the topmost modal window can take input.
+        Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x IsNot pump AndAlso x.Modal AndAlso x.Visible AndAlso Not x.IsDisposed)
+        If f IsNot Nothing Then
+            If Not seen.ContainsKey(f) Then seen(f) = Now : Exit Sub
+            If seen(f) = DateTime.MaxValue Then Exit Sub
             Dim text As Object = Field(f, "msgbox_text")
             Dim act As Action = Nothing
             For Each a As Func(Of Form, Action) In answers
@@ -134,12 +137,12 @@ Public Module Ui
                 Messages.Add("unanswered " & f.GetType().Name)
                 act = Sub() f.Close()
             ElseIf act Is Nothing Then
-                Continue For
+                Exit Sub
             End If
             If text IsNot Nothing Then Messages.Add(CStr(text))
             seen(f) = DateTime.MaxValue
             ' Posted, so the timer's tick returns before the answer opens any further window.
             pump.BeginInvoke(act)
-        Next
+        End If
     End Sub
 End Module

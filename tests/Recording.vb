@@ -1,0 +1,56 @@
+Imports TORMEREL
+
+''' <summary>
+''' Recordings the tests make, in the text format the settings describe (names on line 1, data
+''' from line 2, tab-separated, time in column 0), and their import through a module's own menu.
+''' </summary>
+Public Module Recording
+    Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "tormerel-tests")
+
+    ''' <summary>Writes time (step dt) and the given channels; returns the file's path.</summary>
+    Public Function WriteTxt(ByVal fileName As String, ByVal names() As String, ByVal dt As Double, ByVal ParamArray channels()() As Double) As String
+        Directory.CreateDirectory(Folder)
+        Dim lines As New List(Of String) From {"time" & vbTab & String.Join(vbTab, names)}
+        For i As Integer = 0 To channels(0).Length - 1
+            Dim row As New List(Of String) From {(i * dt).ToString("R", Globalization.CultureInfo.InvariantCulture)}
+            For Each c As Double() In channels
+                row.Add(c(i).ToString("R", Globalization.CultureInfo.InvariantCulture))
+            Next
+            lines.Add(String.Join(vbTab, row))
+        Next
+        Dim file As String = Path.Combine(Folder, fileName)
+        IO.File.WriteAllText(file, String.Join(vbCrLf, lines) & vbCrLf)
+        Return file
+    End Function
+
+    ''' <summary>n samples of f(t) at step dt.</summary>
+    Public Function Signal(ByVal n As Integer, ByVal dt As Double, ByVal f As Func(Of Double, Double)) As Double()
+        Return Enumerable.Range(0, n).Select(Function(i) f(i * dt)).ToArray()
+    End Function
+
+    ''' <summary>The import format these files use, as the settings dialog would set it.</summary>
+    Public Sub UseTabFormat()
+        dataAnalysis.NameLine2 = 1
+        dataAnalysis.DataLine2 = 1
+        dataAnalysis.DtLine2 = 0
+        dataAnalysis.DtCol2 = 0
+        dataAnalysis.Chr_FG = vbTab
+        TORMEREL.My.MySettings.Default.AutoReadSamplerate = True
+    End Sub
+
+    ''' <summary>
+    ''' Imports file through a module's import menu item: the file dialog gets the path, and the
+    ''' channel dialog gets the file's columns for its slots a, b, c… in the order given.
+    ''' </summary>
+    Public Sub Import(ByVal menuItem As Object, ByVal file As String, ByVal ParamArray columns() As Integer)
+        UseTabFormat()
+        Ui.AnswerFile(file)
+        Ui.Answer(Of FrmCHsel)(Sub(d)
+                                   For i As Integer = 0 To columns.Length - 1
+                                       d.GroupBox1.Controls("TextBox" & (i + 1)).Text = CStr(d.ListBox1.Items(columns(i)))
+                                   Next
+                                   d.OK_Button.PerformClick()
+                               End Sub)
+        Ui.Click(menuItem)
+    End Sub
+End Module
