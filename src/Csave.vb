@@ -146,7 +146,7 @@ Public Class Csave
             FileOpen(99, stPath, OpenMode.Binary, OpenAccess.Read)
 
             '读取标题Flag
-            Flag = Space(6)
+            Flag = Space(8)
             FileGet(99, Flag)
             If Trim(Flag) <> "TORMEREL" Then
                 LoadFile = "文件格式错误！"
@@ -217,7 +217,7 @@ Public Class Csave
             ' divided by bytes per value and by the channel count. For example, 3200 data bytes
             ' with DataType 1 and 4 channels give 3200/8/4 = 100 samples. The "/" result is
             ' rounded when stored in a Long.
-            Nsample = (Nsample - (Nch0 * 40 + 1536)) ' 1536为前面几项占用的空间，Nch0*40为每个通道的信息
+            Nsample = (Nsample - (Nch0 * 41 + 1538)) ' 1538为前面几项占用的空间，Nch0*41为每个通道的信息
             If DataType = 0 Then
                 Nsample = Nsample / 4 / Nch0 '精度为single型
             ElseIf DataType = 1 Then

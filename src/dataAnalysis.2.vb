@@ -23,10 +23,10 @@ Partial Module dataAnalysis
 
     '导入数据文件函数
     Function DataIn(ByVal index) As Integer
-        ' Returns 1 when the file dialog is cancelled, -1 when the data is loaded and plotted, and
-        ' 0 otherwise. That covers a failed .in/.inr read, a cancelled channel dialog, or any
-        ' exception while parsing. index selects the test type, which fixes the channel count,
-        ' each channel's calibration pair and the form that shows the path.
+        ' Returns 0 when the data is loaded and plotted, 1 when the file dialog or the channel
+        ' dialog is cancelled, and 2 on a failed .in/.inr read or any exception while parsing.
+        ' index selects the test type, which fixes the channel count, each channel's calibration
+        ' pair and the form that shows the path.
         Dim dtA() As String, dtB() As String
         OpenFileDialog.Filter = "数据文件(*.in,*.txt,*.VBO)|*.in;*.txt;*.VBO|数据文件(*.VBO)|*.VBO|所有文件(*.*)|*.*"
         OpenFileDialog.FileName = ""
@@ -46,14 +46,14 @@ Partial Module dataAnalysis
             ' with 0.
             TXTpath = ReadInFile(TXTpath)
             If TXTpath = "" Then
-                DataIn = 0
+                DataIn = 2
                 Exit Function
             End If
         End If
         If TXTpath.ToLower.EndsWith(".inr") Then
             TXTpath = ReadInrFile(TXTpath)
             If TXTpath = "" Then
-                DataIn = 0
+                DataIn = 2
                 Exit Function
             End If
         End If
@@ -133,8 +133,8 @@ Partial Module dataAnalysis
             FrmCHsel.NameSt = lst.Trim
             FrmCHsel.TestProject = index
             My.Settings.testproject = index
-            ' Cancelling here returns 0 and leaves the previous plots and status text.
-            If FrmCHsel.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Function
+            ' Cancelling here returns 1 and leaves the previous plots and status text.
+            If FrmCHsel.ShowDialog = Windows.Forms.DialogResult.Cancel Then Return 1
 
             fenxi_StatusStrip.Items(0).Text = "数据正在导入......"
             ' Fallback when no step was found: the time column picked in the channel dialog,
@@ -152,7 +152,7 @@ Partial Module dataAnalysis
             End If
 
 
-            ' Index 7 and unlisted values read no channels but still add cursors and return -1.
+            ' Index 7 and unlisted values read no channels but still add cursors and return 0.
             Select Case index
                 Case 2 'test0
                     Frm2.ToolStripTextBox2.Text = TXTpath
@@ -241,7 +241,7 @@ Partial Module dataAnalysis
                     fenxi_graph.Plots(2).PlotY(fenxi_data2)
                     fenxi_graph.Plots(3).PlotY(fenxi_data3)
                     fenxi_graph.Plots(4).PlotY(fenxi_Mark)
-                    Frm4.Cursor = Cursors.Arrow
+                    fenxi_graph.FindForm().Cursor = Cursors.Arrow
                 Case 3, 4
                     ReDim fenxi_data0(FileLine - DataLine2 - 1)
                     ReDim fenxi_data1(FileLine - DataLine2 - 1)
@@ -272,7 +272,7 @@ Partial Module dataAnalysis
                     fenxi_graph.Plots(2).PlotY(fenxi_data2)
                     fenxi_graph.Plots(3).PlotY(fenxi_data3)
                     fenxi_graph.Plots(4).PlotY(fenxi_Mark)
-                    Frm4.Cursor = Cursors.Arrow
+                    fenxi_graph.FindForm().Cursor = Cursors.Arrow
                 Case 5 'CD1
                     fenxi_complexGraph.Visible = False
                     ReDim fenxi_data0(FileLine - DataLine2 - 1)
@@ -317,7 +317,7 @@ Partial Module dataAnalysis
                     ReDim fenxi_data2(FileLine - DataLine2 - 1)
                     ReDim fenxi_data3(FileLine - DataLine2 - 1)
                     ReDim fenxi_data4(FileLine - DataLine2 - 1)
-                    Frm8.ToolStripTextBox2.Text = TXTpath
+                    If index = 8 Then Frm8.ToolStripTextBox2.Text = TXTpath Else Frm16.ToolStripTextBox2.Text = TXTpath
                     For i = 0 To FileLine - DataLine2 - 1
                         Application.DoEvents()
                         lst = BigstA(i + DataLine2)
@@ -334,7 +334,7 @@ Partial Module dataAnalysis
                     fenxi_graph.Plots(2).PlotY(fenxi_data2)
                     fenxi_graph.Plots(3).PlotY(fenxi_data3)
                     fenxi_graph.Plots(4).PlotY(fenxi_data4)
-                    Frm8.Cursor = Cursors.Arrow
+                    fenxi_graph.FindForm().Cursor = Cursors.Arrow
                 Case 9 'CD6
                     ReDim fenxi_data0(FileLine - DataLine2 - 1)
                     ReDim fenxi_data1(FileLine - DataLine2 - 1)
@@ -385,7 +385,7 @@ Partial Module dataAnalysis
                     fenxi_graph.Plots(3).PlotY(fenxi_data3)
                     fenxi_graph.Plots(4).PlotY(fenxi_data4)
                     fenxi_graph.Plots(5).PlotY(fenxi_data5)
-                    Frm11.Cursor = Cursors.Arrow
+                    fenxi_graph.FindForm().Cursor = Cursors.Arrow
                 Case 14 'CD11
                     ReDim fenxi_data0(FileLine - DataLine2 - 1)
                     ReDim fenxi_data1(FileLine - DataLine2 - 1)
@@ -436,9 +436,9 @@ Partial Module dataAnalysis
             fenxi_StatusStrip.Items(0).Text = "数据导入成功"
 
 
-            DataIn = -1
-        Catch ex As Exception
             DataIn = 0
+        Catch ex As Exception
+            DataIn = 2
         End Try
 
     End Function

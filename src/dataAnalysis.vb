@@ -449,14 +449,14 @@ Partial Module dataAnalysis
                                   ByRef StartTime0 As Date, ByRef mych() As Cchannel, ByRef readSx() As Integer, ByRef base_info() As String) As String
         Try
             Dim ByTemp() As Byte = My.Computer.FileSystem.ReadAllBytes(FilePath)
-            Dim ByHead(5) As Byte
-            System.Array.Copy(ByTemp, ByHead, 6)
-            ' Files whose byte 6 is below 2 are rejected before any channel data is read.
-            If ByteStreamtoString(ByHead) <> "TORMEREL" Or ByTemp(6) < 2 Then
+            Dim ByHead(7) As Byte
+            System.Array.Copy(ByTemp, ByHead, 8)
+            ' Files whose byte 8 is below 2 are rejected before any channel data is read.
+            If ByteStreamtoString(ByHead) <> "TORMEREL" Or ByTemp(8) < 2 Then
                 Return (False)
             End If
-            Dim ptr As Long = 7
-            ' The 512 channel flag bytes start at offset 1008.
+            Dim ptr As Long = 9
+            ' The 512 channel flag bytes start at offset 1010.
             ptr = ptr + 1001
             Dim i As Integer
             Dim Nch As Integer
@@ -476,7 +476,7 @@ Partial Module dataAnalysis
                 mych(i).FilePath = FilePath
                 ' Each channel record is 114 bytes long: name at 0 (50 bytes), description at 54
                 ' (50), units at 104 (8) and data type at 113. For example, record 2 starts at
-                ' 1520 + 228 = 1748.
+                ' 1522 + 228 = 1750.
                 System.Array.Copy(ByTemp, 114 * i + ptr, ByHead, 0, 50)
                 Dim myName As String = ByteStreamtoString(ByHead).Trim
                 myName = Replace(myName, "/", "P") 'XBee Pro 路径中带/将停止读取，换成其他分隔符
@@ -492,7 +492,7 @@ Partial Module dataAnalysis
 
 
             Next
-            ' The 8-byte start time follows the last channel record, at 1520 + 114 * Nch.
+            ' The 8-byte start time follows the last channel record, at 1522 + 114 * Nch.
             ptr = ptr + 114 * Nch
             ReDim ByHead(7)
             System.Array.Copy(ByTemp, ptr, ByHead, 0, 8)
@@ -534,10 +534,10 @@ Partial Module dataAnalysis
 
             ptr = ptr + 8
             Dim totalRows As Long
-            ' The header is 1520 + 114 * Nch + 16 bytes. For example, 3 Double channels give 1878
-            ' header bytes and 24 bytes per row, so a 25878-byte file holds 1000 rows. If
+            ' The header is 1522 + 114 * Nch + 16 bytes. For example, 3 Double channels give 1880
+            ' header bytes and 24 bytes per row, so a 25880-byte file holds 1000 rows. If
             ' ByteIncre is 0, CLng throws and the Catch returns "False".
-            totalRows = CLng((ByTemp.GetLength(0) - (Nch * 114 + 1536)) / ByteIncre)
+            totalRows = CLng((ByTemp.GetLength(0) - (Nch * 114 + 1538)) / ByteIncre)
             If totalRows = 0 Then
                 Return (False)
             End If
