@@ -5,7 +5,7 @@ Imports TORMEREL
 ''' from line 2, tab-separated, time in column 0), and their import through a module's own menu.
 ''' </summary>
 Public Module Recording
-    Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "tormerel-tests")
+    Public ReadOnly Folder As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "recordings")
 
     ''' <summary>Writes time (step dt) and the given channels; returns the file's path.</summary>
     Public Function WriteTxt(ByVal fileName As String, ByVal names() As String, ByVal dt As Double, ByVal ParamArray channels()() As Double) As String
