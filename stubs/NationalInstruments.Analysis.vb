@@ -97,17 +97,18 @@ Namespace NationalInstruments.Analysis.Math
         End Function
 
         ''' <summary>
-        ''' Normalises to 0..1: (x - offset) / scale with offset = minimum and scale = maximum - minimum
-        ''' (all zeros when the array is flat).
+        ''' Normalises to -1..1: (x - offset) / scale with scale = (maximum - minimum) / 2 and offset =
+        ''' minimum + scale; a flat array gives scale 1 and all zeros.
         ''' </summary>
         Public Shared Function Scale1D(array As Double(), ByRef offset As Double, ByRef scale As Double) As Double()
             Dim mx, mn As Double
             MaxMin1D(array, mx, mn)
-            offset = mn
-            scale = mx - mn
+            scale = (mx - mn) / 2
+            offset = mn + scale
+            If scale = 0 Then scale = 1
             Dim r(array.Length - 1) As Double
             For i As Integer = 0 To r.Length - 1
-                r(i) = If(scale = 0, 0, (array(i) - offset) / scale)
+                r(i) = (array(i) - offset) / scale
             Next
             Return r
         End Function

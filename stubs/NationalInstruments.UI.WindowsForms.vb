@@ -1,7 +1,7 @@
 ' Stand-in for National Instruments Measurement Studio (NationalInstruments.UI.WindowsForms: WaveformGraph,
 ' ScatterGraph, ComplexGraph, Led, NumericEdit): written from the program's calls; holds only the members
-' the program uses. The graphs keep every plot's data and draw it plainly; mouse handling is kept in
-' overridable On... methods so that interaction (cursor dragging, zoom, pan) can be added there.
+' the program uses. The graphs keep every plot's data and draw it plainly; the user drags cursors,
+' zooms and pans with the mouse as InteractionMode and InteractionModeDefault allow.
 Option Strict Off
 Option Explicit On
 
@@ -79,10 +79,10 @@ Namespace NationalInstruments.UI.WindowsForms
             End Get
         End Property
 
-        ''' <summary>Which mouse interactions are allowed (stored; interaction is not built yet).</summary>
+        ''' <summary>Which mouse interactions are allowed; of these flags only DragCursor is consulted.</summary>
         Public Property InteractionMode As GraphInteractionModes = CType(255, GraphInteractionModes)
 
-        ''' <summary>What a left drag in the plot area does (stored; interaction is not built yet).</summary>
+        ''' <summary>What a left drag in the plot area, away from a cursor, does: zoom or pan.</summary>
         Public Property InteractionModeDefault As GraphDefaultInteractionMode = GraphDefaultInteractionMode.ZoomXY
 
         ''' <summary>Empties every plot.</summary>
@@ -157,6 +157,9 @@ Namespace NationalInstruments.UI.WindowsForms
         End Function
 
         Friend Overridable Sub NotifyDataChanged(p As Plot)
+            For Each c As XYCursor In _cursors
+                If c.SnapPlot() Is p Then c.Resnap()
+            Next
             Invalidate()
         End Sub
 
@@ -173,17 +176,145 @@ Namespace NationalInstruments.UI.WindowsForms
             Return MyBase.IsInputKey(keyData)
         End Function
 
-        ' ---- mouse: extend these for cursor dragging, zoom and pan ----
+        ' ---- mouse: cursor dragging, zoom and pan ----
+        ' A left press on a cursor line grabs that cursor when InteractionMode allows DragCursor;
+        ' elsewhere in the plot area it starts what InteractionModeDefault names: a zoom box (the
+        ' axes take the box's range when the button is released) or a pan (the axes follow the
+        ' pointer). Either way the axes become Fixed, so Range reads back what is shown.
+        Private Enum DragKind
+            None
+            Cursor
+            Zoom
+            Pan
+        End Enum
+
+        Private _drag As DragKind = DragKind.None
+        Private _dragCursor As XYCursor
+        Private _dragStart As Point
+        Private _dragNow As Point
+        Private ReadOnly _panFrom As New Dictionary(Of UIScale, Range)
+        Private _hoverPointer As Boolean
+
         Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
             MyBase.OnMouseDown(e)
             If CanFocus Then Focus()
-            If PlotArea(ClientSize).Contains(e.Location) Then OnPlotAreaMouseDown(e)
+            Dim area As Rectangle = PlotArea(ClientSize)
+            If e.Button = MouseButtons.Left AndAlso area.Contains(e.Location) Then
+                _dragStart = e.Location
+                _dragNow = e.Location
+                _dragCursor = CursorAt(e.Location, area)
+                If _dragCursor IsNot Nothing Then
+                    _drag = DragKind.Cursor
+                Else
+                    Select Case InteractionModeDefault
+                        Case GraphDefaultInteractionMode.ZoomX, GraphDefaultInteractionMode.ZoomY, GraphDefaultInteractionMode.ZoomXY
+                            _drag = DragKind.Zoom
+                        Case GraphDefaultInteractionMode.PanX, GraphDefaultInteractionMode.PanY, GraphDefaultInteractionMode.PanXY
+                            _drag = DragKind.Pan
+                            _panFrom.Clear()
+                            For Each s As UIScale In XScaleList()
+                                _panFrom(s) = s.Range
+                            Next
+                            For Each s As UIScale In YScaleList()
+                                _panFrom(s) = s.Range
+                            Next
+                    End Select
+                End If
+            End If
+            If area.Contains(e.Location) Then OnPlotAreaMouseDown(e)
         End Sub
 
         Protected Overrides Sub OnMouseMove(e As MouseEventArgs)
             MyBase.OnMouseMove(e)
-            If PlotArea(ClientSize).Contains(e.Location) Then OnPlotAreaMouseMove(e)
+            Dim area As Rectangle = PlotArea(ClientSize)
+            Select Case _drag
+                Case DragKind.Cursor
+                    Dim pt As New Point(System.Math.Max(area.Left, System.Math.Min(area.Right, e.X)), System.Math.Max(area.Top, System.Math.Min(area.Bottom, e.Y)))
+                    Dim p As Plot = _dragCursor.SnapPlot()
+                    Dim sx As UIScale = XScaleOf(p), sy As UIScale = YScaleOf(p)
+                    _dragCursor.MoveTo(sx.ValueAt((pt.X - area.Left) / area.Width, sx.Range), sy.ValueAt((area.Bottom - pt.Y) / area.Height, sy.Range))
+                Case DragKind.Zoom
+                    _dragNow = e.Location
+                    Invalidate()
+                Case DragKind.Pan
+                    Dim mode As GraphDefaultInteractionMode = InteractionModeDefault
+                    Dim fx As Double = (e.X - _dragStart.X) / area.Width, fy As Double = (_dragStart.Y - e.Y) / area.Height
+                    For Each kv As KeyValuePair(Of UIScale, Range) In _panFrom
+                        Dim s As UIScale = kv.Key
+                        If s.IsX AndAlso mode = GraphDefaultInteractionMode.PanY Then Continue For
+                        If Not s.IsX AndAlso mode = GraphDefaultInteractionMode.PanX Then Continue For
+                        Dim f As Double = If(s.IsX, fx, fy)
+                        s.Range = New Range(s.ValueAt(-f, kv.Value), s.ValueAt(1 - f, kv.Value))
+                    Next
+                Case Else
+                    ShowHoverPointer(area.Contains(e.Location) AndAlso CursorAt(e.Location, area) IsNot Nothing)
+            End Select
+            If area.Contains(e.Location) Then OnPlotAreaMouseMove(e)
         End Sub
+
+        Protected Overrides Sub OnMouseUp(e As MouseEventArgs)
+            MyBase.OnMouseUp(e)
+            If e.Button <> MouseButtons.Left Then Exit Sub
+            If _drag = DragKind.Zoom Then
+                _dragNow = e.Location
+                Dim area As Rectangle = PlotArea(ClientSize)
+                Dim box As Rectangle = ZoomBox(area)
+                Dim mode As GraphDefaultInteractionMode = InteractionModeDefault
+                If mode <> GraphDefaultInteractionMode.ZoomY AndAlso box.Width >= 3 Then
+                    For Each s As UIScale In XScaleList()
+                        Dim r As Range = s.Range
+                        s.Range = New Range(s.ValueAt((box.Left - area.Left) / area.Width, r), s.ValueAt((box.Right - area.Left) / area.Width, r))
+                    Next
+                End If
+                If mode <> GraphDefaultInteractionMode.ZoomX AndAlso box.Height >= 3 Then
+                    For Each s As UIScale In YScaleList()
+                        Dim r As Range = s.Range
+                        s.Range = New Range(s.ValueAt((area.Bottom - box.Bottom) / area.Height, r), s.ValueAt((area.Bottom - box.Top) / area.Height, r))
+                    Next
+                End If
+            End If
+            _drag = DragKind.None
+            _dragCursor = Nothing
+            Invalidate()
+        End Sub
+
+        Protected Overrides Sub OnMouseLeave(e As EventArgs)
+            MyBase.OnMouseLeave(e)
+            If _drag = DragKind.None Then ShowHoverPointer(False)
+        End Sub
+
+        ''' <summary>The draggable cursor whose line passes within 4 pixels of pt, nearest first.</summary>
+        Private Function CursorAt(pt As Point, area As Rectangle) As XYCursor
+            If (InteractionMode And GraphInteractionModes.DragCursor) = 0 Then Return Nothing
+            Dim best As XYCursor = Nothing, bd As Single = 4.5F
+            For Each c As XYCursor In _cursors
+                If Not c.Visible Then Continue For
+                Dim p As Plot = c.SnapPlot()
+                Dim sx As UIScale = XScaleOf(p), sy As UIScale = YScaleOf(p)
+                Dim d As Single = System.Math.Abs(PixelX(sx, sx.Range, c.XPosition, area) - pt.X)
+                If c.HorizontalCrosshairMode <> CursorCrosshairMode.None Then d = System.Math.Min(d, System.Math.Abs(PixelY(sy, sy.Range, c.YPosition, area) - pt.Y))
+                If d <= bd Then bd = d : best = c
+            Next
+            Return best
+        End Function
+
+        ''' <summary>The pointer becomes a two-way arrow over a cursor that can be dragged.</summary>
+        Private Sub ShowHoverPointer(onCursor As Boolean)
+            If onCursor = _hoverPointer Then Exit Sub
+            _hoverPointer = onCursor
+            Cursor = If(onCursor, System.Windows.Forms.Cursors.SizeWE, System.Windows.Forms.Cursors.Default)
+        End Sub
+
+        ''' <summary>The zoom box between press and pointer, full height for ZoomX and full width for ZoomY.</summary>
+        Private Function ZoomBox(area As Rectangle) As Rectangle
+            Dim l As Integer = System.Math.Max(area.Left, System.Math.Min(_dragStart.X, _dragNow.X))
+            Dim r As Integer = System.Math.Min(area.Right, System.Math.Max(_dragStart.X, _dragNow.X))
+            Dim t As Integer = System.Math.Max(area.Top, System.Math.Min(_dragStart.Y, _dragNow.Y))
+            Dim b As Integer = System.Math.Min(area.Bottom, System.Math.Max(_dragStart.Y, _dragNow.Y))
+            If InteractionModeDefault = GraphDefaultInteractionMode.ZoomX Then t = area.Top : b = area.Bottom
+            If InteractionModeDefault = GraphDefaultInteractionMode.ZoomY Then l = area.Left : r = area.Right
+            Return Rectangle.FromLTRB(l, t, System.Math.Max(l, r), System.Math.Max(t, b))
+        End Function
 
         Protected Overridable Sub OnPlotAreaMouseDown(e As MouseEventArgs)
             RaiseEvent PlotAreaMouseDown(Me, e)
@@ -263,6 +394,12 @@ Namespace NationalInstruments.UI.WindowsForms
             For Each c As XYCursor In _cursors
                 If c.Visible Then DrawCursor(g, c, area)
             Next
+            If _drag = DragKind.Zoom Then
+                Using pen As New Pen(Color.Gray)
+                    pen.DashStyle = DashStyle.Dash
+                    g.DrawRectangle(pen, ZoomBox(area))
+                End Using
+            End If
             g.Restore(state)
             g.DrawRectangle(Pens.Gray, area)
             DrawScaleLabels(g, MainX(), area, 0)
@@ -369,6 +506,8 @@ Namespace NationalInstruments.UI.WindowsForms
             Using pen As New Pen(c.Color)
                 If Not Single.IsNaN(x) Then g.DrawLine(pen, x, area.Top, x, area.Bottom)
                 If c.HorizontalCrosshairMode <> CursorCrosshairMode.None AndAlso Not Single.IsNaN(y) Then g.DrawLine(pen, area.Left, y, area.Right, y)
+                ' A snapping cursor marks the point it sits on.
+                If c.SnapMode <> CursorSnapMode.Floating AndAlso Not Single.IsNaN(x) AndAlso Not Single.IsNaN(y) Then g.DrawRectangle(pen, x - 3, y - 3, 6, 6)
             End Using
             If c.LabelVisible AndAlso Not Single.IsNaN(x) Then
                 Using b As New SolidBrush(c.Color)
@@ -768,8 +907,9 @@ Namespace NationalInstruments.UI.WindowsForms
 #Region "NumericEdit"
     ''' <summary>
     ''' A number box: shows Value through FormatMode; typed text is taken on Enter or on leaving the
-    ''' box (the leading number is read, the unit text is ignored); up/down buttons and arrow keys
-    ''' step by 1 when InteractionMode allows them.
+    ''' box (the leading number is read, the unit text is ignored); up/down buttons, arrow keys and
+    ''' dragging the mouse up or down over the box (one step per 4 pixels) step by 1 when
+    ''' InteractionMode names them (ArrowKeys, Buttons, DragMouse). Typing is always possible.
     ''' </summary>
     Public Class NumericEdit
         Inherits Control
@@ -783,6 +923,8 @@ Namespace NationalInstruments.UI.WindowsForms
         Private _interactionMode As NumericEditInteractionModes = NumericEditInteractionModes.ArrowKeys Or NumericEditInteractionModes.Buttons Or NumericEditInteractionModes.EditControl
         Private _upDownAlign As LeftRightAlignment = LeftRightAlignment.Right
         Private _initializing As Boolean
+        Private _dragY As Integer = -1
+        Private _dragValue As Double
         Private Shared ReadOnly NumberStart As New Regex("^\s*[-+]?(\d+\.?\d*|\.\d+)([eE][-+]?\d+)?")
 
         Public Event ValueChanged As EventHandler
@@ -800,6 +942,9 @@ Namespace NationalInstruments.UI.WindowsForms
             AddHandler _down.Click, Sub(s, e) StepValue(-1)
             AddHandler _box.KeyDown, AddressOf BoxKeyDown
             AddHandler _box.Leave, Sub(s, e) Commit()
+            AddHandler _box.MouseDown, AddressOf BoxMouseDown
+            AddHandler _box.MouseMove, AddressOf BoxMouseMove
+            AddHandler _box.MouseUp, Sub(s, e) _dragY = -1
             Controls.Add(_box)
             Controls.Add(_up)
             Controls.Add(_down)
@@ -920,6 +1065,18 @@ Namespace NationalInstruments.UI.WindowsForms
         Private Sub StepValue(delta As Double)
             Commit()
             Value = _value + delta
+        End Sub
+
+        Private Sub BoxMouseDown(sender As Object, e As MouseEventArgs)
+            If e.Button <> MouseButtons.Left OrElse (_interactionMode And NumericEditInteractionModes.DragMouse) = 0 Then Exit Sub
+            Commit()
+            _dragY = e.Y
+            _dragValue = _value
+        End Sub
+
+        Private Sub BoxMouseMove(sender As Object, e As MouseEventArgs)
+            If _dragY < 0 Then Exit Sub
+            Value = _dragValue + (_dragY - e.Y) \ 4
         End Sub
 
         Private Sub BoxKeyDown(sender As Object, e As KeyEventArgs)

@@ -358,6 +358,16 @@ Namespace NationalInstruments.UI
             If mx = mn Then Return 0.5
             Return (v - mn) / (mx - mn)
         End Function
+
+        ''' <summary>The value at fraction f along this scale (the inverse of Fraction).</summary>
+        Friend Function ValueAt(f As Double, r As Range) As Double
+            Dim mn As Double = r.Minimum, mx As Double = r.Maximum
+            If _scaleType = ScaleType.Logarithmic AndAlso mx > 0 Then
+                If mn <= 0 Then mn = mx / 1000000.0
+                Return System.Math.Pow(10, System.Math.Log10(mn) + f * (System.Math.Log10(mx) - System.Math.Log10(mn)))
+            End If
+            Return mn + f * (mx - mn)
+        End Function
     End Class
 
     Public MustInherit Class Axis
@@ -965,6 +975,21 @@ Namespace NationalInstruments.UI
             If Owner Is Nothing Then Return Nothing
             Return Owner.FirstPlot()
         End Function
+
+        ''' <summary>Moves to (x, y) as a drag does: a snapping cursor goes to the plot point nearest x.</summary>
+        Friend Sub MoveTo(x As Double, y As Double)
+            _x = x
+            _y = y
+            Snap()
+            Changed()
+        End Sub
+
+        ''' <summary>Sits again on its plot's point after that plot's data changed.</summary>
+        Friend Sub Resnap()
+            If _snapMode = CursorSnapMode.Floating Then Exit Sub
+            Snap()
+            Changed()
+        End Sub
 
         Private Sub Snap()
             If _snapMode = CursorSnapMode.Floating Then Exit Sub
