@@ -151,7 +151,8 @@ Namespace NationalInstruments.Analysis.Math
         ''' <summary>
         ''' Least squares y ≈ H·coefficients. H has one row per sample and one column per basis
         ''' function. Returns the fitted values; residue is the mean squared error. FastQr solves by QR,
-        ''' the other algorithms by SVD (which also copes with dependent columns).
+        ''' the other algorithms by SVD, leaving out singular values that are zero to working precision,
+        ''' so dependent or empty columns get coefficient 0 (the smallest solution).
         ''' </summary>
         Public Shared Function GeneralLeastSquaresFit(observationMatrix As Double(,), y As Double(), algorithm As BestFitAlgorithm,
                                                       ByRef coefficients As Double(), ByRef residue As Double) As Double()
@@ -162,7 +163,14 @@ Namespace NationalInstruments.Analysis.Math
             If algorithm = BestFitAlgorithm.FastQr AndAlso h.RowCount >= h.ColumnCount Then
                 c = h.QR().Solve(b)
             Else
-                c = h.Svd(True).Solve(b)
+                Dim svd As Factorization.Svd(Of Double) = h.Svd(True)
+                Dim utb As Vector(Of Double) = svd.U.TransposeThisAndMultiply(b)
+                Dim w As Vector(Of Double) = Vector(Of Double).Build.Dense(h.ColumnCount)
+                Dim tolerance As Double = System.Math.Max(h.RowCount, h.ColumnCount) * If(svd.S.Count > 0, svd.S(0), 0) * 0.0000000000000002220446
+                For i As Integer = 0 To svd.S.Count - 1
+                    If svd.S(i) > tolerance Then w(i) = utb(i) / svd.S(i)
+                Next
+                c = svd.VT.TransposeThisAndMultiply(w)
             End If
             coefficients = c.ToArray()
             Dim fit As Double() = (h * c).ToArray()
