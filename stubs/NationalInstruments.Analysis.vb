@@ -97,17 +97,18 @@ Namespace NationalInstruments.Analysis.Math
         End Function
 
         ''' <summary>
-        ''' Normalises to 0..1: (x - offset) / scale with offset = minimum and scale = maximum - minimum
-        ''' (all zeros when the array is flat).
+        ''' Normalises to -1..1: (x - offset) / scale with scale = (maximum - minimum) / 2 and offset =
+        ''' minimum + scale; a flat array gives scale 1 and all zeros.
         ''' </summary>
         Public Shared Function Scale1D(array As Double(), ByRef offset As Double, ByRef scale As Double) As Double()
             Dim mx, mn As Double
             MaxMin1D(array, mx, mn)
-            offset = mn
-            scale = mx - mn
+            scale = (mx - mn) / 2
+            offset = mn + scale
+            If scale = 0 Then scale = 1
             Dim r(array.Length - 1) As Double
             For i As Integer = 0 To r.Length - 1
-                r(i) = If(scale = 0, 0, (array(i) - offset) / scale)
+                r(i) = (array(i) - offset) / scale
             Next
             Return r
         End Function
@@ -150,7 +151,8 @@ Namespace NationalInstruments.Analysis.Math
         ''' <summary>
         ''' Least squares y ≈ H·coefficients. H has one row per sample and one column per basis
         ''' function. Returns the fitted values; residue is the mean squared error. FastQr solves by QR,
-        ''' the other algorithms by SVD (which also copes with dependent columns).
+        ''' the other algorithms by SVD, leaving out singular values that are zero to working precision,
+        ''' so dependent or empty columns get coefficient 0 (the smallest solution).
         ''' </summary>
         Public Shared Function GeneralLeastSquaresFit(observationMatrix As Double(,), y As Double(), algorithm As BestFitAlgorithm,
                                                       ByRef coefficients As Double(), ByRef residue As Double) As Double()
@@ -161,7 +163,14 @@ Namespace NationalInstruments.Analysis.Math
             If algorithm = BestFitAlgorithm.FastQr AndAlso h.RowCount >= h.ColumnCount Then
                 c = h.QR().Solve(b)
             Else
-                c = h.Svd(True).Solve(b)
+                Dim svd As Factorization.Svd(Of Double) = h.Svd(True)
+                Dim utb As Vector(Of Double) = svd.U.TransposeThisAndMultiply(b)
+                Dim w As Vector(Of Double) = Vector(Of Double).Build.Dense(h.ColumnCount)
+                Dim tolerance As Double = System.Math.Max(h.RowCount, h.ColumnCount) * If(svd.S.Count > 0, svd.S(0), 0) * 0.0000000000000002220446
+                For i As Integer = 0 To svd.S.Count - 1
+                    If svd.S(i) > tolerance Then w(i) = utb(i) / svd.S(i)
+                Next
+                c = svd.VT.TransposeThisAndMultiply(w)
             End If
             coefficients = c.ToArray()
             Dim fit As Double() = (h * c).ToArray()
