@@ -118,7 +118,7 @@ Partial Public Class Frm1
 
     Private Sub WaveformGraph1_CursorChanged(sender As Object, e As EventArgs) Handles WaveformGraph1.CursorChanged
 
-        If WaveformGraph1.Cursor.Handle = &H1001F Or WaveformGraph1.Cursor.Handle = &H10011 Then
+        If WaveformGraph1.Cursor.Handle = Cursors.Hand.Handle Or WaveformGraph1.Cursor.Handle = Cursors.SizeWE.Handle Then
             Labelgb99.Visible = True
         Else
             Labelgb99.Visible = False
@@ -160,7 +160,7 @@ Partial Public Class Frm1
         Dim dx2 As Integer = 585
         ' Values are only read out while the left button drags with one of the two cursor shapes
         ' that CursorChanged also tests for.
-        If Control.MouseButtons = MouseButtons.Left And (WaveformGraph1.Cursor.Handle = &H1001F Or WaveformGraph1.Cursor.Handle = &H10011) Then
+        If Control.MouseButtons = MouseButtons.Left And (WaveformGraph1.Cursor.Handle = Cursors.Hand.Handle Or WaveformGraph1.Cursor.Handle = Cursors.SizeWE.Handle) Then
             Dim x As Double
             Dim x11, x2 As Integer
 

@@ -63,7 +63,7 @@ Partial Public Class Frm11
         ' The readout only updates while the left button is held and the graph cursor has one of
         ' these two handle values. Any other pointer shape skips the whole block.
         If Control.MouseButtons = MouseButtons.Left And _
-           (WaveformGraph1.Cursor.Handle = New System.IntPtr(65567) Or WaveformGraph1.Cursor.Handle = New System.IntPtr(65553)) Then
+           (WaveformGraph1.Cursor.Handle = Cursors.Hand.Handle Or WaveformGraph1.Cursor.Handle = Cursors.SizeWE.Handle) Then
 
             ' Any failure, such as fewer than two cursors or fewer than six plots, is swallowed
             ' and leaves the previous readout text in place.

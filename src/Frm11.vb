@@ -146,7 +146,7 @@ Partial Public Class Frm11
     Private Sub WaveformGraph1_CursorChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles WaveformGraph1.CursorChanged
         ' Only these two raw handle values show the centre-line label; any other graph cursor
         ' hides it, so a changed cursor must match one of them.
-        If (WaveformGraph1.Cursor.Handle = 65567) Or (WaveformGraph1.Cursor.Handle = 65553) Then '（双十字形或十字形）
+        If (WaveformGraph1.Cursor.Handle = Cursors.Hand.Handle) Or (WaveformGraph1.Cursor.Handle = Cursors.SizeWE.Handle) Then '（双十字形或十字形）
             Me.Labelgb99.Visible = True                                                        '中线显示
         Else
             Me.Labelgb99.Visible = False

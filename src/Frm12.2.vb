@@ -70,7 +70,7 @@ Partial Public Class Frm12
 
         ' The label is shown only while the graph's mouse cursor handle equals one of these two
         ' values. PlotAreaMouseMove checks the same pair, so change both places together.
-        If WaveformGraph1.Cursor.Handle = &H1001F Or WaveformGraph1.Cursor.Handle = &H10011 Then
+        If WaveformGraph1.Cursor.Handle = Cursors.Hand.Handle Or WaveformGraph1.Cursor.Handle = Cursors.SizeWE.Handle Then
             Labelgb99.Visible = True
         Else
             Labelgb99.Visible = False
@@ -115,7 +115,7 @@ Partial Public Class Frm12
         left_2 = 605
         ' Values are read only while the left button is held and the cursor handle is one of the
         ' two values checked in CursorChanged.
-        If Control.MouseButtons = System.Windows.Forms.MouseButtons.Left And (WaveformGraph1.Cursor.Handle = &H1001F Or WaveformGraph1.Cursor.Handle = &H10011) Then
+        If Control.MouseButtons = System.Windows.Forms.MouseButtons.Left And (WaveformGraph1.Cursor.Handle = Cursors.Hand.Handle Or WaveformGraph1.Cursor.Handle = Cursors.SizeWE.Handle) Then
             Try
                 ' p2 holds plot 0 at the mouse x. The later plots are read at the cursor x chosen
                 ' below.

@@ -53,7 +53,7 @@ Partial Public Class Frm13
     End Sub
 
     Private Sub WaveformGraph1_CursorChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles WaveformGraph1.CursorChanged
-        If (WaveformGraph1.Cursor.Handle = 65567 Or WaveformGraph1.Cursor.Handle = 65553) Then
+        If (WaveformGraph1.Cursor.Handle = Cursors.Hand.Handle Or WaveformGraph1.Cursor.Handle = Cursors.SizeWE.Handle) Then
             Labelgb99.Visible = True
         Else
             Labelgb99.Visible = False
@@ -90,7 +90,7 @@ Partial Public Class Frm13
         ' The readout is built only while the left button is held and the graph's cursor handle is
         ' one of the two values also tested in WaveformGraph1_CursorChanged, so the label's text
         ' and visibility stay in step.
-        If (MouseButtons = Windows.Forms.MouseButtons.Left And (WaveformGraph1.Cursor.Handle = 65567 Or WaveformGraph1.Cursor.Handle = 65553)) Then
+        If (MouseButtons = Windows.Forms.MouseButtons.Left And (WaveformGraph1.Cursor.Handle = Cursors.Hand.Handle Or WaveformGraph1.Cursor.Handle = Cursors.SizeWE.Handle)) Then
             ' Any lookup failure is swallowed, and the label keeps its previous text.
             Try
                 WaveformGraph1.Plots(0).GetDataPoint(dblRealX, x, y)

@@ -57,7 +57,7 @@ Public Class Frm15
     End Sub
 
     Private Sub WaveformGraph1_CursorChanged(ByVal sender As Object, ByVal e As EventArgs) Handles WaveformGraph1.CursorChanged
-        If WaveformGraph1.Cursor.Handle = 65567 Or WaveformGraph1.Cursor.Handle = 65553 Then
+        If WaveformGraph1.Cursor.Handle = Cursors.Hand.Handle Or WaveformGraph1.Cursor.Handle = Cursors.SizeWE.Handle Then
             Labelgb99.Visible = True
         Else
             Labelgb99.Visible = False
@@ -94,7 +94,7 @@ Public Class Frm15
 
         ' Cursor handles 65567 and 65553 are the same pair tested in WaveformGraph1_CursorChanged;
         ' keep both places in step or the readout label and the drag readout disagree.
-        If Windows.Forms.Control.MouseButtons = Windows.Forms.MouseButtons.Left And (WaveformGraph1.Cursor.Handle = 65567 Or WaveformGraph1.Cursor.Handle = 65553) Then
+        If Windows.Forms.Control.MouseButtons = Windows.Forms.MouseButtons.Left And (WaveformGraph1.Cursor.Handle = Cursors.Hand.Handle Or WaveformGraph1.Cursor.Handle = Cursors.SizeWE.Handle) Then
             Try
                 Dim xCursor1, xCursor2 As Integer
                 Dim xvalue, yvalue As Double

@@ -69,7 +69,7 @@ Partial Public Class Frm16
     Private Sub WaveformGraph1_CursorChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles WaveformGraph1.CursorChanged
         ' The label shows only while the graph's mouse cursor has one of these two handles. The
         ' same pair gates the readout in PlotAreaMouseMove, so change both together.
-        If WaveformGraph1.Cursor.Handle = &H1001F Or WaveformGraph1.Cursor.Handle = &H10011 Then
+        If WaveformGraph1.Cursor.Handle = Cursors.Hand.Handle Or WaveformGraph1.Cursor.Handle = Cursors.SizeWE.Handle Then
             Labelgb99.Visible = True
         Else
             Labelgb99.Visible = False
@@ -109,7 +109,7 @@ Partial Public Class Frm16
         Dim tx2 As Integer = 605
         ' Values are read only while the left button is held with one of the two cursor handles
         ' above.
-        If MouseButtons = Windows.Forms.MouseButtons.Left And (WaveformGraph1.Cursor.Handle = &H1001F Or WaveformGraph1.Cursor.Handle = &H10011) Then
+        If MouseButtons = Windows.Forms.MouseButtons.Left And (WaveformGraph1.Cursor.Handle = Cursors.Hand.Handle Or WaveformGraph1.Cursor.Handle = Cursors.SizeWE.Handle) Then
             ' Any failure while reading leaves the label text as it was.
             Try
                 Dim xxx As Double

@@ -195,7 +195,7 @@ Partial Public Class Frm2
     End Sub
 
     Private Sub WaveformGraph1_CursorChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles WaveformGraph1.CursorChanged
-        If WaveformGraph1.Cursor.Handle = 65567 Or WaveformGraph1.Cursor.Handle = 65553 Then  '游标为箭头或十字架时显示标签，否则隐藏
+        If WaveformGraph1.Cursor.Handle = Cursors.Hand.Handle Or WaveformGraph1.Cursor.Handle = Cursors.SizeWE.Handle Then  '游标为箭头或十字架时显示标签，否则隐藏
             Labelgb99.Visible = True
         Else
             Labelgb99.Visible = False

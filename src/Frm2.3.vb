@@ -50,7 +50,7 @@ Partial Public Class Frm2
         Dim labx2 As Integer = 605 '标签右边x坐标
         ' The readout updates only while the left button is held and the graph's cursor handle
         ' equals one of these two values.
-        If Control.MouseButtons = MouseButtons.Left And (WaveformGraph1.Cursor.Handle = 65567 Or WaveformGraph1.Cursor.Handle = 65553) Then
+        If Control.MouseButtons = MouseButtons.Left And (WaveformGraph1.Cursor.Handle = Cursors.Hand.Handle Or WaveformGraph1.Cursor.Handle = Cursors.SizeWE.Handle) Then
             ' This block needs at least 6 plots and 2 cursors. Otherwise an exception is caught
             ' and the label keeps its old text.
             Try

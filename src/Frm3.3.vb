@@ -37,7 +37,7 @@ Partial Public Class Frm3
         ' The label is shown only when the graph's mouse cursor handle is one of these two values.
         ' The same pair gates the drag readout in PlotAreaMouseMove, so change both places
         ' together.
-        If WaveformGraph1.Cursor.Handle = 65567 Or WaveformGraph1.Cursor.Handle = 65553 Then
+        If WaveformGraph1.Cursor.Handle = Cursors.Hand.Handle Or WaveformGraph1.Cursor.Handle = Cursors.SizeWE.Handle Then
             Labelgb99.Visible = True
 
         Else
@@ -90,7 +90,7 @@ Partial Public Class Frm3
 
         ' The readout only updates while the left button is held and the cursor handle matches.
         If System.Windows.Forms.Control.MouseButtons = System.Windows.Forms.MouseButtons.Left And _
-            (WaveformGraph1.Cursor.Handle = 65567 Or WaveformGraph1.Cursor.Handle = 65553) Then
+            (WaveformGraph1.Cursor.Handle = Cursors.Hand.Handle Or WaveformGraph1.Cursor.Handle = Cursors.SizeWE.Handle) Then
             Dim xPos As Double
             Dim yPos As Double
             Dim dataindex1, dataindex2 As Integer

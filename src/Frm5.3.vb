@@ -221,7 +221,7 @@ Partial Public Class Frm5
     End Sub
 
     Private Sub WaveformGraph1_CursorChanged(ByVal  sender As Object,  ByVal e As System.EventArgs) Handles WaveformGraph1.CursorChanged
-        If WaveformGraph1.Cursor.Handle = New IntPtr(65567) Or WaveformGraph1.Cursor.Handle = New IntPtr(65553) Then
+        If WaveformGraph1.Cursor.Handle = Cursors.Hand.Handle Or WaveformGraph1.Cursor.Handle = Cursors.SizeWE.Handle Then
             Labelgb99.Visible = True
         Else
             Labelgb99.Visible = False
@@ -263,7 +263,7 @@ Partial Public Class Frm5
         ' The readout updates only while the left button is held and the graph's cursor handle is
         ' one of the two values that CursorChanged uses to show Labelgb99, so the label is filled
         ' only while it is visible.
-        If (MouseButtons = Windows.Forms.MouseButtons.Left) And (WaveformGraph1.Cursor.Handle = New IntPtr(65567) Or WaveformGraph1.Cursor.Handle = New IntPtr(65553)) Then
+        If (MouseButtons = Windows.Forms.MouseButtons.Left) And (WaveformGraph1.Cursor.Handle = Cursors.Hand.Handle Or WaveformGraph1.Cursor.Handle = Cursors.SizeWE.Handle) Then
             ' Any exception from the lookups below is swallowed, and Labelgb99 keeps its previous
             ' text.
             Try

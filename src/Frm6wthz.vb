@@ -94,7 +94,7 @@ Partial Public Class Frm6
     Private Sub WaveformGraph1_CursorChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles WaveformGraph1.CursorChanged
         ' These two handle values are tested again in the mouse-move handler, and the readout
         ' label is shown only while one of them is active. Keep both checks in step.
-        If WaveformGraph1.Cursor.Handle = 65567 Or WaveformGraph1.Cursor.Handle = 65553 Then
+        If WaveformGraph1.Cursor.Handle = Cursors.Hand.Handle Or WaveformGraph1.Cursor.Handle = Cursors.SizeWE.Handle Then
             Labelgb99.Visible = True
         Else
             Labelgb99.Visible = False
@@ -130,7 +130,7 @@ Partial Public Class Frm6
         Dim text01 As String = ""
         Dim indx600 As Integer = 66
         Dim indx1200 As Integer = 635
-        If Control.MouseButtons = Windows.Forms.MouseButtons.Left And (WaveformGraph1.Cursor.Handle = 65567 Or WaveformGraph1.Cursor.Handle = 65553) Then
+        If Control.MouseButtons = Windows.Forms.MouseButtons.Left And (WaveformGraph1.Cursor.Handle = Cursors.Hand.Handle Or WaveformGraph1.Cursor.Handle = Cursors.SizeWE.Handle) Then
             ' Any failure here, such as fewer than two cursors before ToolStripMenuItem4 has added
             ' them, is dropped and the label keeps its previous text.
             Try

@@ -144,7 +144,7 @@ Partial Public Class Frm8
     End Sub
 
     Private Sub WaveformGraph1_CursorChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WaveformGraph1.CursorChanged
-        If WaveformGraph1.Cursor.Handle = 65567 Or WaveformGraph1.Cursor.Handle = 65553 Then
+        If WaveformGraph1.Cursor.Handle = Cursors.Hand.Handle Or WaveformGraph1.Cursor.Handle = Cursors.SizeWE.Handle Then
             Labelgb99.Visible = True
         Else
             Labelgb99.Visible = False
@@ -185,7 +185,7 @@ Partial Public Class Frm8
 
         ' The readout updates only while the left button is held and the graph cursor handle
         ' matches one of the two values tested in CursorChanged. Keep both tests in sync.
-        If Control.MouseButtons = Windows.Forms.MouseButtons.Left And (WaveformGraph1.Cursor.Handle = 65567 Or WaveformGraph1.Cursor.Handle = 65553) Then
+        If Control.MouseButtons = Windows.Forms.MouseButtons.Left And (WaveformGraph1.Cursor.Handle = Cursors.Hand.Handle Or WaveformGraph1.Cursor.Handle = Cursors.SizeWE.Handle) Then
             Dim VY As Double
             Dim XData As Double
             ' Any failure here, such as no data plotted or fewer than two cursors, is swallowed
