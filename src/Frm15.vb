@@ -92,7 +92,7 @@ Public Class Frm15
         Dim leftv As Integer = 86
         Dim rightv As Integer = 605
 
-        ' Cursor handles 65567 and 65553 are the same pair tested in WaveformGraph1_CursorChanged;
+        ' The Hand and SizeWE cursors are the same pair tested in WaveformGraph1_CursorChanged;
         ' keep both places in step or the readout label and the drag readout disagree.
         If Windows.Forms.Control.MouseButtons = Windows.Forms.MouseButtons.Left And (WaveformGraph1.Cursor.Handle = Cursors.Hand.Handle Or WaveformGraph1.Cursor.Handle = Cursors.SizeWE.Handle) Then
             Try
