@@ -1,15 +1,13 @@
+''' <summary>
+''' 半载低速滚动转向 (low-speed rolling steering): the screen of Frm9 for test 10, whose runs
+''' findata(10, n) and calculate10 analyse (rows 0 and 1 of DataGridView1).
+''' </summary>
 Public Class Frm10
-    Inherits System.Windows.Forms.Form
-
-    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
-    Friend WithEvents Led1 As NationalInstruments.UI.WindowsForms.Led
-    Friend WithEvents Led2 As NationalInstruments.UI.WindowsForms.Led
-    Friend WithEvents Led3 As NationalInstruments.UI.WindowsForms.Led
+    Inherits Frm9
 
     Public Sub New()
-        Me.DataGridView1 = New System.Windows.Forms.DataGridView
-        Me.Led1 = New NationalInstruments.UI.WindowsForms.Led
-        Me.Led2 = New NationalInstruments.UI.WindowsForms.Led
-        Me.Led3 = New NationalInstruments.UI.WindowsForms.Led
+        MyBase.New()
+        project = 10
+        Me.Text = "  汽车操纵稳定性试验系列－半载低速滚动转向"
     End Sub
 End Class
