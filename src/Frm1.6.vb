@@ -63,8 +63,10 @@ Partial Public Class Frm1
                 Dim tmp As Integer
                 If cursorStatus Then
                     curX = CInt(WaveformGraph1.Cursors(0).XPosition)
+                    tmp = CInt(WaveformGraph1.Cursors(1).XPosition)
                 Else
                     curX = CInt(WaveformGraph1.Cursors(1).XPosition)
+                    tmp = CInt(WaveformGraph1.Cursors(0).XPosition)
                 End If
                 Dim myX, myY As Double
                 ' If any lookup throws, the label keeps its previous text and position.
