@@ -67,8 +67,8 @@ Partial Public Class Frm8
     End Sub
 
     ''' <summary>
-    ''' Closing goes through Button15, which saves slots 0 to 5 to S20 to S25 (not the S80 to S84
-    ''' read in Load) and then disposes the form.
+    ''' Closing goes through Button15, which saves slots 0 to 4 to S80 to S84 (read in Load) and
+    ''' then disposes the form.
     ''' </summary>
     Private Sub Frm8_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Button15_Click_1(sender, e)
@@ -413,12 +413,11 @@ Partial Public Class Frm8
     Private Sub ToolStripMenuItem2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
     Private Sub Button15_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
-        My.Settings.S20 = dataAnalysis.DataLoc(0)
-        My.Settings.S21 = dataAnalysis.DataLoc(1)
-        My.Settings.S22 = dataAnalysis.DataLoc(2)
-        My.Settings.S23 = dataAnalysis.DataLoc(3)
-        My.Settings.S24 = dataAnalysis.DataLoc(4)
-        My.Settings.S25 = dataAnalysis.DataLoc(5)
+        My.Settings.S80 = dataAnalysis.DataLoc(0)
+        My.Settings.S81 = dataAnalysis.DataLoc(1)
+        My.Settings.S82 = dataAnalysis.DataLoc(2)
+        My.Settings.S83 = dataAnalysis.DataLoc(3)
+        My.Settings.S84 = dataAnalysis.DataLoc(4)
         My.Settings.Save()
         Me.Dispose()
     End Sub
@@ -439,7 +438,9 @@ Partial Public Class Frm8
             End If
             Me.Cursor = Cursors.Arrow
             ' Cursors are re-added after replotting. If any step above throws, the earlier plots
-            ' stay drawn and isOrigDataPlots is left unchanged.
+            ' stay drawn and isOrigDataPlots is left unchanged. ShowResult binds the graph menu to
+            ' XYGraph1, so it is bound back to the waveform graph first.
+            tormerel_graph0 = New TORMEREL_Graph_Menu(WaveformGraph1)
             tormerel_graph0.AddCursors(2, Color.FromArgb(255, 0, 255), 0)
             isOrigDataPlots = True
         Catch ex As Exception
@@ -477,8 +478,56 @@ Partial Public Class Frm8
     End Sub
 
     Private Sub Button16_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
+        Dim Wapp, Wdoc, Wrange As Object
+        Dim i, j As Integer
+        Try
+            ' The minimum, maximum and mean columns are filled only once all four cycles are lit.
+            If Not Led1.Value Or Not Led2.Value Or Not Led3.Value Or Not Led4.Value Then
+                MsgBox("请先识别数据，并进行计算，全部处理后再生成报告")
+                Exit Sub
+            End If
+            Wapp = CreateObject("Word.Application")
+            Wapp.Visible = True
+            Wdoc = Wapp.Documents.open(Application.StartupPath + "\report\module\temp8.doc")
 
+            Wrange = Wdoc.Bookmarks("time").Range
+            Wrange.Text = CStr(Now)
+            Wrange = Wdoc.Bookmarks("V").Range
+            Wrange.Text = TextBox1.Text
+            Wrange = Wdoc.Bookmarks("ay").Range
+            Wrange.Text = TextBox4.Text
+            Wrange = Wdoc.Bookmarks("wave").Range
+            Wrange.Text = ComboBox1.Text
 
+            ' Bookmark Di_j takes grid row i (1 to 20) in column j: 1 to 4 the cycles, then the
+            ' minimum, maximum and mean.
+            For i = 1 To 20
+                For j = 1 To 7
+                    Wrange = Wdoc.Bookmarks("D" & i & "_" & j).Range
+                    Wrange.Text = CStr(DataGridView1.Item(j, i - 1).Value)
+                Next
+            Next
+
+            ' Bookmark picij takes curve 12.5.i of cycle j, drawn by its own menu item.
+            Dim curves() As ToolStripMenuItem = {转向盘力矩与转向盘转角关系曲线ToolStripMenuItem, 横摆角速度与转向盘转角关系曲线ToolStripMenuItem, _
+                横摆角速度与转向盘力矩关系曲线ToolStripMenuItem, 侧向加速度与转向盘转角关系曲线ToolStripMenuItem, 转向盘力矩与侧向加速度关系曲线ToolStripMenuItem}
+            For i = 1 To 5
+                For j = 1 To 4
+                    curves(i - 1).DropDownItems(j - 1).PerformClick()
+                    CopyGraph(True, 0)
+                    Wrange = Wdoc.Bookmarks("pic" & i & j).Range
+                    Wrange.Paste()
+                Next
+            Next
+
+            ' Saved as report8.doc beside the program; Word stays open with the report.
+            Wdoc.SaveAs(Application.StartupPath + "\report8.doc")
+            Wrange = Nothing
+            Wdoc = Nothing
+            Wapp = Nothing
+        Catch ex As Exception
+            MsgBox("报告生成失败，请关闭所有的WORD文档后重试！")
+        End Try
     End Sub
 
     Private Sub ToolStripMenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem6.Click

@@ -152,9 +152,9 @@ Partial Public Class Frm8
     End Sub
 
     ''' <summary>
-    ''' Builds the export from the cursor-selected stretch of every WaveformGraph1 plot. Callers
-    ''' read StartupPath\save.in back after a True result. Any exception, including one from fewer
-    ''' than five plots, gives False.
+    ''' Builds the export from the cursor-selected stretch of the five channel plots (0 to 4) of
+    ''' WaveformGraph1. Callers read StartupPath\save.in back after a True result. Any exception,
+    ''' including one from fewer than five plots, gives False.
     ''' </summary>
     Private Function Save2in(ByVal pathsave As String) As Boolean
 
@@ -164,7 +164,7 @@ Partial Public Class Frm8
 
         Dim colorCAN As Integer
 
-        colorCAN = Me.WaveformGraph1.Plots.Count
+        colorCAN = 5
         Try
             ' fenxi_dt is the sample interval, so a 0.01 s interval gives 100 Hz.
             Dim myfreq = 1 / (dataAnalysis.fenxi_dt)
@@ -615,7 +615,7 @@ Partial Public Class Frm8
     End Sub
 
     Private Sub 第四周ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 第四周ToolStripMenuItem.Click
-        ShowResult(1, 2, 2, 0, "转角(°)", "力矩(N.m)")
+        ShowResult(1, 2, 4, 0, "转角(°)", "力矩(N.m)")
     End Sub
 
     Private Sub 第一周ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 第一周ToolStripMenuItem1.Click
