@@ -1,189 +1,176 @@
-Public Class Frm4
+Option Compare Text
+
+Imports NationalInstruments.UI
+Imports NationalInstruments.UI.WindowsForms
+
+''' <summary>
+''' 转向回正性试验: six runs, three turning left (Led1 to Led3) and three turning right (Led4 to
+''' Led6). For each run the three cursors mark, in time order, the release, the start of the
+''' steady part and the end of the run; findata(4, n) and calculate4 fill the run's column of
+''' TableLayoutPanel2.
+''' </summary>
+Partial Public Class Frm4
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents ToolStripTextBox2 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBoxAvgD1 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBoxAvgD2 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox6 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox9 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox10 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox11 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox12 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox16 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox17 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox18 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox19 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox22 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox23 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox24 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox25 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox28 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox29 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox30 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox31 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox34 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox35 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox36 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox37 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox40 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox41 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox42 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox43 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox46 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox47 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox48 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox49 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox52 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox53 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox54 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox55 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox58 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox59 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox60 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox61 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox64 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox65 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox66 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox67 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox70 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox71 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox72 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox73 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox100 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox101 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox102 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox103 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox104 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox105 As System.Windows.Forms.TextBox
-    Friend WithEvents Led1 As NationalInstruments.UI.WindowsForms.Led
-    Friend WithEvents Led2 As NationalInstruments.UI.WindowsForms.Led
-    Friend WithEvents Led3 As NationalInstruments.UI.WindowsForms.Led
-    Friend WithEvents Led4 As NationalInstruments.UI.WindowsForms.Led
-    Friend WithEvents Led5 As NationalInstruments.UI.WindowsForms.Led
-    Friend WithEvents Led6 As NationalInstruments.UI.WindowsForms.Led
+    Dim tormerel_graph0 As TORMEREL_Graph_Menu     '定义图形命令操作对象
 
     Public Sub New()
-        Me.TableLayoutPanel2 = New System.Windows.Forms.TableLayoutPanel
-        Me.ToolStripTextBox2 = New System.Windows.Forms.TextBox
-        Me.TextBoxAvgD1 = New System.Windows.Forms.TextBox
-        Me.TextBoxAvgD2 = New System.Windows.Forms.TextBox
-        Me.TextBox3 = New System.Windows.Forms.TextBox With {.Name = "TextBox3"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox3)
-        Me.TextBox4 = New System.Windows.Forms.TextBox With {.Name = "TextBox4"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox4)
-        Me.TextBox5 = New System.Windows.Forms.TextBox With {.Name = "TextBox5"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox5)
-        Me.TextBox6 = New System.Windows.Forms.TextBox With {.Name = "TextBox6"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox6)
-        Me.TextBox9 = New System.Windows.Forms.TextBox With {.Name = "TextBox9"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox9)
-        Me.TextBox10 = New System.Windows.Forms.TextBox With {.Name = "TextBox10"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox10)
-        Me.TextBox11 = New System.Windows.Forms.TextBox With {.Name = "TextBox11"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox11)
-        Me.TextBox12 = New System.Windows.Forms.TextBox With {.Name = "TextBox12"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox12)
-        Me.TextBox16 = New System.Windows.Forms.TextBox With {.Name = "TextBox16"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox16)
-        Me.TextBox17 = New System.Windows.Forms.TextBox With {.Name = "TextBox17"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox17)
-        Me.TextBox18 = New System.Windows.Forms.TextBox With {.Name = "TextBox18"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox18)
-        Me.TextBox19 = New System.Windows.Forms.TextBox With {.Name = "TextBox19"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox19)
-        Me.TextBox22 = New System.Windows.Forms.TextBox With {.Name = "TextBox22"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox22)
-        Me.TextBox23 = New System.Windows.Forms.TextBox With {.Name = "TextBox23"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox23)
-        Me.TextBox24 = New System.Windows.Forms.TextBox With {.Name = "TextBox24"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox24)
-        Me.TextBox25 = New System.Windows.Forms.TextBox With {.Name = "TextBox25"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox25)
-        Me.TextBox28 = New System.Windows.Forms.TextBox With {.Name = "TextBox28"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox28)
-        Me.TextBox29 = New System.Windows.Forms.TextBox With {.Name = "TextBox29"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox29)
-        Me.TextBox30 = New System.Windows.Forms.TextBox With {.Name = "TextBox30"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox30)
-        Me.TextBox31 = New System.Windows.Forms.TextBox With {.Name = "TextBox31"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox31)
-        Me.TextBox34 = New System.Windows.Forms.TextBox With {.Name = "TextBox34"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox34)
-        Me.TextBox35 = New System.Windows.Forms.TextBox With {.Name = "TextBox35"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox35)
-        Me.TextBox36 = New System.Windows.Forms.TextBox With {.Name = "TextBox36"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox36)
-        Me.TextBox37 = New System.Windows.Forms.TextBox With {.Name = "TextBox37"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox37)
-        Me.TextBox40 = New System.Windows.Forms.TextBox With {.Name = "TextBox40"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox40)
-        Me.TextBox41 = New System.Windows.Forms.TextBox With {.Name = "TextBox41"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox41)
-        Me.TextBox42 = New System.Windows.Forms.TextBox With {.Name = "TextBox42"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox42)
-        Me.TextBox43 = New System.Windows.Forms.TextBox With {.Name = "TextBox43"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox43)
-        Me.TextBox46 = New System.Windows.Forms.TextBox With {.Name = "TextBox46"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox46)
-        Me.TextBox47 = New System.Windows.Forms.TextBox With {.Name = "TextBox47"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox47)
-        Me.TextBox48 = New System.Windows.Forms.TextBox With {.Name = "TextBox48"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox48)
-        Me.TextBox49 = New System.Windows.Forms.TextBox With {.Name = "TextBox49"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox49)
-        Me.TextBox52 = New System.Windows.Forms.TextBox With {.Name = "TextBox52"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox52)
-        Me.TextBox53 = New System.Windows.Forms.TextBox With {.Name = "TextBox53"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox53)
-        Me.TextBox54 = New System.Windows.Forms.TextBox With {.Name = "TextBox54"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox54)
-        Me.TextBox55 = New System.Windows.Forms.TextBox With {.Name = "TextBox55"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox55)
-        Me.TextBox58 = New System.Windows.Forms.TextBox With {.Name = "TextBox58"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox58)
-        Me.TextBox59 = New System.Windows.Forms.TextBox With {.Name = "TextBox59"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox59)
-        Me.TextBox60 = New System.Windows.Forms.TextBox With {.Name = "TextBox60"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox60)
-        Me.TextBox61 = New System.Windows.Forms.TextBox With {.Name = "TextBox61"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox61)
-        Me.TextBox64 = New System.Windows.Forms.TextBox With {.Name = "TextBox64"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox64)
-        Me.TextBox65 = New System.Windows.Forms.TextBox With {.Name = "TextBox65"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox65)
-        Me.TextBox66 = New System.Windows.Forms.TextBox With {.Name = "TextBox66"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox66)
-        Me.TextBox67 = New System.Windows.Forms.TextBox With {.Name = "TextBox67"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox67)
-        Me.TextBox70 = New System.Windows.Forms.TextBox With {.Name = "TextBox70"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox70)
-        Me.TextBox71 = New System.Windows.Forms.TextBox With {.Name = "TextBox71"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox71)
-        Me.TextBox72 = New System.Windows.Forms.TextBox With {.Name = "TextBox72"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox72)
-        Me.TextBox73 = New System.Windows.Forms.TextBox With {.Name = "TextBox73"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox73)
-        Me.TextBox100 = New System.Windows.Forms.TextBox With {.Name = "TextBox100"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox100)
-        Me.TextBox101 = New System.Windows.Forms.TextBox With {.Name = "TextBox101"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox101)
-        Me.TextBox102 = New System.Windows.Forms.TextBox With {.Name = "TextBox102"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox102)
-        Me.TextBox103 = New System.Windows.Forms.TextBox With {.Name = "TextBox103"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox103)
-        Me.TextBox104 = New System.Windows.Forms.TextBox With {.Name = "TextBox104"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox104)
-        Me.TextBox105 = New System.Windows.Forms.TextBox With {.Name = "TextBox105"}
-        Me.TableLayoutPanel2.Controls.Add(Me.TextBox105)
-        Me.Led1 = New NationalInstruments.UI.WindowsForms.Led
-        Me.Led2 = New NationalInstruments.UI.WindowsForms.Led
-        Me.Led3 = New NationalInstruments.UI.WindowsForms.Led
-        Me.Led4 = New NationalInstruments.UI.WindowsForms.Led
-        Me.Led5 = New NationalInstruments.UI.WindowsForms.Led
-        Me.Led6 = New NationalInstruments.UI.WindowsForms.Led
+        InitializeComponent()
+    End Sub
+
+    Private Sub Frm4_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        tormerel_graph0 = New TORMEREL_Graph_Menu(WaveformGraph1)
+        StatusStrip1.Items(0).Text = "请导入要进行处理的数据，或开始采集！"
+        If My.Settings.AutoName <> "" Then
+            Me.Text = Me.Text & "   当前车辆名称：" & My.Settings.AutoName
+        End If
+        ToolStripMenuItem4_Click(sender, e)
+        ' Exit saves DataLoc back to S40 to S43, so it starts from this module's own columns.
+        dataAnalysis.DataLoc(0) = My.Settings.S40
+        dataAnalysis.DataLoc(1) = My.Settings.S41
+        dataAnalysis.DataLoc(2) = My.Settings.S42
+        dataAnalysis.DataLoc(3) = My.Settings.S43
+        result.gdi = RadioButton2.Checked
+    End Sub
+
+    Private Sub 所有数据ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 所有数据ToolStripMenuItem.Click
+        dataAnalysis.fenxi_graph = WaveformGraph1
+        dataAnalysis.fenxi_tormerel_graph0 = tormerel_graph0
+        dataAnalysis.fenxi_StatusStrip = StatusStrip1
+        Select Case dataAnalysis.DataIn(4)
+            Case 1
+                Return
+            Case 2
+                MsgBox("文件导入错误！", vbOKOnly)
+                Return
+        End Select
+        Numericdt.Value = dataAnalysis.fenxi_dt
+        ' FrmCHsel offers these columns again on the next import.
+        My.Settings.S40 = dataAnalysis.DataLoc(0)
+        My.Settings.S41 = dataAnalysis.DataLoc(1)
+        My.Settings.S42 = dataAnalysis.DataLoc(2)
+        My.Settings.S43 = dataAnalysis.DataLoc(3)
+        My.Settings.Save()
+    End Sub
+
+    ''' <summary>
+    ''' Button n is run n. With its Led off the run is identified and computed; with it on the
+    ''' stored run is plotted again.
+    ''' </summary>
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click, Button2.Click, Button3.Click, Button4.Click, Button5.Click, Button6.Click
+        Dim n As Integer = Val(Mid(CType(sender, Button).Name, 7))
+        Dim myled As Led = GroupBox1.Controls("Led" & n)
+        Dim data(-1, -1) As Double
+        dataAnalysis.fenxi_led(n) = myled
+        dataAnalysis.fenxi_button(n) = sender
+        dataAnalysis.fenxi_dt = Numericdt.Value
+        If myled.Value Then
+            dataAnalysis.GetData(n, data)
+            dataAnalysis.fenxi_graph.PlotYMultiple(data, DataOrientation.DataInRows, 0, dataAnalysis.fenxi_dt)
+            Exit Sub
+        End If
+        dataAnalysis.findata(4, n)
+        ' Once a side's three runs are lit, calculate4 has set that side's figures: the left side
+        ' is result.RL 0 and the right side 1.
+        If n <= 3 And Led1.Value And Led2.Value And Led3.Value Then
+            result.RL = 0
+            result.writeresult(4)
+        ElseIf n > 3 And Led4.Value And Led5.Value And Led6.Value Then
+            result.RL = 1
+            result.writeresult(4)
+        End If
+    End Sub
+
+    Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton2.CheckedChanged
+        result.gdi = RadioButton2.Checked
+    End Sub
+
+    Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
+        Try
+            WaveformGraph1.Plots(0).PlotY(dataAnalysis.fenxi_data0)
+            WaveformGraph1.Plots(1).PlotY(dataAnalysis.fenxi_data1)
+            WaveformGraph1.Plots(2).PlotY(dataAnalysis.fenxi_data2)
+            WaveformGraph1.Plots(3).PlotY(dataAnalysis.fenxi_data3)
+            WaveformGraph1.Plots(4).PlotY(dataAnalysis.fenxi_Mark)
+            tormerel_graph0.AddCursors(3, Color.FromArgb(255, 0, 255), 0)
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+        My.Settings.S40 = dataAnalysis.DataLoc(0)
+        My.Settings.S41 = dataAnalysis.DataLoc(1)
+        My.Settings.S42 = dataAnalysis.DataLoc(2)
+        My.Settings.S43 = dataAnalysis.DataLoc(3)
+        My.Settings.Save()
+        Me.Dispose()
+    End Sub
+
+    Private Sub Frm4_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        Button7_Click(sender, e)
+    End Sub
+
+    Private Sub 黑色底ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 黑色底ToolStripMenuItem.Click
+        tormerel_graph0.CopyGraph(False, 0)
+    End Sub
+
+    Private Sub 白色底ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 白色底ToolStripMenuItem.Click
+        tormerel_graph0.CopyGraph(True, 0)
+    End Sub
+
+    Private Sub 满幅显示ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 满幅显示ToolStripMenuItem.Click
+        tormerel_graph0.AutoScale("XY", 0)
+    End Sub
+
+    Private Sub ToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
+        tormerel_graph0.AddCursors(3, Color.FromArgb(255, 0, 255), 0)
+    End Sub
+
+    Private Sub XToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles XToolStripMenuItem1.Click
+        tormerel_graph0.PanXY("X", 0)
+    End Sub
+
+    Private Sub Y方向平移ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Y方向平移ToolStripMenuItem.Click
+        tormerel_graph0.PanXY("y", 0)
+    End Sub
+
+    Private Sub XY平移ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles XY平移ToolStripMenuItem.Click
+        tormerel_graph0.PanXY("XY", 0)
+    End Sub
+
+    Private Sub XToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles XToolStripMenuItem2.Click
+        tormerel_graph0.ZoomXY("x", 0)
+    End Sub
+
+    Private Sub Y放大ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Y放大ToolStripMenuItem.Click
+        tormerel_graph0.ZoomXY("y", 0)
+    End Sub
+
+    Private Sub XYToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles XYToolStripMenuItem.Click
+        tormerel_graph0.ZoomXY("xy", 0)
+    End Sub
+
+    Private Sub 网格开关ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 网格开关ToolStripMenuItem.Click
+        tormerel_graph0.GridOnOff(0)
+    End Sub
+
+    Private Sub ToolStripMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem5.Click
+        tormerel_graph0.ClearData(0)
+    End Sub
+
+    Private Sub 自动范围ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 自动范围ToolStripMenuItem.Click
+        tormerel_graph0.AutoScale("x", 0)
+    End Sub
+
+    Private Sub 指定范围ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 指定范围ToolStripMenuItem.Click
+        tormerel_graph0.SetRange("x", 0)
+    End Sub
+
+    Private Sub 自动ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 自动ToolStripMenuItem.Click
+        tormerel_graph0.AutoScale("Y", 0)
+    End Sub
+
+    Private Sub 指定范围ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 指定范围ToolStripMenuItem1.Click
+        tormerel_graph0.SetRange("Y", 0)
     End Sub
 End Class
