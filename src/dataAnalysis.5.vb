@@ -357,6 +357,7 @@ Partial Module dataAnalysis
             ' Six boxes, two per run.
             sum1 /= 6
             Frm5.TextBox38.Text = sum1.ToString("0.00")
+            result.writeresult(5)
         End If
     End Sub
 
