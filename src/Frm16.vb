@@ -16,6 +16,18 @@ Imports System.Runtime.InteropServices
 Partial Public Class Frm16
     Inherits System.Windows.Forms.Form
 
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
     'Windows 窗体设计器所必需的
     Private components As System.ComponentModel.IContainer
 
