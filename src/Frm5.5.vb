@@ -275,9 +275,8 @@ Partial Public Class Frm5
         Try
 
 
-            ' A Date with no time part converts to a date-only string in the current culture, so
-            ' every save on one day goes to the same "<date>alltest.ini".
-            Dim fPath As String = Application.StartupPath & "\pinfen\" & CType(Now, Date).Date & "alltest.ini"
+            ' Every save on one day goes to the same "<yyyy-MM-dd>alltest.ini".
+            Dim fPath As String = Application.StartupPath & "\pinfen\" & Format(Now.Date, "yyyy-MM-dd") & "alltest.ini"
             Dim fInfo As New FileInfo(fPath)
             nstr = ""
             If fInfo.Exists Then
