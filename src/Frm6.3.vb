@@ -118,6 +118,8 @@ Partial Public Class Frm6
                 Rey0 = 40.0
             Case 5
                 Rey0 = 50.0
+            Case 6
+                Rey0 = 60.0
         End Select
 
         ' The sign of the last sample picks the max or the min. AyMax always ends up as a
@@ -447,6 +449,8 @@ Partial Public Class Frm6
                 Rey0 = 40.0
             Case 5
                 Rey0 = 50.0
+            Case 6
+                Rey0 = 60.0
         End Select
 
         If an(an.GetUpperBound(0)) > 0 Then

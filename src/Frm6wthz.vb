@@ -4,7 +4,7 @@ Imports NationalInstruments.UI.WindowsForms
 Partial Public Class Frm6
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
+    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click, ToolStripMenuItem8.Click
         My.Settings.S60 = dataAnalysis.DataLoc(0)
         My.Settings.S61 = dataAnalysis.DataLoc(1)
         My.Settings.S62 = dataAnalysis.DataLoc(2)

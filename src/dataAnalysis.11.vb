@@ -35,6 +35,8 @@ Partial Module dataAnalysis
                 U1 = 40
             Case 5
                 U1 = 50
+            Case 6
+                U1 = 60
         End Select
 
         If Frm6.ComboBox2.SelectedIndex = 0 Then

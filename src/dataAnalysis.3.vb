@@ -144,7 +144,6 @@ Partial Module dataAnalysis
                 End If
             Case 6
                 ReDim data(4, total - 1)
-                ReDim data6(4, data6_cnt - 1)
                 For Cnt = 0 To total - 1
                     fenxi_graph.Plots(0).GetDataPoint(index_range1 + Cnt, dt_temp, data(0, Cnt))
                     fenxi_graph.Plots(1).GetDataPoint(index_range1 + Cnt, dt_temp, data(1, Cnt))
