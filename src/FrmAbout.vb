@@ -1,7 +1,7 @@
+Option Compare Text
+''' <summary>
+''' The about box: the program's name and version as FrmMain shows them. OK closes it.
+''' </summary>
 Public Class FrmAbout
-    Inherits System.Windows.Forms.Form
 
-
-    Public Sub New()
-    End Sub
 End Class
