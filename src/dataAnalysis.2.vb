@@ -117,14 +117,14 @@ Partial Module dataAnalysis
                         fenxi_dt = IIf(fenxi_dt = 0, 0, 1 / fenxi_dt)
                     End If
                     If InStr(lst, "[column names]", vbTextCompare) <> 0 Then
-                        ' NameLine2 is 1-based (the line after the marker) and DataLine2 is
+                        ' Both are the line after their marker: NameLine2 1-based, DataLine2
                         ' 0-based, matching how BigstA is indexed below. The loop stops at [data],
                         ' so the rate and column names must come before it. Non-VBO files leave
                         ' both values as they were.
                         NameLine2 = i + 1
                     End If
                     If InStr(lst, "[data]", vbTextCompare) <> 0 Then
-                        DataLine2 = i + 1
+                        DataLine2 = i
                         Exit For
                     End If
                 End If
