@@ -119,6 +119,10 @@ Public Module Ui
     End Sub
 
     Private Sub Watch()
+        ' A window answered and hidden may be shown again (a default instance): forget it once hidden.
+        For Each k As Form In seen.Keys.Where(Function(x) Not x.Visible).ToList()
+            seen.Remove(k)
+        Next
         ' Only the topmost modal window can take input.
         Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x IsNot pump AndAlso x.Modal AndAlso x.Visible AndAlso Not x.IsDisposed)
         If f IsNot Nothing Then
