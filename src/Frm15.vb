@@ -404,11 +404,11 @@ Public Class Frm15
         End Try
     End Function
 
-    Private Sub ToolStripButton8_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ToolStripButton8_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripButton8.Click
         MicrosoftExcelxlsToolStripMenuItem_Click(sender, e)
     End Sub
 
-    Private Sub 保存SToolStripButton_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub 保存SToolStripButton_Click(sender As System.Object, e As System.EventArgs) Handles 保存SToolStripButton.Click
         INTESTs数据文件inToolStripMenuItem_Click(sender, e)
     End Sub
 
@@ -471,7 +471,7 @@ Public Class Frm15
         选择曲线ToolStripMenuItem_Click(sender, e)
     End Sub
 
-    Private Sub ToolStripMenuItem4_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ToolStripMenuItem4_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem4.Click
         tormerel_graph0.AddCursors(2, Color.FromArgb(255, 0, 255), 0)
     End Sub
 
@@ -686,5 +686,10 @@ Public Class Frm15
         ShowResult(3)
     End Sub
     Private Sub Button16_Click(sender As Object, e As EventArgs)
+        If Not Led1.Value Or Not Led2.Value Or Not Led3.Value Then
+            MsgBox("请先识别数据，并进行计算，全部处理后再生成报告")
+            Exit Sub
+        End If
+        dataAnalysis.IsoReport(15, DataGridView1, WaveformGraph1)
     End Sub
 End Class
