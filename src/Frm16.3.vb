@@ -311,14 +311,12 @@ Partial Public Class Frm16
     End Sub
 
     Private Sub Button15_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
-        ' DataLoc(0) to DataLoc(5) are written to S20 to S25. These are separate from the S160 to
-        ' S164 keys read at load.
-        My.Settings.S20 = DataLoc(0)
-        My.Settings.S21 = DataLoc(1)
-        My.Settings.S22 = DataLoc(2)
-        My.Settings.S23 = DataLoc(3)
-        My.Settings.S24 = DataLoc(4)
-        My.Settings.S25 = DataLoc(5)
+        ' DataLoc(0) to DataLoc(4) are written to S160 to S164, the keys read at load.
+        My.Settings.S160 = DataLoc(0)
+        My.Settings.S161 = DataLoc(1)
+        My.Settings.S162 = DataLoc(2)
+        My.Settings.S163 = DataLoc(3)
+        My.Settings.S164 = DataLoc(4)
         My.Settings.Save()
         ' The form is disposed only after the settings are saved.
         Me.Dispose()
@@ -380,6 +378,11 @@ Partial Public Class Frm16
     End Sub
 
     Private Sub Button16_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
+        If Not Led1.Value Or Not Led2.Value Or Not Led3.Value Then
+            MsgBox("请先识别数据，并进行计算，全部处理后再生成报告")
+            Exit Sub
+        End If
+        dataAnalysis.IsoReport(16, DataGridView1, WaveformGraph1)
     End Sub
 
     Private Sub ToolStripMenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem6.Click

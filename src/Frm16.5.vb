@@ -60,8 +60,10 @@ Partial Public Class Frm16
 
                 If cursorStatus Then
                     iX = WaveformGraph1.Cursors(0).XPosition
+                    iDx = WaveformGraph1.Cursors(1).XPosition
                 Else
                     iX = WaveformGraph1.Cursors(1).XPosition
+                    iDx = WaveformGraph1.Cursors(0).XPosition
                 End If
 
 
