@@ -205,7 +205,7 @@ Public Class FrmFilter
                 WaveformGraph2.Plots(2).PlotY(tempData2)
                 WaveformGraph2.Plots(3).PlotY(tempData3)
 
-            Case 8
+            Case 8, 16
                 WaveformGraph2.Plots(0).PlotY(tempData0)
                 WaveformGraph2.Plots(1).PlotY(tempData1)
                 WaveformGraph2.Plots(2).PlotY(tempData2)
@@ -524,7 +524,7 @@ Public Class FrmFilter
                         WaveformGraph2.Plots(2).PlotY(tempData2)
                         WaveformGraph2.Plots(3).PlotY(tempData3)
 
-                    Case 8
+                    Case 8, 16
                         WaveformGraph2.Plots(0).PlotY(tempData0)
                         WaveformGraph2.Plots(1).PlotY(tempData1)
                         WaveformGraph2.Plots(2).PlotY(tempData2)
