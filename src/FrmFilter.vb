@@ -636,7 +636,9 @@ Public Class FrmFilter
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         ' Closes without writing anything back, so fenxi_data and the caller's graph keep their
-        ' values.
+        ' values. Setting DialogResult first ends the modal loop, which gives the caller back its
+        ' window (Mono leaves it disabled when a modal form is only disposed).
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Dispose()
 
     End Sub
@@ -684,6 +686,7 @@ Public Class FrmFilter
                 End If
         End Select
 
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Dispose()
 
     End Sub

@@ -39,6 +39,8 @@ Public Class AnalysisTests
                                                d.Button4.PerformClick()
                                            End Sub)
                    Ui.Click(f.选择曲线ToolStripMenuItem)
+                   ' Closing the dialog gives the module its window back.
+                   Assert.True(f.Enabled)
 
                    ' One pass lags the sine; forward and back it lies on the sine.
                    Assert.True(middle.Max(Function(i) Math.Abs(oneWay(i) - sine(i))) > 0.3)
