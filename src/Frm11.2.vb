@@ -342,12 +342,12 @@ Partial Public Class Frm11
         End If
     End Sub
 
-    Private Sub ToolStripButton8_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton8_Click(sender As Object, e As EventArgs) Handles ToolStripButton8.Click
         MicrosoftExcelxlsToolStripMenuItem_Click(sender, e)
 
 
     End Sub
-    Private Sub 保存SToolStripButton_Click(sender As Object, e As EventArgs)
+    Private Sub 保存SToolStripButton_Click(sender As Object, e As EventArgs) Handles 保存SToolStripButton.Click
         INTESTs数据文件inToolStripMenuItem_Click(sender, e)
 
     End Sub

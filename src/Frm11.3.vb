@@ -208,6 +208,14 @@ Partial Public Class Frm11
     End Sub
 
 
+    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
+        If Led1.Value = False Then
+            MsgBox("请先识别数据，并进行计算，然后再生成报告")
+            Exit Sub
+        End If
+        DataAnalysis.IsoReport(11, DataGridView1, WaveformGraph1)
+    End Sub
+
     Private Sub 关键数据随时间的变化曲线ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 关键数据随时间的变化曲线ToolStripMenuItem.Click
         ShowResult()
     End Sub

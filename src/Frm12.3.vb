@@ -286,12 +286,12 @@ Partial Public Class Frm12
         End Try
     End Function
 
-    Private Sub ToolStripButton8_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton8.Click
 
         Call MicrosoftExcelxlsToolStripMenuItem_Click(sender, e)
     End Sub
 
-    Private Sub 保存SToolStripButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub 保存SToolStripButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 保存SToolStripButton.Click
         Call INTESTs数据文件inToolStripMenuItem_Click(sender, e)
     End Sub
 
@@ -356,7 +356,7 @@ Partial Public Class Frm12
     ''' <summary>
     ''' Save2in relies on this adding exactly two cursors.
     ''' </summary>
-    Private Sub ToolStripMenuItem4_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
         tormerel_graph0.AddCursors(2, System.Drawing.Color.FromArgb(255, 0, 255), 0)
     End Sub
 
@@ -547,6 +547,15 @@ Partial Public Class Frm12
             isOrigDataPlots = True
         Catch ex As Exception
         End Try
+    End Sub
+
+    Private Sub Button16_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button16.Click
+        ' The averages column is filled once all three runs are identified.
+        If Led1.Value = False Or Led2.Value = False Or Led3.Value = False Then
+            MsgBox("请先识别数据，并进行计算，然后再生成报告")
+            Exit Sub
+        End If
+        dataAnalysis.IsoReport(12, DataGridView1, WaveformGraph1)
     End Sub
 
     Private Sub Button15_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button15.Click
