@@ -65,10 +65,10 @@ Partial Module dataAnalysis
                 FX_Delay = Delayfxplj3
         End Select
 
-        ' This is the index of the peak scaled by 0.1, not a magnitude. For example, a maximum at
-        ' index 15 gives 1.5. If the maximum occurs more than once, the index returned depends on
-        ' GetIndexOfMax.
-        NBGF_Magflat = ArrayOperation.GetIndexOfMax(NBGF_Mag) * 0.1
+        ' This is the frequency of the peak, not a magnitude: index i is 0.2 + 0.1·i Hz (CalSPZX
+        ' keeps the bins from 0.2 Hz on). For example, a maximum at index 13 gives 1.5. If the
+        ' maximum occurs more than once, the index returned depends on GetIndexOfMax.
+        NBGF_Magflat = (ArrayOperation.GetIndexOfMax(NBGF_Mag) + 2) * 0.1
         NBGF_Magsete = NBGF_Mag(0)
         NBGF_MagMax = ArrayOperation.GetMax(NBGF_Mag)
         ' For example, a first point of 0.987 shows as 98.70.

@@ -167,8 +167,8 @@ Partial Module dataAnalysis
         Next
         db = ArrayOperation.LinearEvaluation1D(db, 1, -3)
         Dim idx As Integer = ArrayOperation.GetIndexOfMin(db)
-        ' The index is scaled by 0.1, so index 25 returns 2.5.
-        GetFof3dbcxjsdzy = idx * 0.1
+        ' Index i is 0.2 + 0.1·i Hz (CalSPZX keeps the bins from 0.2 Hz on), so index 23 returns 2.5.
+        GetFof3dbcxjsdzy = (idx + 2) * 0.1
     End Function
 
 

@@ -45,6 +45,8 @@ Public Class Frm12Tests
                        Assert.InRange(Val(f.DataGridView1.Item(c, 3).Value), 123, 127) ' yaw rate delay at 1 Hz, ms
                        Assert.InRange(Val(f.DataGridView1.Item(c, 4).Value), 123, 127) ' lateral acceleration
                    Next
+                   ' A first-order system peaks at the lowest frequency kept, 0.2 Hz.
+                   Assert.Equal("0.20", f.DataGridView1.Item(1, 7).Value)
                    Ui.Click(f.第一次ToolStripMenuItem1) ' 横摆角速度频率响应特性
                    Assert.InRange(f.Chart1.Series(0).Points(8).YValues(0), 0.139, 0.144) ' 0.2/√2
                    Assert.InRange(f.Chart1.Series(2).Points(8).YValues(0), 0.99, 1) ' coherence
