@@ -122,7 +122,12 @@ Public Module Ui
         ' Only the topmost modal window can take input.
         Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x IsNot pump AndAlso x.Modal AndAlso x.Visible AndAlso Not x.IsDisposed)
         If f IsNot Nothing Then
-            If Not seen.ContainsKey(f) Then seen(f) = Now : Exit Sub
+            If Not seen.ContainsKey(f) Then
+                seen(f) = Now
+                ' Mono shows a FileDialog in the same form each time: once hidden it counts as new.
+                AddHandler f.VisibleChanged, Sub() If Not f.Visible Then seen.Remove(f)
+                Exit Sub
+            End If
             If seen(f) = DateTime.MaxValue Then Exit Sub
             Dim text As Object = Field(f, "msgbox_text")
             Dim act As Action = Nothing
