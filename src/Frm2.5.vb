@@ -137,8 +137,7 @@ Partial Public Class Frm2
     End Sub
 
     ''' <summary>
-    ''' Same append rule as the daily save, but the user picks the file and the values written are
-    ''' TextBox36 and TextBox41.
+    ''' Same append rule and values as the daily save, but the user picks the file.
     ''' </summary>
     Private Sub 另存为ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 另存为ToolStripMenuItem.Click
         Dim pfile As String
@@ -167,17 +166,17 @@ Partial Public Class Frm2
             pstr = Rini.GetKey("Lab2-ZJJY", "T_L", pfile)
             Labelshow.Text = Trim(pstr)
             If Len(Labelshow.Text) = 0 Then
-                pstr2 = Trim(Me.TextBox36.Text)
+                pstr2 = Trim(Me.TextBox6.Text)
             Else
-                pstr2 = Labelshow.Text + ";" + Trim(Me.TextBox36.Text)
+                pstr2 = Labelshow.Text + ";" + Trim(Me.TextBox6.Text)
             End If
             Rini.SetKey("Lab2-ZJJY", "T_L", pstr2, pfile)
             pstr = Rini.GetKey("Lab2-ZJJY", "T_R", pfile)
             Labelshow.Text = Trim(pstr)
             If Len(Labelshow.Text) = 0 Then
-                pstr2 = Trim(Me.TextBox41.Text)
+                pstr2 = Trim(Me.TextBox11.Text)
             Else
-                pstr2 = Labelshow.Text + ";" + Trim(Me.TextBox41.Text)
+                pstr2 = Labelshow.Text + ";" + Trim(Me.TextBox11.Text)
             End If
             Rini.SetKey("Lab2-ZJJY", "T_R", pstr2, pfile)
             MsgBox("存储成功！")
