@@ -175,58 +175,58 @@ Partial Module dataAnalysis
                 Caldata(1, mag1, Ph1, df(0))
                 For k As Integer = 1 To 6
                     f = k / 2
-                    ' f / df - 1 is a Double used as an index, so it is rounded to the nearest
-                    ' whole number. Example: df = 0.1, k = 1 gives 0.5 / 0.1 - 1 = 4. df must
-                    ' divide each k / 2 closely, or a neighbouring bin is read.
-                    mag = mag1(f / df(0) - 1)
+                    ' f / df is a Double used as an index, so it is rounded to the nearest whole
+                    ' number. CalAPH puts i * 0.1 Hz at index i: df = 0.1, k = 1 gives 0.5 / 0.1 = 5,
+                    ' the 0.5 Hz bin. df must divide each k / 2 closely, or a neighbouring bin is read.
+                    mag = mag1(f / df(0))
                     Frm3.TableLayoutPanel2.Controls("TextBox" & CStr(2 + k)).Text = mag.ToString("0.00")
                     ' The phase is converted from radians to degrees, and only its size is kept.
-                    ph = Abs(Ph1(f / df(0) - 1) * 180 / PI)
+                    ph = Abs(Ph1(f / df(0)) * 180 / PI)
                     Frm3.TableLayoutPanel2.Controls("TextBox" & CStr(8 + k)).Text = ph.ToString("0.00")
                 Next
             Case 2
                 Caldata(2, Mag2, Ph2, df(1))
                 For k As Integer = 1 To 6
                     f = k / 2
-                    mag = Mag2(f / df(1) - 1)
+                    mag = Mag2(f / df(1))
                     Frm3.TableLayoutPanel2.Controls("TextBox" & CStr(15 + k)).Text = mag.ToString("0.00")
-                    ph = Abs(Ph2(f / df(1) - 1) * 180 / PI)
+                    ph = Abs(Ph2(f / df(1)) * 180 / PI)
                     Frm3.TableLayoutPanel2.Controls("TextBox" & CStr(21 + k)).Text = ph.ToString("0.00")
                 Next
             Case 3
                 Caldata(3, Mag3, Ph3, df(2))
                 For k As Integer = 1 To 6
                     f = k / 2
-                    mag = Mag3(f / df(2) - 1)
+                    mag = Mag3(f / df(2))
                     Frm3.TableLayoutPanel2.Controls("TextBox" & CStr(27 + k)).Text = mag.ToString("0.00")
-                    ph = Abs(Ph3(f / df(2) - 1) * 180 / PI)
+                    ph = Abs(Ph3(f / df(2)) * 180 / PI)
                     Frm3.TableLayoutPanel2.Controls("TextBox" & CStr(33 + k)).Text = ph.ToString("0.00")
                 Next
             Case 4
                 Caldata(4, Mag4, Ph4, df(3))
                 For k As Integer = 1 To 6
                     f = k / 2
-                    mag = Mag4(f / df(3) - 1)
+                    mag = Mag4(f / df(3))
                     Frm3.TableLayoutPanel2.Controls("TextBox" & CStr(39 + k)).Text = mag.ToString("0.00")
-                    ph = Abs(Ph4(f / df(3) - 1) * 180 / PI)
+                    ph = Abs(Ph4(f / df(3)) * 180 / PI)
                     Frm3.TableLayoutPanel2.Controls("TextBox" & CStr(45 + k)).Text = ph.ToString("0.00")
                 Next
             Case 5
                 Caldata(5, Mag5, Ph5, df(4))
                 For k As Integer = 1 To 6
                     f = k / 2
-                    mag = Mag5(f / df(4) - 1)
+                    mag = Mag5(f / df(4))
                     Frm3.TableLayoutPanel2.Controls("TextBox" & CStr(51 + k)).Text = mag.ToString("0.00")
-                    ph = Abs(Ph5(f / df(4) - 1) * 180 / PI)
+                    ph = Abs(Ph5(f / df(4)) * 180 / PI)
                     Frm3.TableLayoutPanel2.Controls("TextBox" & CStr(57 + k)).Text = ph.ToString("0.00")
                 Next
             Case 6
                 Caldata(6, Mag6, Ph6, df(5))
                 For k As Integer = 1 To 6
                     f = k / 2
-                    mag = Mag6(f / df(5) - 1)
+                    mag = Mag6(f / df(5))
                     Frm3.TableLayoutPanel2.Controls("TextBox" & CStr(63 + k)).Text = mag.ToString("0.00")
-                    ph = Abs(Ph6(f / df(5) - 1) * 180 / PI)
+                    ph = Abs(Ph6(f / df(5)) * 180 / PI)
                     Frm3.TableLayoutPanel2.Controls("TextBox" & CStr(69 + k)).Text = ph.ToString("0.00")
                 Next
         End Select
