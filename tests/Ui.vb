@@ -119,19 +119,15 @@ Public Module Ui
     End Sub
 
     Private Sub Watch()
-        ' A window answered and hidden may be shown again (a default instance): forget it once hidden.
+        ' A window answered and hidden may be shown again (a default instance, or the form Mono
+        ' shows every FileDialog in): forget it once hidden.
         For Each k As Form In seen.Keys.Where(Function(x) Not x.Visible).ToList()
             seen.Remove(k)
         Next
         ' Only the topmost modal window can take input.
         Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x IsNot pump AndAlso x.Modal AndAlso x.Visible AndAlso Not x.IsDisposed)
         If f IsNot Nothing Then
-            If Not seen.ContainsKey(f) Then
-                seen(f) = Now
-                ' Mono shows a FileDialog in the same form each time: once hidden it counts as new.
-                AddHandler f.VisibleChanged, Sub() If Not f.Visible Then seen.Remove(f)
-                Exit Sub
-            End If
+            If Not seen.ContainsKey(f) Then seen(f) = Now : Exit Sub
             If seen(f) = DateTime.MaxValue Then Exit Sub
             Dim text As Object = Field(f, "msgbox_text")
             Dim act As Action = Nothing
