@@ -57,16 +57,18 @@ Partial Public Class Frm2
                 ' CInt rounds the cursor position to the nearest even integer on a tie (12.5 gives
                 ' 12, 13.5 gives 14), and that value is used as the point index for every plot.
                 Dim pos As Integer
+                Dim tmp As Integer
                 If cursorStatus Then
                     pos = CInt(WaveformGraph1.Cursors.Item(0).XPosition)
+                    tmp = CInt(WaveformGraph1.Cursors.Item(1).XPosition)
                 Else
                     pos = CInt(WaveformGraph1.Cursors.Item(1).XPosition)
+                    tmp = CInt(WaveformGraph1.Cursors.Item(0).XPosition)
                 End If
 
 
                 Dim _xData As Double
                 Dim _yData As Double
-                Dim tmp As Integer
                 Try
                     ' The label lines assume plots 0 to 5 hold speed, steering angle, yaw rate,
                     ' body roll, lateral acceleration and centre-of-gravity roll, in that order.

@@ -78,9 +78,11 @@ Public Class Frm2Tests
                    Dim f As Frm2 = Open()
                    Dim g As Control = DirectCast(Ui.Field(f, "WaveformGraph1"), Control)
                    CObj(g).Cursors(0).XPosition = 130
+                   CObj(g).Cursors(1).XPosition = 150
                    GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, {New KeyEventArgs(Keys.Right)})
                    Dim label As String = DirectCast(Ui.Field(f, "Labelgb99"), Label).Text
                    Assert.Contains("X:131.000", label)
+                   Assert.Contains("dx:19.000", label)
                    Assert.Contains("转角:60.000", label)
                    Assert.Contains("横摆角速度:7.500", label)
                End Sub)
