@@ -217,10 +217,8 @@ Partial Public Class Frm2
             Me.WaveformGraph1.Plots.Item(3).PlotY(fenxi_data3)
             Me.WaveformGraph1.Plots.Item(4).PlotY(fenxi_data4)
             Me.WaveformGraph1.Plots.Item(5).PlotY(fenxi_data5)
-            'Graph中的Channel6装的是数字量，用于显示所有标记符
-            If Not (DataLoc(6) = 0) And Not (DataLoc(6) = 255) Then
-                Me.WaveformGraph1.Plots.Item(6).PlotY(fenxi_Mark)
-            End If
+            'Graph中的Channel6装的是数字量，用于显示所有标记符 (无标记通道时全为 0，与导入时一样)
+            Me.WaveformGraph1.Plots.Item(6).PlotY(fenxi_Mark)
             '将鼠标设为箭头形状
             Me.Cursor = Cursors.Arrow
             tormerel_graph0.AddCursors(2, Color.FromArgb(255, 0, 255), 0)

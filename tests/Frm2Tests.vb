@@ -87,4 +87,21 @@ Public Class Frm2Tests
                    Assert.Contains("横摆角速度:7.500", label)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ExportAfterARunAndBackToTheRawDataWritesEveryChannel()
+        Ui.Run(Sub()
+                   Dim f As Frm2 = Open()
+                   Run(f, f.Button2)
+                   Ui.Click(f.ToolStripMenuItem2)
+                   Dim target As String = Path.Combine(Recording.Folder, "frm2.in")
+                   IO.File.Delete(target)
+                   Ui.AnswerFile(target)
+                   Ui.Click(f.INTESTs数据文件inToolStripMenuItem)
+                   Dim data(,) As Double = Nothing, n As Integer, rate As Double, sx() As Integer = Nothing, info() As String = Nothing
+                   Call New Csave().LoadFile(target, n, rate, data, sx, info)
+                   Assert.Equal(7, data.GetLength(0))
+                   Assert.Equal(60, data(0, 0), 6)
+               End Sub)
+    End Sub
 End Class
