@@ -637,6 +637,7 @@ Public Class FrmFilter
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         ' Closes without writing anything back, so fenxi_data and the caller's graph keep their
         ' values.
+        Me.Close() ' Closed first: under Mono a dialog disposed while shown leaves the other forms disabled.
         Me.Dispose()
 
     End Sub
@@ -684,6 +685,7 @@ Public Class FrmFilter
                 End If
         End Select
 
+        Me.Close() ' Closed first: under Mono a dialog disposed while shown leaves the other forms disabled.
         Me.Dispose()
 
     End Sub
