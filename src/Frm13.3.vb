@@ -136,7 +136,7 @@ Partial Public Class Frm13
     Public Sub CopyGraph(Optional White As Boolean = True, Optional Ngraph As Integer = 0)
 
     End Sub
-    Private Sub ToolStripMenuItem4_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem4.Click
+    Private Sub ToolStripMenuItem4_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem4.Click, ToolStripButton5.Click
         tormerel_graph0.AddCursors(2, System.Drawing.Color.FromArgb(255, 0, 255), 0)
     End Sub
 End Class
