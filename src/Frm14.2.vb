@@ -34,7 +34,7 @@ Partial Public Class Frm14
 
     End Sub
 
-    Private Sub 所有数据ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 所有数据ToolStripMenuItem.Click
+    Private Sub 所有数据ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 所有数据ToolStripMenuItem.Click, 打开OToolStripButton.Click
         dataAnalysis.fenxi_graph = WaveformGraph1
         dataAnalysis.fenxi_tormerel_graph0 = tormerel_graph0
         dataAnalysis.fenxi_StatusStrip = StatusStrip1
@@ -83,6 +83,7 @@ Partial Public Class Frm14
         My.Settings.S143 = dataAnalysis.DataLoc(3)
         My.Settings.S144 = dataAnalysis.DataLoc(4)
         My.Settings.Save()
+        Me.Close() ' Closed first: under Mono a form disposed while shown modally leaves the other forms disabled.
         Me.Dispose()
     End Sub
 
