@@ -16,6 +16,7 @@ Partial Public Class Frm1
         My.Settings.S12 = dataAnalysis.DataLoc(2)
         My.Settings.S13 = dataAnalysis.DataLoc(3)
         My.Settings.Save()
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel ' ends ShowDialog first: Mono leaves the menu disabled when a shown dialog is only disposed
         Me.Dispose()
     End Sub
     Private Sub 所有数据ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 所有数据ToolStripMenuItem.Click

@@ -161,6 +161,7 @@ Partial Public Class Frm11
 
         My.Settings.Save()
 
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel ' ends ShowDialog first: Mono leaves the menu disabled when a shown dialog is only disposed
         Me.Dispose()
 
     End Sub

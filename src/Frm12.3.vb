@@ -567,6 +567,7 @@ Partial Public Class Frm12
         My.Settings.S125 = dataAnalysis.DataLoc(5)
         My.Settings.Save()
         ' Settings are written before the form is disposed.
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel ' ends ShowDialog first: Mono leaves the menu disabled when a shown dialog is only disposed
         Me.Dispose()
     End Sub
 End Class

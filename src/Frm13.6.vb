@@ -102,7 +102,7 @@ Partial Public Class Frm13
         My.Settings.S134 = dataAnalysis.DataLoc(4)
         My.Settings.S135 = dataAnalysis.DataLoc(5)
         My.Settings.Save()
-        Me.Close() ' Closed first: under Mono a form disposed while shown modally leaves the other forms disabled.
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel ' ends ShowDialog first: Mono leaves the menu disabled when a shown dialog is only disposed
         Me.Dispose()
     End Sub
 

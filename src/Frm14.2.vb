@@ -83,7 +83,7 @@ Partial Public Class Frm14
         My.Settings.S143 = dataAnalysis.DataLoc(3)
         My.Settings.S144 = dataAnalysis.DataLoc(4)
         My.Settings.Save()
-        Me.Close() ' Closed first: under Mono a form disposed while shown modally leaves the other forms disabled.
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel ' ends ShowDialog first: Mono leaves the menu disabled when a shown dialog is only disposed
         Me.Dispose()
     End Sub
 

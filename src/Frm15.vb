@@ -616,6 +616,7 @@ Public Class Frm15
         '关闭前，保存用户的选择
         My.Settings.S150 = dataAnalysis.DataLoc(0) : My.Settings.S151 = dataAnalysis.DataLoc(1) : My.Settings.S152 = dataAnalysis.DataLoc(2) : My.Settings.Save()
         ' The channel selections are saved before the form is disposed.
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel ' ends ShowDialog first: Mono leaves the menu disabled when a shown dialog is only disposed
         Me.Dispose()
     End Sub
 

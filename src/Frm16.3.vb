@@ -319,6 +319,7 @@ Partial Public Class Frm16
         My.Settings.S164 = DataLoc(4)
         My.Settings.Save()
         ' The form is disposed only after the settings are saved.
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel ' ends ShowDialog first: Mono leaves the menu disabled when a shown dialog is only disposed
         Me.Dispose()
     End Sub
 

@@ -204,6 +204,7 @@ Partial Public Class Frm2
         My.Settings.S24 = DataLoc(4)
         My.Settings.S25 = DataLoc(5)
         My.Settings.Save()
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel ' ends ShowDialog first: Mono leaves the menu disabled when a shown dialog is only disposed
         Me.Dispose()
 
     End Sub

@@ -29,6 +29,7 @@ Partial Public Class Frm3
         My.Settings.S33 = TORMEREL.dataAnalysis.DataLoc(3)
         My.Settings.Save()
 
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel ' ends ShowDialog first: Mono leaves the menu disabled when a shown dialog is only disposed
         Me.Dispose()
     End Sub
 

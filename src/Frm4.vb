@@ -103,6 +103,7 @@ Partial Public Class Frm4
         My.Settings.S42 = dataAnalysis.DataLoc(2)
         My.Settings.S43 = dataAnalysis.DataLoc(3)
         My.Settings.Save()
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel ' ends ShowDialog first: Mono leaves the menu disabled when a shown dialog is only disposed
         Me.Dispose()
     End Sub
 

@@ -31,6 +31,7 @@ Partial Public Class Frm5
         timeDelay(200)
         SP1.Dispose()
         SP1.Dispose()
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel ' ends ShowDialog first: Mono leaves the menu disabled when a shown dialog is only disposed
         Me.Dispose(True)
     End Sub
 
@@ -331,6 +332,7 @@ Partial Public Class Frm5
         timeDelay(200)
         SP1.Close()
         SP1.Dispose()
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel ' ends ShowDialog first: Mono leaves the menu disabled when a shown dialog is only disposed
         MyBase.Dispose()
 
     End Sub

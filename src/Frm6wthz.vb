@@ -10,6 +10,7 @@ Partial Public Class Frm6
         My.Settings.S62 = dataAnalysis.DataLoc(2)
         My.Settings.S63 = dataAnalysis.DataLoc(3)
         My.Settings.Save()
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel ' ends ShowDialog first: Mono leaves the menu disabled when a shown dialog is only disposed
         Me.Dispose()
     End Sub
 

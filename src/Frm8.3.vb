@@ -419,6 +419,7 @@ Partial Public Class Frm8
         My.Settings.S83 = dataAnalysis.DataLoc(3)
         My.Settings.S84 = dataAnalysis.DataLoc(4)
         My.Settings.Save()
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel ' ends ShowDialog first: Mono leaves the menu disabled when a shown dialog is only disposed
         Me.Dispose()
     End Sub
 

@@ -104,6 +104,7 @@ Public Class Frm9
 
     Private Sub Button15_Click(sender As Object, e As EventArgs) Handles Button15.Click
         My.Settings.S90 = dataAnalysis.DataLoc(0) : My.Settings.S91 = dataAnalysis.DataLoc(1) : My.Settings.Save()
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel ' ends ShowDialog first: Mono leaves the menu disabled when a shown dialog is only disposed
         Me.Dispose()
     End Sub
 
