@@ -292,7 +292,7 @@ Partial Module dataAnalysis
             ' This is the negative of the midpoint. For example, max 5 and min 1 give -3, moving
             ' 1..5 to -2..2 so the peaks alternate around zero.
             offset_temp = -1 * (Max_temp + xiaoyuquan) / 2
-            ArrayOperation.LinearEvaluation1D(data_Temp, 1, offset_temp)
+            data_Temp = ArrayOperation.LinearEvaluation1D(data_Temp, 1, offset_temp)
             swap_temp = data_Temp(0)
             all_index_range.Add(0)
             For i = 1 To data_Temp.GetLength(0) - 1

@@ -174,4 +174,23 @@ Public Class Frm1Tests
                    Assert.False(g.Plots(1).Visible)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub RunOnChannelsWithAnOffsetFindsThePeaksAboutTheirMiddle()
+        ' Run 1 alone, every channel 40 above zero: the peaks are found about each channel's middle.
+        Dim ch(3)() As Double
+        For c As Integer = 0 To 3
+            Dim lag As Double = {0, 0.3, 0.5, 0.4}(c), cc As Integer = c
+            ch(c) = Recording.Signal(CInt(3 / Hz(0) / Dt), Dt, Function(t) 40 + Amp(cc, Kmh(0)) * Math.Sin(2 * Math.PI * Hz(0) * t - lag))
+        Next
+        Dim offset As String = Recording.WriteTxt("slalom-offset.txt", {"steer", "yaw", "roll", "ay"}, Dt, ch)
+        Ui.Run(Sub()
+                   Dim f As Frm1 = TORMEREL.My.MyProject.Forms.Frm1
+                   f.Show()
+                   Recording.Import(f.所有数据ToolStripMenuItem, offset, 1, 2, 3, 4)
+                   RunOn(f, 0, 2)
+                   Assert.Equal(2.5 / Hz(0), Box(f, 40), 0.02)
+                   Assert.Equal(Kmh(0), Box(f, 41), 0.2)
+               End Sub)
+    End Sub
 End Class
