@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports TORMEREL
 
 Public Class MainMenuTests
@@ -15,6 +16,20 @@ Public Class MainMenuTests
                    Ui.Click(menu.Panel1)
                    Assert.Contains("该模块功能没有注册，请联系INTEST！", Ui.Messages)
                    Assert.False(Application.OpenForms.OfType(Of Frm1).Any())
+
+                   ' Hover help names the panel's standard and what it measures.
+                   GetType(Control).GetMethod("OnMouseHover", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(menu.Panel1, {EventArgs.Empty})
+                   Assert.Equal("符合标准：GB/T 6323-2014汽车操纵稳定性试验方法 蛇行试验", menu.Label5.Text)
+                   Assert.StartsWith("测量参数：a.转向盘转角", menu.Label4.Text)
+
+                   ' Trial registration: the licence stand-in refuses the picked file.
+                   Dim lic As String = Path.Combine(Recording.Folder, "trial.ilic")
+                   Directory.CreateDirectory(Recording.Folder)
+                   File.WriteAllText(lic, "list|someone@" & vbTab & vbCr & vbTab & vbLf & vbTab & New String("0"c, 96))
+                   Ui.AnswerFile(lic)
+                   Ui.Click(menu.Label6)
+                   Assert.Contains("注册失败！" & vbCrLf & "许可文件非法或已过期！", Ui.Messages)
+                   Assert.NotNull(menu.Panel1.BackgroundImage)
                End Sub)
     End Sub
 End Class
