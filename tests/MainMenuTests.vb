@@ -30,6 +30,10 @@ Public Class MainMenuTests
                    Ui.Click(menu.Label6)
                    Assert.Contains("注册失败！" & vbCrLf & "许可文件非法或已过期！", Ui.Messages)
                    Assert.NotNull(menu.Panel1.BackgroundImage)
+
+                   ' The update check can't reach the vendor's server and says so as coded.
+                   Ui.Click(menu.检查更新ToolStripMenuItem)
+                   Assert.Contains("您现在安装的已经是最新版本！", Ui.Messages)
                End Sub)
     End Sub
 End Class
