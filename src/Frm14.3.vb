@@ -177,141 +177,17 @@ Partial Public Class Frm14
 #End Region
 
 #Region "导出数据"
-    ''' <summary>Writes the five curves between the cursor Tags (all of them without two cursors) to save.in.</summary>
-    Private Function Save2in(ByVal pathsave As String) As Boolean
-        Dim info(19) As String, ch() As ClassCH, datasave(,) As Double
-        Dim save As New Csave
-        Dim iNchanel As Integer = WaveformGraph1.Plots.Count
-        Dim des() As String = {"汽车前进车速 ", "转向盘转角 ", "侧向加速度 ", "横摆角速度 ", "车身侧倾角 "}
-        Dim units() As String = {"km/h", "°", "m/s^2", "°/s", "°"}
-        Try
-            ReDim ch(iNchanel - 1)
-            Dim chorder(iNchanel - 1) As Integer
-            For k As Integer = 0 To iNchanel - 1
-                chorder(k) = k
-                ch(k) = New ClassCH
-                ch(k).Des = des(k) : ch(k).Units = units(k) : ch(k).Name = "CH0" & (k + 1)
-            Next
-            save.Init(1 / dataAnalysis.fenxi_dt, ch, chorder, info, 1)
-            save.SaveHead()
-            If dataAnalysis.fenxi_graph.Cursors.Count <> 2 Then '没有显示光标认为用户分析所有数据
-                ToolStripMenuItem4_Click(ToolStripMenuItem4, New System.EventArgs)
-                dataAnalysis.fenxi_graph.Cursors.Item(0).XPosition = 0
-                dataAnalysis.fenxi_graph.Cursors.Item(0).Tag = 0
-                dataAnalysis.fenxi_graph.Cursors.Item(1).XPosition = dataAnalysis.fenxi_graph.Plots.Item(0).GetXData.GetUpperBound(0)
-                dataAnalysis.fenxi_graph.Cursors.Item(1).Tag = dataAnalysis.fenxi_graph.Plots.Item(0).GetXData.GetUpperBound(0)
-            End If
-            If dataAnalysis.fenxi_graph.Plots.Item(0).GetYData.GetLength(0) < 10 Then
-                MsgBox("请先导入足够的数据，并用光标选择有效数据！")
-                Return False
-            End If
-            Dim startdat As Long = CLng(Val(dataAnalysis.fenxi_graph.Cursors.Item(0).Tag))
-            Dim enddat As Long = CLng(Val(dataAnalysis.fenxi_graph.Cursors.Item(1).Tag))
-            Dim xdata() As Double = dataAnalysis.fenxi_graph.Plots.Item(0).GetXData()
-            If startdat > enddat Then
-                Dim k As Long = startdat : startdat = enddat : enddat = k
-            End If
-            If enddat - startdat < 10 Then
-                MsgBox("选择的有效数据量太小，请重新设置！")
-                Return False
-            End If
-            If enddat > xdata(xdata.GetUpperBound(0)) Then enddat = CLng(xdata(xdata.GetUpperBound(0)))
-            If startdat < xdata(0) Then startdat = CLng(xdata(0))
-            Dim ndata As Long = enddat - startdat + 1
-            ReDim datasave(iNchanel - 1, ndata - 1)
-            For k As Long = 0 To ndata - 1
-                Dim xValue, yValue As Double
-                For i As Integer = 0 To iNchanel - 1
-                    dataAnalysis.fenxi_graph.Plots.Item(i).GetDataPoint(CInt(k + startdat), xValue, yValue)
-                    datasave(i, k) = yValue
-                Next
-            Next
-            save.SaveData(datasave, 0)
-            Return True
-        Catch ex As Exception
-            Return False
-        End Try
-    End Function
-
-    ''' <summary>Writes save.in (from Save2in) as tab-separated text under an .xls name.</summary>
-    Private Function Save2Excel(ByVal pathsave As String) As Boolean
-        Dim ComNameCSV_do() As String = {"实验名称：", "实验时间：", "实验地点：", "实验人员：", "实验设备：", "客户名称：", "客户地址：", "样品名称：", "样品编号：", "试验备注："}
-        Dim fenxi_save As New Csave
-        Dim n As Integer, sampleRate As Double
-        Dim testdatalsave(,) As Double = Nothing
-        Dim ComNameCSV() As Integer = {}
-        Dim testInfo() As String = {}
-        Try
-            fenxi_save.LoadFile(System.Windows.Forms.Application.StartupPath + "\save.in", n, sampleRate, testdatalsave, ComNameCSV, testInfo)
-            Dim fs As Double = 1 / fenxi_save.mySampleRate
-            If testdatalsave.GetLength(1) > 60000 Then
-                MsgBox("数据量太大，请用光标选择更小数据段！")
-                Return False
-            End If
-            Dim header As String = "测试日期:" & vbTab & fenxi_save.StartTime & vbCrLf
-            header = header & "采样率(Hz):" & vbTab & fenxi_save.mySampleRate & vbCrLf
-            For k As Integer = 0 To testInfo.GetLength(0) - 1
-                header = header & ComNameCSV_do(k) & vbTab & testInfo(k).Trim() & vbCrLf
-            Next
-            Dim Buff As String = "序号" & vbTab & "时间" & vbTab
-            For k As Integer = 0 To fenxi_save.Chinfo.GetLength(0) - 1
-                Buff = Buff & fenxi_save.Chinfo(k).chName.Trim() & ":" & fenxi_save.Chinfo(k).Des.Trim() & "(" & fenxi_save.Chinfo(k).units.Trim() & ")" & vbTab
-            Next
-            header = Mid(header, 1, Len(header) - 1)
-            FileOpen(3, pathsave, OpenMode.Output)
-            PrintLine(3, header & vbCrLf & Buff)
-            For j As Long = 0 To testdatalsave.GetLength(1) - 1
-                Dim line As String = (j + 1) & vbTab & CStr(j * fs)
-                For k As Integer = 0 To testdatalsave.GetLength(0) - 1
-                    line = line & vbTab & testdatalsave(k, CInt(j)).ToString(fenxi_save.GetFmtST(k))
-                Next
-                PrintLine(3, line)
-            Next
-            FileClose(3)
-            Return True
-        Catch ex As Exception
-            FileClose(3)
-            Return False
-        End Try
-    End Function
-
-    ''' <summary>Asks for the file to export to; Nothing when cancelled or nothing is imported.</summary>
-    Private Function AskExportPath(ByVal filter As String, ByVal ext As String, ByVal title As String) As String
-        Try
-            If dataAnalysis.fenxi_graph.Plots.Item(1).GetXData().GetLength(0) < 10 Then
-                MsgBox("请先导入数据！")
-                Return Nothing
-            End If
-        Catch ex As Exception
-            MsgBox("请先导入数据！")
-            Return Nothing
-        End Try
-        SaveFileDialog1.Filter = filter
-        SaveFileDialog1.InitialDirectory = System.IO.Directory.GetCurrentDirectory()
-        SaveFileDialog1.FileName = ""
-        SaveFileDialog1.Title = title
-        SaveFileDialog1.DefaultExt = ext
-        If SaveFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return Nothing
-        Return SaveFileDialog1.FileName
-    End Function
-
     Private Sub INTESTs数据文件inToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles INTESTs数据文件inToolStripMenuItem.Click, 保存SToolStripButton.Click
-        Dim pathSave As String = AskExportPath("数据文件(*.in)|*.in", ".in", "请指定存储数据文件的路径及文件名称：")
-        If pathSave Is Nothing Then Exit Sub
-        If Save2in(pathSave) Then
-            FileCopy(System.Windows.Forms.Application.StartupPath + "\save.in", pathSave)
-            MsgBox("数据导出成功！")
-        End If
+        dataAnalysis.IsoExport(SaveFileDialog1, False, ExportNames, ExportDes, ExportUnits)
     End Sub
 
     Private Sub MicrosoftExcelxlsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MicrosoftExcelxlsToolStripMenuItem.Click, ToolStripButton8.Click
-        Dim pathSave As String = AskExportPath("数据文件(*.xls)|*.xls", ".xls", "请指定存储文件名：")
-        If pathSave Is Nothing Then Exit Sub
-        If Save2in(pathSave) AndAlso Save2Excel(pathSave) Then
-            MsgBox("导出数据成功！")
-        Else
-            MsgBox("导出数据失败！")
-        End If
+        dataAnalysis.IsoExport(SaveFileDialog1, True, ExportNames, ExportDes, ExportUnits)
     End Sub
+
+    ''' <summary>The exported channels' names, descriptions and units, in plot order.</summary>
+    Private ReadOnly ExportNames() As String = {"CH01", "CH02", "CH03", "CH04", "CH05"}
+    Private ReadOnly ExportDes() As String = {"汽车前进车速 ", "转向盘转角 ", "侧向加速度 ", "横摆角速度 ", "车身侧倾角 "}
+    Private ReadOnly ExportUnits() As String = {"km/h", "°", "m/s^2", "°/s", "°"}
 #End Region
 End Class
