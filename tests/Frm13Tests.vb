@@ -68,16 +68,7 @@ Public Class Frm13Tests
         Ui.Run(Sub()
                    Dim f As Frm13 = Run(1, 2, 3, 4, 5, 6)
                    Assert.Equal("0.50", f.DataGridView1.Item(9, 2).Value)
-                   Dim doc As String = Path.Combine(Application.StartupPath, "report13.doc")
-                   IO.File.Delete(doc)
-                   Ui.Click(f.Button16)
-                   Dim marks As Dictionary(Of String, String) = IO.File.ReadAllLines(doc).Select(Function(l) l.Split(ControlChars.Tab)).ToDictionary(Function(a) a(0), Function(a) a(1))
-                   For r As Integer = 0 To 10
-                       For c As Integer = 0 To 9
-                           Assert.Equal(CStr(f.DataGridView1.Item(c, r).Value), marks("R" & r & "C" & c))
-                       Next
-                   Next
-                   Assert.True(IO.File.Exists(Path.Combine(Application.StartupPath, marks("pic"))))
+                   Recording.AssertIsoReport(13, f.Button16, f.DataGridView1)
                End Sub)
     End Sub
 

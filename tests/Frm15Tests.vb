@@ -53,15 +53,10 @@ Public Class Frm15Tests
     Public Sub ReportHoldsTheGrid()
         Ui.Run(Sub()
                    Dim f As Frm15 = RunBrakings()
-                   Dim doc As String = Path.Combine(Application.StartupPath, "report15.doc")
-                   IO.File.Delete(doc)
-                   Ui.Click(f.Button16)
-                   Dim marks As Dictionary(Of String, String) = IO.File.ReadAllLines(doc).Select(Function(l) l.Split(ControlChars.Tab)).ToDictionary(Function(a) a(0), Function(a) a(1))
                    For r As Integer = 0 To 3
-                       Assert.Equal(CStr(f.DataGridView1.Item(0, r).Value), marks("R" & r & "C0"))
-                       Assert.Equal("0.30", marks("R" & r & "C1"))
+                       Assert.Equal("0.30", CStr(f.DataGridView1.Item(1, r).Value))
                    Next
-                   Assert.True(IO.File.Exists(Path.Combine(Application.StartupPath, marks("pic"))))
+                   Recording.AssertIsoReport(15, f.Button16, f.DataGridView1)
                End Sub)
     End Sub
 

@@ -88,16 +88,7 @@ Public Class Frm16Tests
     Public Sub ReportHoldsTheGrid()
         Ui.Run(Sub()
                    Dim f As Frm16 = RunCycles(3)
-                   Dim doc As String = Path.Combine(Application.StartupPath, "report16.doc")
-                   IO.File.Delete(doc)
-                   Ui.Click(f.Button16)
-                   Dim marks As Dictionary(Of String, String) = IO.File.ReadAllLines(doc).Select(Function(l) l.Split(ControlChars.Tab)).ToDictionary(Function(a) a(0), Function(a) a(1))
-                   For r As Integer = 0 To 14
-                       For c As Integer = 0 To 5
-                           Assert.Equal("" & CStr(f.DataGridView1.Item(c, r).Value), marks("R" & r & "C" & c))
-                       Next
-                   Next
-                   Assert.True(IO.File.Exists(Path.Combine(Application.StartupPath, marks("pic"))))
+                   Recording.AssertIsoReport(16, f.Button16, f.DataGridView1)
                End Sub)
     End Sub
 

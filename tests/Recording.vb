@@ -53,4 +53,21 @@ Public Module Recording
                                End Sub)
         Ui.Click(menuItem)
     End Sub
+
+    ''' <summary>
+    ''' Clicks an ISO module's 生成报告 and checks that report&lt;n&gt;.doc holds every cell of its
+    ''' result grid (bookmark "R&lt;row&gt;C&lt;col&gt;") and the pasted graph (bookmark "pic").
+    ''' </summary>
+    Public Sub AssertIsoReport(ByVal n As Integer, ByVal button As Button, ByVal grid As DataGridView)
+        Dim doc As String = Path.Combine(Application.StartupPath, "report" & n & ".doc")
+        IO.File.Delete(doc)
+        Ui.Click(button)
+        Dim marks As Dictionary(Of String, String) = IO.File.ReadAllLines(doc).Select(Function(l) l.Split(ControlChars.Tab)).ToDictionary(Function(a) a(0), Function(a) a(1))
+        For r As Integer = 0 To grid.RowCount - 1
+            For c As Integer = 0 To grid.ColumnCount - 1
+                Assert.Equal("" & CStr(grid.Item(c, r).Value), marks("R" & r & "C" & c))
+            Next
+        Next
+        Assert.True(IO.File.Exists(Path.Combine(Application.StartupPath, marks("pic"))))
+    End Sub
 End Module
