@@ -119,7 +119,7 @@ Public Class Frm9
 
 #Region "曲线"
     Private Sub WaveformGraph1_CursorChanged(ByVal sender As Object, ByVal e As EventArgs) Handles WaveformGraph1.CursorChanged
-        Labelgb99.Visible = WaveformGraph1.Cursor.Handle = 65567 Or WaveformGraph1.Cursor.Handle = 65553
+        Labelgb99.Visible = WaveformGraph1.Cursor.Handle = Cursors.Hand.Handle Or WaveformGraph1.Cursor.Handle = Cursors.SizeWE.Handle
     End Sub
 
     Private Sub WaveformGraph1_MouseDown(sender As Object, e As MouseEventArgs) Handles WaveformGraph1.MouseDown
@@ -138,7 +138,7 @@ Public Class Frm9
         result.xmouse = e.X
         result.ymouse = e.Y
         ' While a cursor is dragged, the values at the nearer cursor; its Tag is what Save2in exports from.
-        If Windows.Forms.Control.MouseButtons = Windows.Forms.MouseButtons.Left And (WaveformGraph1.Cursor.Handle = 65567 Or WaveformGraph1.Cursor.Handle = 65553) Then
+        If Windows.Forms.Control.MouseButtons = Windows.Forms.MouseButtons.Left And (WaveformGraph1.Cursor.Handle = Cursors.Hand.Handle Or WaveformGraph1.Cursor.Handle = Cursors.SizeWE.Handle) Then
             Try
                 Dim xvalue, yvalue As Double
                 WaveformGraph1.Plots(0).GetDataPoint(CInt(px), xvalue, yvalue)

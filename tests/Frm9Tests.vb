@@ -45,4 +45,40 @@ Public Class Frm9Tests
                    Next
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ADraggedCursorIsReadOutAndBoundsTheExports()
+        Ui.Run(Sub()
+                   Dim f As Frm9 = TORMEREL.My.MyProject.Forms.Frm9
+                   f.Show()
+                   Recording.Import(f.所有数据ToolStripMenuItem, File, 1, 2)
+                   Dim g As NationalInstruments.UI.WindowsForms.WaveformGraph = Ui.Field(f, "WaveformGraph1")
+                   Dim r As NationalInstruments.UI.Range = g.XAxes(0).Range
+                   Dim at = Function(x As Double) (x - r.Minimum) / (r.Maximum - r.Minimum)
+                   Dim other As Integer = CInt(g.Cursors(1).XPosition)
+                   Ui.Drag(g, at(g.Cursors(0).XPosition), 0.5, at(30), 0.5)
+                   Assert.Equal(30.0, g.Cursors(0).XPosition)
+                   Dim angle As Double = 300 * Math.Cos(Math.PI * 30 / 21)
+                   Assert.True(f.Labelgb99.Visible)
+                   Assert.StartsWith("X:30.000" & vbCrLf & "dx:" & (other - 30).ToString("0.000") & vbCrLf & "转向盘转角:" & angle.ToString("0.000") & vbCrLf, f.Labelgb99.Text)
+
+                   Dim target As String = Path.Combine(Recording.Folder, "frm9.in")
+                   IO.File.Delete(target)
+                   Ui.AnswerFile(target)
+                   Ui.Click(f.INTESTs数据文件inToolStripMenuItem)
+                   Dim data(,) As Double = Nothing, n As Integer, rate As Double, sx() As Integer = Nothing, info() As String = Nothing
+                   Call New Csave().LoadFile(target, n, rate, data, sx, info)
+                   Assert.Equal(other - 30 + 1, data.GetLength(1))
+                   Assert.Equal(angle, data(0, 0), 3)
+
+                   target = Path.Combine(Recording.Folder, "frm9.xls")
+                   IO.File.Delete(target)
+                   Ui.AnswerFile(target)
+                   Ui.Click(f.MicrosoftExcelxlsToolStripMenuItem)
+                   Dim lines() As String = IO.File.ReadAllLines(target)
+                   Dim head As Integer = Array.FindIndex(lines, Function(l) l.StartsWith("序号"))
+                   Assert.Equal(other - 30 + 1, lines.Length - head - 1)
+                   Assert.Equal(angle, Val(lines(head + 1).Split(ControlChars.Tab)(2)), 2)
+               End Sub)
+    End Sub
 End Class

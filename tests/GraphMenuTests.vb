@@ -22,25 +22,6 @@ Public Class GraphMenuTests
         Return f
     End Function
 
-    ''' <summary>The client point at fractions (fx, fy) of the plot area, found through PointToVirtual.</summary>
-    Private Shared Function At(ByVal g As Graph, ByVal fx As Double, ByVal fy As Double) As Point
-        Dim v0 As PointF = g.PointToVirtual(New Point(0, 0)), v1 As PointF = g.PointToVirtual(New Point(100, 100))
-        Dim w As Double = 100 / (v1.X - v0.X), h As Double = 100 / (v0.Y - v1.Y)
-        Return New Point(CInt(-v0.X * w + fx * w), CInt(v0.Y * h - fy * h))
-    End Function
-
-    Private Shared Sub Mouse(ByVal g As Control, ByVal name As String, ByVal b As MouseButtons, ByVal p As Point)
-        GetType(Control).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, {New MouseEventArgs(b, If(name = "OnMouseMove", 0, 1), p.X, p.Y, 0)})
-    End Sub
-
-    Private Shared Sub Drag(ByVal g As Graph, ByVal fromX As Double, ByVal fromY As Double, ByVal toX As Double, ByVal toY As Double)
-        Mouse(g, "OnMouseMove", MouseButtons.None, At(g, fromX, fromY))
-        Mouse(g, "OnMouseDown", MouseButtons.Left, At(g, fromX, fromY))
-        Mouse(g, "OnMouseMove", MouseButtons.Left, At(g, (fromX + toX) / 2, (fromY + toY) / 2))
-        Mouse(g, "OnMouseMove", MouseButtons.Left, At(g, toX, toY))
-        Mouse(g, "OnMouseUp", MouseButtons.Left, At(g, toX, toY))
-    End Sub
-
     Private Shared Sub AssertRange(ByVal lo As Double, ByVal hi As Double, ByVal r As Range, ByVal tolerance As Double)
         Assert.InRange(r.Minimum, lo - tolerance, lo + tolerance)
         Assert.InRange(r.Maximum, hi - tolerance, hi + tolerance)

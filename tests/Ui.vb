@@ -90,6 +90,33 @@ Public Module Ui
         End If
     End Sub
 
+    ''' <summary>The client point at fractions (fx, fy) of a graph's plot area, found through PointToVirtual.</summary>
+    Public Function At(ByVal g As NationalInstruments.UI.WindowsForms.Graph, ByVal fx As Double, ByVal fy As Double) As Point
+        Dim v0 As PointF = g.PointToVirtual(New Point(0, 0)), v1 As PointF = g.PointToVirtual(New Point(100, 100))
+        Dim w As Double = 100 / (v1.X - v0.X), h As Double = 100 / (v0.Y - v1.Y)
+        Return New Point(CInt(-v0.X * w + fx * w), CInt(v0.Y * h - fy * h))
+    End Function
+
+    ''' <summary>
+    ''' Raises a mouse event on a control; a press and a release also set the buttons Mono reports
+    ''' as held (Control.MouseButtons), as a user's would.
+    ''' </summary>
+    Public Sub Mouse(ByVal g As Control, ByVal name As String, ByVal b As MouseButtons, ByVal p As Point)
+        If name <> "OnMouseMove" Then
+            GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUIX11").GetField("MouseState", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, If(name = "OnMouseDown", b, MouseButtons.None))
+        End If
+        GetType(Control).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, {New MouseEventArgs(b, If(name = "OnMouseMove", 0, 1), p.X, p.Y, 0)})
+    End Sub
+
+    ''' <summary>A left-button drag on a graph between fractions of its plot area.</summary>
+    Public Sub Drag(ByVal g As NationalInstruments.UI.WindowsForms.Graph, ByVal fromX As Double, ByVal fromY As Double, ByVal toX As Double, ByVal toY As Double)
+        Mouse(g, "OnMouseMove", MouseButtons.None, At(g, fromX, fromY))
+        Mouse(g, "OnMouseDown", MouseButtons.Left, At(g, fromX, fromY))
+        Mouse(g, "OnMouseMove", MouseButtons.Left, At(g, (fromX + toX) / 2, (fromY + toY) / 2))
+        Mouse(g, "OnMouseMove", MouseButtons.Left, At(g, toX, toY))
+        Mouse(g, "OnMouseUp", MouseButtons.Left, At(g, toX, toY))
+    End Sub
+
     Public Function Field(ByVal target As Object, ByVal name As String) As Object
         Dim t As Type = target.GetType()
         While t IsNot Nothing
