@@ -62,7 +62,7 @@ Partial Public Class Frm16
         Dim blnResult As Boolean
         Dim myin As New Csave
         Dim myChCmt(19) As String
-        Dim Ng As Integer = WaveformGraph1.Plots.Count
+        Dim Ng As Integer = 5 ' the five channel plots (0 to 4)
         Dim sampleRate As Double
         Dim myChInfo() As ClassCH
         Dim xindex() As Integer

@@ -102,4 +102,33 @@ Public Class Frm16Tests
                    Assert.Equal(5US, s.S164)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ExportsHoldTheFiveChannelsBetweenTheCursors()
+        Ui.Run(Sub()
+                   Dim f As Frm16 = RunCycles(0)
+                   Dim g As WaveformGraph = Ui.Field(f, "WaveformGraph1")
+                   Dim first As Integer = CInt(g.Cursors(0).Tag), count As Integer = CInt(g.Cursors(1).Tag) - first + 1
+                   Dim target As String = Path.Combine(Recording.Folder, "frm16.in")
+                   IO.File.Delete(target)
+                   Ui.AnswerFile(target)
+                   Ui.Click(f.INTESTs数据文件inToolStripMenuItem)
+                   Dim data(,) As Double = Nothing, n As Integer, rate As Double, sx() As Integer = Nothing, info() As String = Nothing
+                   Call New Csave().LoadFile(target, n, rate, data, sx, info)
+                   Assert.Equal({5, count}, {data.GetLength(0), data.GetLength(1)})
+                   For p As Integer = 0 To 4
+                       Assert.Equal(g.Plots(p).GetYData()(first + 7), data(p, 7), 3)
+                   Next
+
+                   target = Path.ChangeExtension(target, ".xls")
+                   IO.File.Delete(target)
+                   Ui.AnswerFile(target)
+                   Ui.Click(f.MicrosoftExcelxlsToolStripMenuItem)
+                   Dim lines() As String = IO.File.ReadAllLines(target)
+                   Dim head As Integer = Array.FindIndex(lines, Function(l) l.StartsWith("序号"))
+                   Assert.Equal(count, lines.Length - head - 1)
+                   Assert.Equal(g.Plots(1).GetYData()(first), Val(lines(head + 1).Split(ControlChars.Tab)(3)), 2)
+                   Assert.Equal({"数据导出成功！", "导出数据成功！"}, Ui.Messages)
+               End Sub)
+    End Sub
 End Class
