@@ -60,8 +60,10 @@ Partial Public Class Frm3
             ' Read after the move, so the label shows the new point.
             If cursorStatus = True Then
                 tmpX = WaveformGraph1.Cursors(0).XPosition
+                tmpX2 = WaveformGraph1.Cursors(1).XPosition
             Else
                 tmpX = WaveformGraph1.Cursors(1).XPosition
+                tmpX2 = WaveformGraph1.Cursors(0).XPosition
             End If
 
 

@@ -75,9 +75,10 @@ Public Class Frm3Tests
                    Dim f As Frm3 = Open()
                    Dim g As Control = DirectCast(Ui.Field(f, "WaveformGraph1"), Control)
                    CObj(g).Cursors(0).XPosition = 119
+                   CObj(g).Cursors(1).XPosition = 300
                    GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, {New KeyEventArgs(Keys.Right)})
                    Dim label As String = f.Labelgb99.Text
-                   Assert.Contains("X:120.000", label)
+                   Assert.Contains("X:120.000" & vbCrLf & "dx:180.000", label)
                    Assert.Contains("转角:20.000", label)
                    Assert.Contains("横摆角速度:8.000", label)
                End Sub)
