@@ -36,4 +36,20 @@ Public Class MainMenuTests
                    Assert.Contains("您现在安装的已经是最新版本！", Ui.Messages)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub PressesOnTheBackgroundLeaveTheMenuAnsweringAndTheRightOneOpensItsMenu()
+        Ui.Run(Sub()
+                   Ui.Answer(Of FrmSet)(Sub(s) s.Close())
+                   Dim menu As New FrmMain()
+                   menu.Show()
+                   ' Left and right press and release at (310, 250), between the panels, as Mono hands them to the form.
+                   For Each msg As Integer In {&H201, &H202, &H204, &H205}
+                       GetType(Form).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(menu, {Message.Create(menu.Handle, msg, IntPtr.Zero, New IntPtr(310 + (250 << 16)))})
+                   Next
+                   Assert.True(menu.ContextMenuStrip1.Visible)
+                   Ui.Click(menu.蛇形试验ToolStripMenuItem)
+                   Assert.Contains("该模块功能没有注册，请联系INTEST！", Ui.Messages)
+               End Sub)
+    End Sub
 End Class
