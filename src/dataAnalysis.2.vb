@@ -70,10 +70,11 @@ Partial Module dataAnalysis
         Dim f As Boolean
         If TXTpath.EndsWith(".VBO") Or TXTpath.EndsWith(".vbo") Then
             f = True
-            ' VBO rows are space separated; other formats keep the separator already in Chr_FG.
+            ' VBO rows are space separated; other files are read in the settings' format.
             Chr_FG = Space(1)
         Else
             f = False
+            NameLine2 = My.Settings.SNameLine : DataLine2 = My.Settings.SDataLine : Chr_FG = My.Settings.chr_FG
         End If
         ' Drops buffers left from an earlier import.
         origData0 = Nothing
@@ -119,8 +120,8 @@ Partial Module dataAnalysis
                     If InStr(lst, "[column names]", vbTextCompare) <> 0 Then
                         ' Both are the line after their marker: NameLine2 1-based, DataLine2
                         ' 0-based, matching how BigstA is indexed below. The loop stops at [data],
-                        ' so the rate and column names must come before it. Non-VBO files leave
-                        ' both values as they were.
+                        ' so the rate and column names must come before it. Non-VBO files take
+                        ' both values from the settings.
                         NameLine2 = i + 1
                     End If
                     If InStr(lst, "[data]", vbTextCompare) <> 0 Then

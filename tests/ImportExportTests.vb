@@ -58,6 +58,9 @@ Public Class ImportExportTests
                    Dim f As Frm1 = Module1()
                    Recording.Import(f.所有数据ToolStripMenuItem, vbo, 1, 2, 3, 4)
                    AssertShown(f, 0.05, 0, 200)
+                   ' A text file afterwards is read in the settings' format again.
+                   Recording.ImportAsSet(f.所有数据ToolStripMenuItem, Txt, 1, 2, 3, 4)
+                   AssertShown(f, Dt, 0, 200)
                End Sub)
     End Sub
 

@@ -30,6 +30,8 @@ Public Module Recording
 
     ''' <summary>The import format these files use, as the settings dialog would set it.</summary>
     Public Sub UseTabFormat()
+        Dim s As TORMEREL.My.MySettings = TORMEREL.My.MySettings.Default
+        s.SNameLine = 1 : s.SDataLine = 1 : s.chr_FG = vbTab
         dataAnalysis.NameLine2 = 1
         dataAnalysis.DataLine2 = 1
         dataAnalysis.DtLine2 = 0
@@ -44,6 +46,11 @@ Public Module Recording
     ''' </summary>
     Public Sub Import(ByVal menuItem As Object, ByVal file As String, ByVal ParamArray columns() As Integer)
         UseTabFormat()
+        ImportAsSet(menuItem, file, columns)
+    End Sub
+
+    ''' <summary>Import without setting the format first: the program reads file in the format it holds.</summary>
+    Public Sub ImportAsSet(ByVal menuItem As Object, ByVal file As String, ByVal ParamArray columns() As Integer)
         Ui.AnswerFile(file)
         Ui.Answer(Of FrmCHsel)(Sub(d)
                                    For i As Integer = 0 To columns.Length - 1

@@ -173,8 +173,16 @@ Public Module Ui
             End If
             If text IsNot Nothing Then Messages.Add(CStr(text))
             seen(f) = DateTime.MaxValue
-            ' Posted, so the timer's tick returns before the answer opens any further window.
-            pump.BeginInvoke(act)
+            ' Posted, so the timer's tick returns before the answer opens any further window. An
+            ' answer that fails closes its window, so the test goes on to fail instead of waiting.
+            pump.BeginInvoke(New MethodInvoker(Sub()
+                                                   Try
+                                                       act()
+                                                   Catch ex As Exception
+                                                       Messages.Add("answer failed: " & ex.Message)
+                                                       f.Close()
+                                                   End Try
+                                               End Sub))
         End If
     End Sub
 End Module
