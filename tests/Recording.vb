@@ -31,13 +31,10 @@ Public Module Recording
     ''' <summary>The import format these files use, as the settings dialog would set it.</summary>
     Public Sub UseTabFormat()
         Dim s As TORMEREL.My.MySettings = TORMEREL.My.MySettings.Default
-        s.SNameLine = 1 : s.SDataLine = 1 : s.chr_FG = vbTab
-        dataAnalysis.NameLine2 = 1
-        dataAnalysis.DataLine2 = 1
+        s.SNameLine = 1 : s.SDataLine = 1 : s.chr_FG = vbTab : s.AutoReadSamplerate = True
+        ' DataIn reads the lines and separator from the settings; the rate's place it keeps as FrmSet's OK copies it.
         dataAnalysis.DtLine2 = 0
         dataAnalysis.DtCol2 = 0
-        dataAnalysis.Chr_FG = vbTab
-        TORMEREL.My.MySettings.Default.AutoReadSamplerate = True
     End Sub
 
     ''' <summary>
