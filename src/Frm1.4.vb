@@ -141,6 +141,7 @@ Not Led7.Value Or Not Led8.Value Or Not Led9.Value Or Not Led10.Value
             objWord = Nothing
             XYGraph1.Visible = False
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly, "生成报告失败")
 
         End Try
 
@@ -190,6 +191,8 @@ Not Led7.Value Or Not Led8.Value Or Not Led9.Value Or Not Led10.Value
             isOrigDataPlots = True
 
         Catch ex As Exception
+            Me.Cursor = Cursors.Arrow
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly, "绘图失败")
 
         End Try
     End Sub
