@@ -392,7 +392,10 @@ Partial Public Class Frm1
             pathsave = SaveFileDialog1.FileName
             ' Save2Excel builds its sheet from save.in in the startup folder, so Save2in must run
             ' first to write the current cursor selection there.
-            If Not Save2in(pathsave) Then MsgBox("导出数据失败！")
+            If Not Save2in(pathsave) Then
+                MsgBox("导出数据失败！")
+                Exit Sub
+            End If
             If Not Save2Excel(pathsave) Then
                 MsgBox("导出数据失败！")
             Else
