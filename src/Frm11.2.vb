@@ -220,11 +220,11 @@ Partial Public Class Frm11
                 Return False
             End If
 
-            If m2 > xdata(xdata.GetUpperBound(0)) Then
-                m2 = CLng(xdata(xdata.GetUpperBound(0)))
+            If m2 > xdata.GetUpperBound(0) Then
+                m2 = xdata.GetUpperBound(0)
             End If
-            If m1 < xdata(xdata.GetLowerBound(0)) Then
-                m1 = CLng(xdata(xdata.GetLowerBound(0)))
+            If m1 < xdata.GetLowerBound(0) Then
+                m1 = xdata.GetLowerBound(0)
             End If
             ' Drops the copied X data; only the bounds are needed from here on.
             ReDim xdata(0)
@@ -252,7 +252,7 @@ Partial Public Class Frm11
             Return True
 
         Catch ex As Exception
-            ' Every failure ends here as False; callers show only a generic message or nothing.
+            ' Every failure ends here as False; callers show only a generic message.
             Return False
         End Try
 
@@ -289,6 +289,7 @@ Partial Public Class Frm11
                 FileCopy(Application.StartupPath + "\save.in", PATH)
                 MsgBox("数据导出成功！")
             Else
+                MsgBox("导出数据失败！")
                 Exit Sub
             End If
 
