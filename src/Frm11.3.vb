@@ -151,6 +151,7 @@ Partial Public Class Frm11
             isOrigDataPlots = True
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
