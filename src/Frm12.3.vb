@@ -88,8 +88,8 @@ Partial Public Class Frm12
             End If
             ' Clamping can shrink the range after the span check above, so the count is checked
             ' again below.
-            If IX2 > tyhD(tyhD.GetUpperBound(0)) Then IX2 = tyhD(tyhD.GetUpperBound(0))
-            If IX1 < tyhD(tyhD.GetLowerBound(0)) Then IX1 = tyhD(tyhD.GetLowerBound(0))
+            If IX2 > tyhD.GetUpperBound(0) Then IX2 = tyhD.GetUpperBound(0)
+            If IX1 < tyhD.GetLowerBound(0) Then IX1 = tyhD.GetLowerBound(0)
 
             ' Drops the reference to the full X array before the sample buffer is allocated.
             ReDim tyhD(0)
@@ -113,6 +113,7 @@ Partial Public Class Frm12
             SaveCsv.SaveData(tImage_double)
             Return True
         Catch ex As Exception
+            MsgBox(ex.Message)
             Return False
         End Try
 
@@ -183,6 +184,7 @@ Partial Public Class Frm12
         pathsave = SaveFileDialog1.FileName
         If Save2in(pathsave) = False Then
             MsgBox("导出数据失败！")
+            Exit Sub
         End If
         If Save2Excel(pathsave) = False Then
             MsgBox("导出数据失败！")
