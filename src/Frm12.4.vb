@@ -21,6 +21,11 @@ Partial Public Class Frm12
         Dim delayhj() As Double
 
         Select Case n
+            Case 0
+                phhj = dataAnalysis.Powerhbjsd.Clone
+                maghj = dataAnalysis.Powercxjsd.Clone
+                colhj = dataAnalysis.Powercqj.Clone
+                delayhj = dataAnalysis.Powerfxplj.Clone
             Case 1
                 ' Per run: the hbjsd array goes to chart area 0, cxjsd to 1, cqj to 2 and fxplj to
                 ' 3, matching the series names set below.
