@@ -111,18 +111,14 @@ Partial Public Class Frm13
             newArray(i, 3) = xData(i) ^ 3
         Next
         Try
-            ' If the fit throws, all coefficients become zero and a flat zero curve is plotted
-            ' instead of an error being raised.
+            ' If the fit throws, the error is passed on to the caller and no curve is plotted.
             CurveFit.GeneralLeastSquaresFit(newArray, yData, BestFitAlgorithm.FastQr, coefficencys, asqut) 'FastQR方法
             NiHe.a0 = coefficencys(0)
             NiHe.a1 = coefficencys(1)
             NiHe.a2 = coefficencys(2)
             NiHe.a3 = coefficencys(3)
         Catch ex As Exception
-            NiHe.a0 = 0
-            NiHe.a1 = 0
-            NiHe.a2 = 0
-            NiHe.a3 = 0
+            Throw
         End Try
 
         '画拟合曲线
