@@ -112,6 +112,7 @@ Public Class Frm15
                     xvalue = xCursor2
                     WaveformGraph1.Cursors(1).Tag = xCursor2
                 End If
+                WaveformGraph1.Plots(0).GetDataPoint(CInt(xvalue), xvalue, yvalue)
                 RU = RU & "X:" & xvalue.ToString("0.000") & vbCrLf
                 RU = RU & "dx:" & Math.Abs(xCursor2 - xCursor1).ToString("0.000") & vbCrLf
                 RU = RU & "车速:" & yvalue.ToString("0.000") & vbCrLf
@@ -228,6 +229,7 @@ Public Class Frm15
             save.SaveData(datasave, 0)
             Return True
         Catch ex As Exception
+            MsgBox(ex.Message)
             Return False
         End Try
 
@@ -288,9 +290,10 @@ Public Class Frm15
         End If
         Dim fpathSave As String = SaveFileDialog1.FileName
 
-        ' Save2Excel still runs after a failed Save2in and reads whatever save.in holds.
+        ' Save2Excel runs only after Save2in succeeds, so it reads the current save.in.
         If Save2in(fpathSave) = False Then
             MsgBox("导出数据失败！")
+            Exit Sub
         End If
 
         If Save2Excel(fpathSave) = False Then
@@ -646,7 +649,7 @@ Public Class Frm15
     Public Sub ShowResult(ByVal index As Integer)
         Dim data(-1, -1) As Double
         Dim rterr, rif, y0 As Double
-        If Led1.Value = False Then
+        If (index = 1 AndAlso Led1.Value = False) OrElse (index = 2 AndAlso Led2.Value = False) OrElse (index = 3 AndAlso Led3.Value = False) Then
             MsgBox("请显识别数据")
         Else
             dataAnalysis.GetData(index, data)
