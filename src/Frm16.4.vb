@@ -208,7 +208,10 @@ Partial Public Class Frm16
 
         ' Save2in has to run before Save2Excel, because that is what refreshes save.in with the
         ' current cursor selection.
-        If Not Save2in(strName) Then MsgBox("导出数据失败！") '需要千万小心，否则会导致软件运行速度大幅度变慢
+        If Not Save2in(strName) Then
+            MsgBox("导出数据失败！") '需要千万小心，否则会导致软件运行速度大幅度变慢
+            Exit Sub
+        End If
         If Not Save2Excel(strName) Then
             MsgBox("导出数据失败！") '需要千万小心，否则会导致软件运行速度大幅度变慢
         Else
