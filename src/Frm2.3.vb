@@ -54,7 +54,7 @@ Partial Public Class Frm2
             ' This block needs at least 6 plots and 2 cursors. Otherwise an exception is caught
             ' and the label keeps its old text.
             Try
-                Dim x1, y1 As Double
+                Dim x1, y1, xs As Double
                 Dim x2, x3 As Integer
                 ' Plot 0 is sampled at the mouse. Its x is used only to pick whichever of the two
                 ' graph cursors is nearer.
@@ -70,6 +70,7 @@ Partial Public Class Frm2
                     x1 = x3
                     WaveformGraph1.Cursors(1).Tag = x3
                 End If
+                WaveformGraph1.Plots(0).GetDataPoint(x1, xs, y1)
                 Labstr = Labstr & "X:" & x1.ToString("0.000") & vbCrLf
                 Labstr = Labstr & "dx:" & Math.Abs(x3 - x2).ToString("0.000") & vbCrLf
                 Labstr = Labstr & "车速:" & y1.ToString("0.000") & vbCrLf
