@@ -137,6 +137,7 @@ Partial Public Class Frm2
                 wordapp = Nothing
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -226,7 +227,7 @@ Partial Public Class Frm2
             isOrigDataPlots = True
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
