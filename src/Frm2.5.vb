@@ -276,7 +276,7 @@ Partial Public Class Frm2
     End Sub
     ''' <summary>
     ''' Builds the vendor-format export from the samples between the two fenxi_graph cursors. Any
-    ''' exception returns False without a message.
+    ''' exception shows its message and returns False.
     ''' </summary>
     Private Function Save2in(ByVal pathsave As String) As Boolean
         Dim bi1 As Long
@@ -416,6 +416,7 @@ Partial Public Class Frm2
             Save2in = True
 
         Catch ex As Exception
+            MsgBox(ex.Message, , "导出数据失败")
             Save2in = False
         End Try
 
@@ -445,10 +446,11 @@ Partial Public Class Frm2
             Exit Sub
         Else
             mfilename = Me.SaveFileDialog1.FileName
-            ' A failed Save2in is reported but does not stop Save2Excel, which reads whatever
-            ' save.in the program folder then holds. The user can see two messages.
+            ' A failed Save2in is reported and stops the export, since Save2Excel reads the
+            ' save.in that Save2in writes in the program folder.
             If Not (Save2in(mfilename)) Then   'xls文件导出需要使用
                 MsgBox("导出数据失败！")
+                Exit Sub
             End If
             If Not Save2Excel(mfilename) Then
                 MsgBox("导出数据失败！")
