@@ -176,7 +176,7 @@ Partial Public Class Frm3
         Dim str As String
         Dim fs = SaveFileDialog1.FileName
         str = vbCrLf & "[转角脉冲输入]" & vbCrLf & "[左转]" & vbCrLf & "f: " & Trim(TextBox76.Text) & vbCrLf & "d: " & Trim(TextBox80.Text) & vbCrLf & "a: " & Trim(TextBox78.Text)
-        str = str & vbCrLf & "[右转]" & vbCrLf & "f: " & Trim(TextBox78.Text) & vbCrLf & "d: " & Trim(TextBox80.Text) & vbCrLf & "a: " & Trim(TextBox78.Text)
+        str = str & vbCrLf & "[右转]" & vbCrLf & "f: " & Trim(TextBox77.Text) & vbCrLf & "d: " & Trim(TextBox81.Text) & vbCrLf & "a: " & Trim(TextBox79.Text)
 
         Try
             ' The settings are appended, so saving to an existing file adds another block rather
