@@ -29,12 +29,12 @@ Partial Public Class Frm3
                         Dim y As Double()
                         y = mag1
                         ' The Led is found by name in GroupBox1. A missing control or failed cast
-                        ' throws, and the empty Catch swallows it, leaving the graph partly drawn.
+                        ' throws, and the Catch reports it in a message, leaving the graph partly drawn.
                         led1 = GroupBox1.Controls.Item("Led" & 1)
                         If led1.Value Then
                             ' PlotY draws 31 samples from index 0 with x starting at 0 and
                             ' stepping 0.1, giving 0.0 to 3.0 Hz. Arrays shorter than 31 points
-                            ' make this call throw, and the Catch below hides it.
+                            ' make this call throw, and the Catch below reports it.
                             Me.WaveformGraph2.Plots(0).PlotY(y, 0, 31, 0, 0.1)
                         End If
                         y = Mag2
@@ -111,7 +111,7 @@ Partial Public Class Frm3
                     End If
             End Select
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly, "绘图失败")
         End Try
     End Sub
 
@@ -237,7 +237,7 @@ Partial Public Class Frm3
             isOrigDataPlots = True
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly, "绘图失败")
         End Try
     End Sub
 
