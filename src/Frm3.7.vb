@@ -248,8 +248,8 @@ Partial Public Class Frm3
                 MsgBox("选择的有效数据量太小，请重新设置！")
                 Return False
             End If
-            If POINTend > TimeSet(TimeSet.GetUpperBound(0)) Then POINTend = TimeSet(TimeSet.GetUpperBound(0))
-            If POINTstart < TimeSet(TimeSet.GetLowerBound(0)) Then POINTstart = TimeSet(TimeSet.GetLowerBound(0))
+            If POINTend > TimeSet.GetUpperBound(0) Then POINTend = TimeSet.GetUpperBound(0)
+            If POINTstart < TimeSet.GetLowerBound(0) Then POINTstart = TimeSet.GetLowerBound(0)
             '计算需要存到INTEST数据文件srcdata的矩阵
             ReDim TimeSet(0)
             Dim nn As Long
