@@ -196,7 +196,7 @@ Partial Public Class Frm5
             Clipboard.Clear()
             Clipboard.SetImage(WaveformGraph1.ToImage())
 
-            Wrange = Wdoc.Bookmarks("pic0").Range
+            Wrange.Collapse(0)
             Wrange.paste()
             Button14_Click(Nothing, Nothing) '绘制调幅度曲线
             Clipboard.Clear()
@@ -206,7 +206,7 @@ Partial Public Class Frm5
             WaveformGraph1.PlotAreaColor = Color.Black
             WaveformGraph1.Plots(1).LineColor = Color.Yellow
             '//如果有多个图，逐步插入。使用多个书签，分别命名为pic0,pic1,pic2
-            Wrange = Wdoc.Bookmarks("pic0").Range
+            Wrange.Collapse(0)
             ' This pastes the curve captured before the colours were restored. The DrawMS(n) image
             ' then goes to pic n, for n from 1 to 3.
             Wrange.paste()
@@ -254,8 +254,8 @@ Partial Public Class Frm5
 
         Catch ex As Exception
             ' Every failure, such as a missing template, a missing bookmark or a file in use,
-            ' shows this same message. Any Word window already opened is left open.
-            MsgBox("报告生成失败，请关闭所有的WORD文档后重试！")
+            ' shows this message with the error detail. Any Word window already opened is left open.
+            MsgBox("报告生成失败，请关闭所有的WORD文档后重试！" & vbCrLf & ex.Message)
         End Try
 
 

@@ -2,8 +2,9 @@
 ' can't be had here. CreateObject("Word.Application") makes this class. A template is a plain
 ' text file listing its bookmarks, one name per line; Open fails when the file is missing,
 ' Bookmarks fails for a name the template doesn't hold. SaveAs writes one "name<TAB>value" line
-' per bookmark; a pasted picture is saved beside the document as "<document>_<bookmark>.png" and
-' its file name is the bookmark's value.
+' per bookmark; a pasted picture is saved beside the document as "<document>_<bookmark>.png", a
+' second one pasted after it (Collapse) as "<document>_<bookmark>_2.png" and so on, and the
+' bookmark's value lists their file names.
 Imports System.IO
 Imports System.Runtime.InteropServices
 Imports System.Windows.Forms
@@ -43,10 +44,11 @@ Namespace Word
             For Each name As String In names
                 Dim r As Range = marks(name)
                 Dim value As String = r.Text
-                If r.Picture IsNot Nothing Then
-                    value = System.IO.Path.GetFileNameWithoutExtension(path) & "_" & name & ".png"
-                    r.Picture.Save(System.IO.Path.Combine(System.IO.Path.GetDirectoryName(path), value), Drawing.Imaging.ImageFormat.Png)
-                End If
+                For k As Integer = 0 To r.Pictures.Count - 1
+                    Dim picture As String = System.IO.Path.GetFileNameWithoutExtension(path) & "_" & name & If(k = 0, "", "_" & (k + 1)) & ".png"
+                    r.Pictures(k).Save(System.IO.Path.Combine(System.IO.Path.GetDirectoryName(path), picture), Drawing.Imaging.ImageFormat.Png)
+                    value = If(k = 0, picture, value & " " & picture)
+                Next
                 lines.Add(name & vbTab & value)
             Next
             File.WriteAllLines(path, lines)
@@ -63,15 +65,24 @@ Namespace Word
 
     Public Class Range
         Public Property Text As String = ""
-        Friend Picture As Drawing.Image
+        Friend ReadOnly Pictures As New List(Of Drawing.Image)
+        Private insertAt As Integer = -1
 
-        ''' <summary>Puts what the clipboard holds here: a picture, else its text.</summary>
+        ''' <summary>Puts what the clipboard holds here: a picture, else its text. A picture replaces
+        ''' the range's pictures unless Collapse has made the range a point before or after them.</summary>
         Public Sub Paste()
             If Clipboard.ContainsImage() Then
-                Picture = If(Clipboard.GetImage(), HeldImage())
+                If insertAt < 0 Then Pictures.Clear() : insertAt = 0
+                Pictures.Insert(insertAt, If(Clipboard.GetImage(), HeldImage()))
             Else
                 Text = Clipboard.GetText()
             End If
+            insertAt = -1
+        End Sub
+
+        ''' <summary>Makes the range a point at its end (0, wdCollapseEnd) or its start (1).</summary>
+        Public Sub Collapse(ByVal direction As Integer)
+            insertAt = If(direction = 1, 0, Pictures.Count)
         End Sub
 
         ' Mono's X11 clipboard reports an image but hands none back; it keeps the one set in-process.

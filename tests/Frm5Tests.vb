@@ -63,6 +63,8 @@ Public Class Frm5Tests
                    Assert.Contains("avgV3" & vbTab & "10.00", report)
                    Assert.Contains("avgF" & vbTab & "17.50", report)
                    Assert.True(IO.File.Exists(Path.Combine(Application.StartupPath, "report5_pic1.png")))
+                   ' The three amplitude curves follow one another at pic0.
+                   Assert.Contains("pic0" & vbTab & "report5_pic0.png report5_pic0_2.png report5_pic0_3.png", report)
                    Ui.Click(f.保存ToolStripMenuItem)
                    Ui.AnswerFile(chosen)
                    Ui.Click(f.另存为ToolStripMenuItem)
