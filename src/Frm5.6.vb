@@ -132,6 +132,7 @@ Partial Public Class Frm5
         mystring = SaveFileDialog1.FileName()
         If Save2in(mystring) = False Then
             MsgBox("导出数据失败！")
+            Exit Sub
         End If
         If Save2Excel(mystring) = False Then
             MsgBox("导出数据失败！")
@@ -278,8 +279,10 @@ Partial Public Class Frm5
                 If cursorStatus Then
                     ' CInt rounds the cursor position to the nearest point index.
                     xIndex = CInt(WaveformGraph1.Cursors(0).XPosition)
+                    If WaveformGraph1.Cursors.Count > 1 Then refIndex = CInt(WaveformGraph1.Cursors(1).XPosition)
                 Else
                     xIndex = CInt(WaveformGraph1.Cursors(1).XPosition)
+                    refIndex = CInt(WaveformGraph1.Cursors(0).XPosition)
                 End If
                 ' An index out of range, or fewer than three plots, is swallowed here and the
                 ' label keeps its previous text.
