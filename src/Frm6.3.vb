@@ -170,9 +170,6 @@ Partial Public Class Frm6
                     If r(i) = 0 And i > 0 Then Acm(i) = Acm(i - 1)
                     AyADJ(i) = Math.Abs(an(i))  'ay绝对值
                 End If
-                ' This replaces the |ay| written above, so in this branch the binning runs on V²
-                ' rather than on ay.
-                AyADJ(i) = (V(i) ^ 2)
                 ' Normalised to R/R0, matching the axis captions.
                 Acm(i) = Acm(i) / Rey0
             Next i
@@ -189,9 +186,9 @@ Partial Public Class Frm6
 
         For i = 0 To AvgAyOut.GetUpperBound(0) - 100
             polyFit2_x(i, 0) = 1
-            polyFit2_x(i, 1) = AvgAyOut(i)
-            polyFit2_x(i, 2) = AvgAyOut(i) ^ 2
-            polyFit2_x(i, 3) = AvgAyOut(i) ^ 3
+            polyFit2_x(i, 1) = AvgAyOut(i + 100)
+            polyFit2_x(i, 2) = AvgAyOut(i + 100) ^ 2
+            polyFit2_x(i, 3) = AvgAyOut(i + 100) ^ 3
 
             y(i) = AyCut(i + 100)
         Next
@@ -204,7 +201,7 @@ Partial Public Class Frm6
         Dim Ayy(999) As Double
         Dim ii As Long = 1000
         For i = 0 To 999
-            Ax(i) = i * 0.001
+            Ax(i) = i * 0.01
             Ayy(i) = p(0) + p(1) * Ax(i) + p(2) * Ax(i) ^ 2 + p(3) * Ax(i) ^ 3
             ' Dividing by the constant term makes the curve start at 1 at ay = 0.
             If p(0) <> 0 Then Ayy(i) = Ayy(i) / p(0)
