@@ -299,6 +299,7 @@ Partial Public Class Frm6
             isOrigDataPlots = True
 
         Catch ex As Exception
+            MsgBox("请检查是否已经导入数据，并进行了分析计算！" + vbCrLf + ex.Message)
         End Try
     End Sub
 
