@@ -327,6 +327,7 @@ Partial Public Class Frm6
         ' Save2Excel reads back the save.in that this call writes, so Save2in must run first.
         If Not Save2in(ptah) Then
             MsgBox("导出数据失败！")
+            Exit Sub
         End If
         If Not Save2Excel(ptah) Then
             MsgBox("导出数据失败！")
