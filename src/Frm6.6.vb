@@ -60,6 +60,7 @@ Partial Public Class Frm6
                     ' 3. An index outside the data throws, and the catch leaves the label as it
                     ' was.
                     WaveformGraph1.Plots(1).GetDataPoint(ix, iy, d1)
+                    If cursorStatus Then d2 = CInt(.Cursors(1).XPosition) Else d2 = CInt(.Cursors(0).XPosition)
                     labelg_x += "X:" + ix.ToString("0.000") + vbCrLf
                     labelg_x += "dx:" + Math.Abs(d2 - ix).ToString("0.000") + vbCrLf
                     labelg_x += "车速:" + d1.ToString("0.000") + vbCrLf
