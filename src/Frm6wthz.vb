@@ -141,11 +141,11 @@ Partial Public Class Frm6
                 ' out before y02 is reused below.
                 WaveformGraph1.Plots(1).GetDataPoint(x, x02, y02)
                 '-----确定最近的光标位置-----
-                Dim n01 As Integer = WaveformGraph1.Cursors(0).XPosition
-                Dim n02 As Integer = WaveformGraph1.Cursors(1).XPosition
+                Dim n01 As Double = WaveformGraph1.Cursors(0).XPosition
+                Dim n02 As Double = WaveformGraph1.Cursors(1).XPosition
                 ' The readout snaps to whichever cursor is nearer the speed sample under the
-                ' pointer. On an exact tie the second cursor wins. The Integer conversion rounds
-                ' both positions to whole X units.
+                ' pointer. On an exact tie the second cursor wins. Both positions keep their
+                ' fractional X values.
                 If Math.Abs(n01 - x02) < Math.Abs(n02 - x02) Then
                     x02 = n01
                     WaveformGraph1.Cursors(0).Tag = n01
