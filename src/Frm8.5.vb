@@ -140,6 +140,9 @@ Partial Public Class Frm8
             Else
                 xori = CInt(WaveformGraph1.Cursors(1).XPosition)
             End If
+            If g.Cursors.Count > 1 Then
+                position = CInt(g.Cursors(If(cursorStatus, 1, 0)).XPosition)
+            End If
 
 
             ' Any failure, such as a missing plot or an index outside the data, leaves the
