@@ -367,7 +367,19 @@ Public Class FrmCHsel
             Case 5
                 getPn = 3
             Case 6
+                getPn = 4
+            Case 8
+                getPn = 5
+            Case 9, 10
+                getPn = 2
+            Case 11, 12, 13
+                getPn = 6
+            Case 14
+                getPn = 5
+            Case 15
                 getPn = 3
+            Case 16
+                getPn = 5
         End Select
     End Function
     ''' <summary>

@@ -104,6 +104,26 @@ Public Class Frm16Tests
     End Sub
 
     <Fact>
+    Public Sub ImportAsksForEveryChannelSlotItShows()
+        Ui.Run(Sub()
+                   Dim f As Frm16 = TORMEREL.My.MyProject.Forms.Frm16
+                   f.Show()
+                   Recording.UseTabFormat()
+                   Ui.AnswerFile(File)
+                   Ui.Answer(Of FrmCHsel)(Sub(d)
+                                              For i As Integer = 1 To 4
+                                                  d.GroupBox1.Controls("TextBox" & i).Text = CStr(d.ListBox1.Items(i))
+                                              Next
+                                              d.TextBox5.Text = ""
+                                              d.OK_Button.PerformClick()
+                                              d.Cancel_Button.PerformClick()
+                                          End Sub)
+                   Ui.Click(f.所有数据ToolStripMenuItem)
+                   Assert.Equal({"还有参数没有选择，请检查！"}, Ui.Messages)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ExportsHoldTheFiveChannelsBetweenTheCursors()
         Ui.Run(Sub()
                    Dim f As Frm16 = RunCycles(0)
