@@ -592,21 +592,21 @@ Public Class FrmFilter
                 Dim Re(Gdata.GetUpperBound(0)) As Double
                 ReDim data2(Gdata.GetUpperBound(0))
 
-                ' Re holds the imaginary parts and data2 the magnitudes of each point.
+                ' Re holds the imaginary parts and data2 the real parts of each point.
                 For i As Long = 0 To Gdata.GetLength(0) - 1
                     Re(i) = Gdata(i).Imaginary
-                    data2(i) = Gdata(i).Magnitude
+                    data2(i) = Gdata(i).Real
                 Next i
-                ' Combo index 0 filters Re, 1 filters data2, and 2 filters both. Index 3 leaves
-                ' both unchanged. This branch has no zero-phase pass and no linear step.
+                ' Combo index 1 filters data2 (X), 2 filters Re (Y), and 0 or 3 filters both.
+                ' This branch has no zero-phase pass and no linear step.
                 Select Case ComboBox1.SelectedIndex
-                    Case 0
+                    Case 0, 3
                         Re = filter.FilterData(Re)
+                        data2 = filter.FilterData(data2)
                     Case 1
                         data2 = filter.FilterData(data2)
                     Case 2
                         Re = filter.FilterData(Re)
-                        data2 = filter.FilterData(data2)
                 End Select
                 ' ComposeArray takes data2 as the real parts and Re as the imaginary parts.
                 Gdata = ComplexDouble.ComposeArray(data2, Re)
