@@ -456,7 +456,7 @@ Public Class FrmMain
 
             d2 = CDate("#" & s & "#")
             ' newdate receives the later of the two dates. The result is True only when the remote
-            ' date is strictly later, and any exception falls through to the default False.
+            ' date is strictly later, and any exception is passed on to the caller.
             If d2 >= d1 Then
                 newdate = d2
                 Return False
@@ -467,7 +467,7 @@ Public Class FrmMain
             End If
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
 

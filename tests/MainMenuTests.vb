@@ -31,9 +31,9 @@ Public Class MainMenuTests
                    Assert.Contains("注册失败！" & vbCrLf & "许可文件非法或已过期！", Ui.Messages)
                    Assert.NotNull(menu.Panel1.BackgroundImage)
 
-                   ' The update check can't reach the vendor's server and says so as coded.
+                   ' The update check can't reach the vendor's server and says so.
                    Ui.Click(menu.检查更新ToolStripMenuItem)
-                   Assert.Contains("您现在安装的已经是最新版本！", Ui.Messages)
+                   Assert.Contains(Ui.Messages, Function(m) m.StartsWith("没有连接到网络！"))
                End Sub)
     End Sub
 
