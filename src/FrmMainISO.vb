@@ -374,6 +374,7 @@ Public Class FrmMainISO
                 Return (True)
             End If
         Catch ex As Exception
+            Throw
 
         End Try
     End Function
