@@ -90,6 +90,7 @@ Partial Module dataAnalysis
         Else
             upNiheXS = DOLine_nihe(ciUp, cyUp)
         End If
+        Return True
 
 
     End Function
