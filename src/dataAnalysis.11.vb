@@ -48,13 +48,13 @@ Partial Module dataAnalysis
                 End If
             Next
             U1 = 0
-            ' Needs at least meip + 20 samples. meip stays 0 if no speed reaches Lab6_Vfrom.
-            For i = meip To meip + 19 Step 1
+            ' Averages up to 20 samples from meip. meip stays 0 if no speed reaches Lab6_Vfrom.
+            For i = meip To Math.Min(meip + 19, nl - 1) Step 1
                 ' km/h to m/s over steering in radians. A zero steering sample gives Infinity
                 ' here, not an exception.
                 U1 = U1 + Math.Abs(v(i) / 3.6 / (r(i) * Math.PI / 180))
             Next
-            U1 = U1 / 20
+            U1 = U1 / (Math.Min(meip + 19, nl - 1) - meip + 1)
             ReDim VV(nl - meip - 1), AA(nl - meip - 1), AX2(nl - meip - 1)
             j2 = 0
             For i = meip To nl - 1 Step 1
@@ -107,7 +107,7 @@ Partial Module dataAnalysis
             yd2(i) = Ay(i + nm)
         Next
         NationalInstruments.Analysis.Math.CurveFit.GeneralLeastSquaresFit(Xd2, yd2, Analysis.Math.BestFitAlgorithm.None, fg, U)
-        Dim X(1000), Y(1000) As Double
+        Dim X(999), Y(999) As Double
         For i = 0 To 999
             ' The grid runs from 0 to 9.99 in steps of 0.01, so index k is X = k × 0.01.
             X(i) = i * 0.01
