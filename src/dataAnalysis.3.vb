@@ -25,15 +25,15 @@ Partial Module dataAnalysis
         End If
 
         Dim index_range1 As Long, index_range2 As Long, index_range3 As Long
-        ' Cursor X positions are converted to Long and used directly as point indices into the
+        ' Cursor X positions are converted to point indices into the
         ' plots.
-        index_range1 = fenxi_graph.Cursors.Item(0).XPosition
-        index_range2 = fenxi_graph.Cursors.Item(1).XPosition
+        index_range1 = ToPointIndex(fenxi_graph.Cursors.Item(0).XPosition)
+        index_range2 = ToPointIndex(fenxi_graph.Cursors.Item(1).XPosition)
 
         ' Only project 4 uses a third cursor. For the others index_range3 duplicates index_range2,
         ' so the sort only orders the first two.
         If project_index = 4 Then '不确定
-            index_range3 = fenxi_graph.Cursors.Item(2).XPosition
+            index_range3 = ToPointIndex(fenxi_graph.Cursors.Item(2).XPosition)
         Else
             index_range3 = index_range2
         End If
@@ -53,21 +53,21 @@ Partial Module dataAnalysis
         Dim time_data() As Double
         time_data = fenxi_graph.Plots(0).GetXData
 
+        If index_range3 > time_data.GetUpperBound(0) Then
+            index_range3 = time_data.GetUpperBound(0)
+        End If
+
+        If index_range2 > time_data.GetUpperBound(0) Then
+            index_range2 = time_data.GetUpperBound(0)
+        End If
+
+        If index_range1 < time_data.GetLowerBound(0) Then
+            index_range1 = time_data.GetLowerBound(0)
+        End If
+
         If index_range2 - index_range1 < 10 Then
             MsgBox("选择的有效数据量太小，请重新设置！")
             Exit Sub
-        End If
-
-        If index_range3 > time_data(time_data.GetUpperBound(0)) Then
-            index_range3 = time_data(time_data.GetUpperBound(0))
-        End If
-
-        If index_range2 > time_data(time_data.GetUpperBound(0)) Then
-            index_range2 = time_data(time_data.GetUpperBound(0))
-        End If
-
-        If index_range1 < time_data(time_data.GetLowerBound(0)) Then
-            index_range1 = time_data(time_data.GetLowerBound(0))
         End If
 
         ' Only the bounds were needed, so the x data is dropped.
@@ -268,6 +268,11 @@ Partial Module dataAnalysis
             MsgBox("计算错误，请检查数据的正确性！" & vbCrLf & ex.Message)
         End Try
     End Sub
+
+    Private Function ToPointIndex(ByVal x As Double) As Long
+        Dim xs() As Double = fenxi_graph.Plots(0).GetXData
+        Return CLng((x - xs(0)) / (xs(1) - xs(0)))
+    End Function
 
 #Region "公用函数"
     ''' <summary>
