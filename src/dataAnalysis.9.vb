@@ -165,7 +165,8 @@ Partial Module dataAnalysis
             ' negative sample gives NaN.
             db(i) = 20 * System.Math.Log10(xdata(i))
         Next
-        db = ArrayOperation.LinearEvaluation1D(db, 1, -3)
+        db = ArrayOperation.LinearEvaluation1D(db, 1, -(db(0) - 3))
+        AbsDataAarray(db)
         Dim idx As Integer = ArrayOperation.GetIndexOfMin(db)
         ' Index i is 0.2 + 0.1·i Hz (CalSPZX keeps the bins from 0.2 Hz on), so index 23 returns 2.5.
         GetFof3dbcxjsdzy = (idx + 2) * 0.1

@@ -47,6 +47,8 @@ Public Class Frm12Tests
                    Next
                    ' A first-order system peaks at the lowest frequency kept, 0.2 Hz.
                    Assert.Equal("0.20", f.DataGridView1.Item(1, 7).Value)
+                   ' The lateral acceleration gain falls 3 dB below its 0.2 Hz estimate by 0.7 Hz.
+                   Assert.Equal("0.70", f.DataGridView1.Item(1, 9).Value)
                    Ui.Click(f.第一次ToolStripMenuItem1) ' 横摆角速度频率响应特性
                    Assert.InRange(f.Chart1.Series(0).Points(8).YValues(0), 0.139, 0.144) ' 0.2/√2
                    Assert.InRange(f.Chart1.Series(2).Points(8).YValues(0), 0.99, 1) ' coherence
