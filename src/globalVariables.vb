@@ -151,7 +151,7 @@ Public Class ClassCH
                     Value = x
             End Select
             If Enablemxb Then
-                Value = x * M + B
+                Value = Value * M + B
             End If
         End If
     End Sub
@@ -213,7 +213,7 @@ Public Class ClassCH
     Public Sub CalArray(ByRef Array0 As Double(,))
         ' The order is fixed: scale by a, Ik and Ib first, then M and B, then subtract Zero
         ' last in every case.
-        Select Case FNmodule
+        Select Case Val(FNmodule)
             Case 2
                 Array0 = NationalInstruments.Analysis.Math.ArrayOperation.LinearEvaluation2D(Array0, (Ik / a), Ib)
             Case 3
