@@ -154,19 +154,19 @@ Module ioModule
             ReDim dat(15)
             dat(0) = &H55 : dat(1) = &H55
             dat(2) = 0 : dat(3) = &H8A : dat(4) = 7 : dat(5) = &H21 : dat(6) = 5 : dat(7) = 4 : dat(8) = 2
-            dat(9) = 5 : dat(10) = 0 : dat(11) = &H25 : dat(12) = 0 : dat(13) = &HE7 : dat(14) = &H66 : dat(15) = &H66
+            dat(9) = 5 : dat(10) = 0 : dat(11) = &H25 : dat(12) = 0 : dat(13) = &HE7 : dat(14) = &H99 : dat(15) = &H99
             d33 = 15
         End If
         u1 = -1
         u2 = -1
         For u = 0 To d33 - 1
-            ' Later matches overwrite earlier ones, so the last 55 55 and the last 99 99 in the
-            ' buffer decide the frame. u2 points at the second 99.
-            If dat(u) = &H55 And dat(u + 1) = &H55 Then u1 = u
+            ' The first 55 55 and the last 99 99 in the buffer decide the frame. u2 points at the
+            ' second 99.
+            If u1 = -1 And dat(u) = &H55 And dat(u + 1) = &H55 Then u1 = u
             If dat(u) = &H99 And dat(u + 1) = &H99 Then u2 = u + 1
         Next
-        ' The shortest frame, with no payload, spans 12 bytes, so u2 - u1 must be at least 11.
-        If (u2 - u1) < 11 Or u2 = 0 Or u1 = -1 Then
+        ' The shortest frame, with no payload, spans 11 bytes, so u2 - u1 must be at least 10.
+        If (u2 - u1) < 10 Or u2 = 0 Or u1 = -1 Then
             IOread = "-400" '-400是数据长度不对
             GoTo 101
         End If
