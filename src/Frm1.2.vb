@@ -181,6 +181,7 @@ Partial Public Class Frm1
                 End If
                 s1 &= "X:" & x.ToString("0.000") & vbCrLf
                 s1 &= "dx:" & Math.Abs(x2 - x11).ToString("0.000") & vbCrLf
+                WaveformGraph1.Plots(0).GetDataPoint(x, x, y)
                 s1 &= "转角:" & y.ToString("0.000") & vbCrLf
                 WaveformGraph1.Plots(1).GetDataPoint(x, x, y)
                 s1 &= "横摆角速度:" & y.ToString("0.000") & vbCrLf

@@ -84,7 +84,7 @@ Partial Public Class Frm11
                 End If
                 Stro = Stro + "X:" + xd.ToString("0.000") + vbCrLf
                 Stro = Stro + "dx:" + Math.Abs(tmpx2 - tmpx1).ToString("0.000") + vbCrLf '增加dx，主要用于确定库时间等
-
+                WaveformGraph1.Plots.Item(0).GetDataPoint(CInt(xd), xd, yd) '准换成插入（伪）
                 Stro = Stro + "汽车前进车速:" + _
                     yd.ToString("0.000") + vbCrLf
 

@@ -117,7 +117,7 @@ Partial Public Class Frm12
         ' two values checked in CursorChanged.
         If Control.MouseButtons = System.Windows.Forms.MouseButtons.Left And (WaveformGraph1.Cursor.Handle = Cursors.Hand.Handle Or WaveformGraph1.Cursor.Handle = Cursors.SizeWE.Handle) Then
             Try
-                ' p2 holds plot 0 at the mouse x. The later plots are read at the cursor x chosen
+                ' p1 is plot 0's x at the mouse. Every plot is then read at the cursor x chosen
                 ' below.
                 WaveformGraph1.Plots(0).GetDataPoint(valuex, p1, p2)
                 Dim cursor1, cursor2 As Integer
@@ -135,7 +135,7 @@ Partial Public Class Frm12
                 End If
                 tempstring = tempstring + "X:" + p1.ToString("0.000") + vbCrLf
                 tempstring = tempstring + "dx:" + Math.Abs(cursor2 - cursor1).ToString("0.000") + vbCrLf
-
+                WaveformGraph1.Plots(0).GetDataPoint(p1, p1, p2)
                 tempstring = tempstring + "汽车前进车速:" + p2.ToString("0.000") + vbCrLf
                 ' p1 is passed as input and output, so each following plot is read at the x
                 ' returned by the previous call.

@@ -109,6 +109,7 @@ Partial Public Class Frm13
                 End If
                 ss = ss + "X:" + x.ToString("0.000") + vbCrLf
                 ss = ss + "dx:" + Math.Abs(n2 - n1).ToString("0.000") + vbCrLf
+                WaveformGraph1.Plots(0).GetDataPoint(x, x, y)
                 ss = ss + "汽车前进车速:" + y.ToString("0.000") + vbCrLf
                 WaveformGraph1.Plots(1).GetDataPoint(x, x, y)
                 ss = ss + "转向盘转角:" + y.ToString("0.000") + vbCrLf

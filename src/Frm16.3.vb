@@ -115,8 +115,8 @@ Partial Public Class Frm16
                 Dim xxx As Double
                 Dim yyy As Double
                 Dim c1, c2 As Integer
-                ' This reads plot 0 (speed) at the mouse X. xxx is overwritten by the cursor
-                ' position just below.
+                ' This reads plot 0 (speed) at the mouse X to find the nearer cursor. xxx is
+                ' overwritten by the cursor position just below.
                 WaveformGraph1.Plots(0).GetDataPoint(xvalue, xxx, yyy)
                 ' These are stored as Integer, so cursor positions are rounded to whole X units
                 ' before the nearest-cursor test and before dx is computed.
@@ -136,7 +136,7 @@ Partial Public Class Frm16
                 str1 &= "X:" & xxx.ToString("0.000") & vbCrLf
 
                 str1 &= "dx:" & Math.Abs(c2 - c1).ToString("0.000") & vbCrLf
-
+                WaveformGraph1.Plots(0).GetDataPoint(xxx, xxx, yyy)
                 str1 &= "车速:" & yyy.ToString("0.000") & vbCrLf
                 ' xxx is both input and output here and in the next reads, so each plot is read at
                 ' the X that the previous call returned.

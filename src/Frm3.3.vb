@@ -98,8 +98,8 @@ Partial Public Class Frm3
             ' Any exception, such as an index outside the plot data, is swallowed, and the label
             ' keeps its previous text.
             Try
-                ' The speed value is read from plot 0 at the pointer's own index. xPos is then
-                ' replaced by the chosen cursor's index.
+                ' Plot 0 is read at the pointer's own index to find the nearer cursor. xPos is then
+                ' replaced by the chosen cursor's index, where the speed is read.
                 WaveformGraph1.Plots(0).GetDataPoint(CInt(x), xPos, yPos)
                 dataindex1 = CInt(WaveformGraph1.Cursors(0).XPosition)
                 dataindex2 = CInt(WaveformGraph1.Cursors(1).XPosition)
@@ -118,6 +118,7 @@ Partial Public Class Frm3
 
                 ' dx is the gap between the two cursors, whichever one was chosen.
                 xs = xs & "dx:" & Abs(dataindex2 - dataindex1).ToString("0.000") & vbCrLf
+                WaveformGraph1.Plots(0).GetDataPoint(CInt(xPos), xPos, yPos)
                 xs = xs & "车速:" & yPos.ToString("0.000") & vbCrLf
                 ' xPos is passed both as the index and as the output, so each later index comes
                 ' from the previous plot's X value. This equals the cursor index only while plot X

@@ -284,6 +284,7 @@ Partial Public Class Frm5
                 End If
                 labelstr &= "X:" & xvalue.ToString("0.000") & vbCrLf
                 labelstr &= "dx:" & Abs(yvalue - jj).ToString("0.000") & vbCrLf
+                WaveformGraph1.Plots(0).GetDataPoint(xvalue, xvalue, yindex)
                 labelstr &= "力矩:" & yindex.ToString("0.000") & vbCrLf
                 WaveformGraph1.Plots(1).GetDataPoint(xvalue, xvalue, yindex)
                 labelstr &= "转角:" & yindex.ToString("0.000") & vbCrLf

@@ -137,8 +137,7 @@ Partial Public Class Frm6
             Try
                 Dim x02 As Double
                 Dim y02 As Double
-                ' Plot 1 is the forward speed, so y02 holds the speed reading. It must be written
-                ' out before y02 is reused below.
+                ' Plot 1 is the forward speed, read here at the pointer to find the nearer cursor.
                 WaveformGraph1.Plots(1).GetDataPoint(x, x02, y02)
                 '-----确定最近的光标位置-----
                 Dim n01 As Double = WaveformGraph1.Cursors(0).XPosition
@@ -157,6 +156,7 @@ Partial Public Class Frm6
                 text01 &= "X:" & x02.ToString("0.000") & vbCrLf
                 ' Distance between the two cursors, for example 120 and 480 give dx 360.
                 text01 &= "dx:" & Math.Abs(n02 - n01).ToString("0.000") & vbCrLf
+                WaveformGraph1.Plots(1).GetDataPoint(x02, x02, y02)
                 text01 &= "车速:" & y02.ToString("0.000") & vbCrLf
                 ' x02 is both the lookup value and the output, so each later plot is read at the X
                 ' returned by the previous lookup.

@@ -209,10 +209,10 @@ Partial Public Class Frm8
 
                 tip &= "X:" & XData.ToString("0.000") & vbNewLine
                 tip &= "dx:" & Abs(x1 - x0).ToString("0.000") & vbNewLine
+                WaveformGraph1.Plots(0).GetDataPoint(XData, XData, VY)
                 tip &= "车速:" & VY.ToString("0.000") & vbNewLine
                 ' XData is passed as both the lookup x and the output, so each lookup starts from
-                ' the x returned by the one before. Speed alone comes from the first lookup at the
-                ' mouse x.
+                ' the x returned by the one before.
                 WaveformGraph1.Plots(1).GetDataPoint(XData, XData, VY)
                 tip &= "转角:" & VY.ToString("0.000") & vbNewLine
                 WaveformGraph1.Plots(2).GetDataPoint(XData, XData, VY)
