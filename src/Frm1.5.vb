@@ -335,8 +335,8 @@ Partial Public Class Frm1
                 MsgBox("选择的有效数据量太小，请重新设置！")
                 Return False
             End If
-            If mupper > ms(ms.GetUpperBound(0)) Then mupper = ms(ms.GetUpperBound(0))
-            If mlower < ms(ms.GetLowerBound(0)) Then mlower = ms(ms.GetLowerBound(0))
+            If mupper > ms.GetUpperBound(0) Then mupper = ms.GetUpperBound(0)
+            If mlower < ms.GetLowerBound(0) Then mlower = ms.GetLowerBound(0)
             ReDim ms(0)
             Dim imupper As Long
             ' Inclusive count: tags 100 and 250 give 151 samples per channel.

@@ -201,12 +201,12 @@ Public Class Frm15
                 MsgBox("选择的有效数据量太小，请重新设置！")
                 Return False
             End If
-            ' The range is clamped to the first and last X values held by plot 0.
-            If enddat > xdata(xdata.GetUpperBound(0)) Then
-                enddat = CLng(xdata(xdata.GetUpperBound(0)))
+            ' The range is clamped to the first and last sample of plot 0.
+            If enddat > xdata.GetUpperBound(0) Then
+                enddat = xdata.GetUpperBound(0)
             End If
-            If startdat < xdata(xdata.GetLowerBound(0)) Then
-                startdat = CLng(xdata(xdata.GetLowerBound(0)))
+            If startdat < xdata.GetLowerBound(0) Then
+                startdat = xdata.GetLowerBound(0)
             End If
             ReDim xdata(0)
             ' Both ends are inclusive. Tags 100 and 350 give 251 samples.

@@ -55,6 +55,8 @@ Partial Public Class Frm16
             FileCopy(Application.StartupPath & "\" & "save.in", strName)
 
             MsgBox("数据导出成功！")
+        Else
+            MsgBox("导出数据失败！")
         End If
 
     End Sub
@@ -148,11 +150,11 @@ Partial Public Class Frm16
                 Return False
             End If
 
-            If iend > orixdata(orixdata.GetUpperBound(0)) Then iend = orixdata(orixdata.GetUpperBound(0))
-            If istart < orixdata(orixdata.GetLowerBound(0)) Then istart = orixdata(orixdata.GetLowerBound(0))
+            If iend > orixdata.GetUpperBound(0) Then iend = orixdata.GetUpperBound(0)
+            If istart < orixdata.GetLowerBound(0) Then istart = orixdata.GetLowerBound(0)
 
-            ' Only the first and last X values were needed, so the copied X array is shrunk to one
-            ' element here.
+            ' Only the bounds of the X array were needed, so the copy is shrunk to one element
+            ' here.
             ReDim orixdata(0)
             ' The range includes both ends. For istart = 100 and iend = 109 this gives 10 points.
             Dim totaldatasize As Long = iend - istart + 1

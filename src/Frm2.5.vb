@@ -380,11 +380,11 @@ Partial Public Class Frm2
                 Save2in = False
                 Exit Function
             End If
-            If rec_R > xarray(xarray.GetUpperBound(0)) Then
-                rec_R = xarray(xarray.GetUpperBound(0))
+            If rec_R > xarray.GetUpperBound(0) Then
+                rec_R = xarray.GetUpperBound(0)
             End If
-            If rec_L < xarray(xarray.GetLowerBound(0)) Then
-                rec_L = xarray(xarray.GetLowerBound(0))
+            If rec_L < xarray.GetLowerBound(0) Then
+                rec_L = xarray.GetLowerBound(0)
             End If
             ' Drops the copied X data, which is no longer needed.
             ReDim xarray(0)

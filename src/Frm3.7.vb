@@ -163,10 +163,11 @@ Partial Public Class Frm3
         Else
             mypath = SaveFileDialog1.FileName
             If (Save2in(mypath)) Then
-                ' Only reached after Save2in succeeds; a failed save shows no message here.
+                ' Only reached after Save2in succeeds.
                 FileCopy(Application.StartupPath & "\" & "save.in", mypath)
                 MsgBox("数据导出成功！")
             Else
+                MsgBox("导出数据失败！")
             End If
         End If
     End Sub

@@ -512,6 +512,8 @@ Partial Public Class Frm5
             If Save2in(fpath) = True Then
                 FileSystem.FileCopy(Application.StartupPath & "\save.in", fpath)
                 MsgBox("数据导出成功！")
+            Else
+                MsgBox("导出数据失败！")
             End If
         End If
 

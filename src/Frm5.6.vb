@@ -71,11 +71,11 @@ Partial Public Class Frm5
                     MsgBox("选择的有效数据量太小，请重新设置！")
                     Return False
                 End If
-                If tz1 > tdata(tdata.GetUpperBound(0)) Then
-                    tz1 = tdata(tdata.GetUpperBound(0))
+                If tz1 > tdata.GetUpperBound(0) Then
+                    tz1 = tdata.GetUpperBound(0)
                 End If
-                If (tz0 < tdata(tdata.GetLowerBound(0))) Then
-                    tz0 = tdata(tdata.GetLowerBound(0))
+                If (tz0 < tdata.GetLowerBound(0)) Then
+                    tz0 = tdata.GetLowerBound(0)
                 End If
                 ' The X copy is no longer needed, so it is shrunk before the larger data array is
                 ' allocated.

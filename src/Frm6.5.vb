@@ -198,6 +198,8 @@ Partial Public Class Frm6
             ' it is copied only when Save2in returns True.
             FileCopy(Application.StartupPath + "\save.in", ptah)
             MsgBox("数据导出成功！", MsgBoxStyle.OkOnly, "提示：")
+        Else
+            MsgBox("导出数据失败！")
         End If
     End Sub
 
@@ -268,10 +270,9 @@ Partial Public Class Frm6
                 MsgBox("选择的有效数据量太小，请重新设置！")
                 Return False
             End If
-            ' These lines clamp the indices to the first and last X values, which matches the
-            ' sample range when the X data are sample numbers.
-            If x_index2 > xbase(xbase.GetUpperBound(0)) Then x_index2 = xbase(xbase.GetUpperBound(0))
-            If x_index1 < xbase(xbase.GetLowerBound(0)) Then x_index1 = xbase(xbase.GetLowerBound(0))
+            ' These lines clamp the indices to the first and last sample.
+            If x_index2 > xbase.GetUpperBound(0) Then x_index2 = xbase.GetUpperBound(0)
+            If x_index1 < xbase.GetLowerBound(0) Then x_index1 = xbase.GetLowerBound(0)
             ' The X array is not needed after the indices have been bounded.
             ReDim xbase(0)
             '获取全部数据确定范围

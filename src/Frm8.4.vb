@@ -147,6 +147,8 @@ Partial Public Class Frm8
             FileCopy(Application.StartupPath + "\save.in", filename)
 
             MsgBox("数据导出成功！")
+        Else
+            MsgBox("导出数据失败！")
         End If
 
     End Sub
@@ -252,12 +254,12 @@ Partial Public Class Frm8
                 Exit Function
             End If
 
-            ' The indices are clamped to the plot's first and last X value.
-            If n2 > xdatnew(xdatnew.GetUpperBound(0)) Then
-                n2 = xdatnew(xdatnew.GetUpperBound(0))
+            ' The indices are clamped to the plot's first and last sample.
+            If n2 > xdatnew.GetUpperBound(0) Then
+                n2 = xdatnew.GetUpperBound(0)
             End If
-            If n1 < xdatnew(xdatnew.GetLowerBound(0)) Then
-                n1 = xdatnew(xdatnew.GetLowerBound(0))
+            If n1 < xdatnew.GetLowerBound(0) Then
+                n1 = xdatnew.GetLowerBound(0)
             End If
             ' The X copy is no longer needed, so it is shrunk to one element before the output
             ' array is allocated.
@@ -316,7 +318,10 @@ Partial Public Class Frm8
         Dim filename As String = SaveFileDialog1.FileName
 
         ' Save2in refreshes save.in first, and Save2Excel then reads that file back.
-        If Save2in(filename) = False Then MsgBox("导出数据失败！")
+        If Save2in(filename) = False Then
+            MsgBox("导出数据失败！")
+            Exit Sub
+        End If
         If Save2Excel(filename) = False Then
             MsgBox("导出数据失败！")
         Else

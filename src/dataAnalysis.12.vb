@@ -38,6 +38,8 @@ Partial Module dataAnalysis
             If IsoSave2in(names, des, units) Then
                 FileCopy(System.Windows.Forms.Application.StartupPath + "\save.in", pathSave)
                 MsgBox("数据导出成功！")
+            Else
+                MsgBox("导出数据失败！")
             End If
         ElseIf IsoSave2in(names, des, units) AndAlso IsoSave2Excel(pathSave) Then
             MsgBox("导出数据成功！")
@@ -102,8 +104,8 @@ Partial Module dataAnalysis
                 MsgBox("选择的有效数据量太小，请重新设置！")
                 Return False
             End If
-            If enddat > xdata(xdata.GetUpperBound(0)) Then enddat = CLng(xdata(xdata.GetUpperBound(0)))
-            If startdat < xdata(0) Then startdat = CLng(xdata(0))
+            If enddat > xdata.GetUpperBound(0) Then enddat = xdata.GetUpperBound(0)
+            If startdat < xdata.GetLowerBound(0) Then startdat = xdata.GetLowerBound(0)
             Dim ndata As Long = enddat - startdat + 1
             ReDim datasave(iNchanel - 1, ndata - 1)
             For k As Long = 0 To ndata - 1
