@@ -536,7 +536,7 @@ Partial Public Class Frm12
 
     Private Sub ToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
         ' Needs at least six plots. An error leaves earlier plots updated and isOrigDataPlots
-        ' unchanged, with no message.
+        ' unchanged, and is shown.
         Try
             WaveformGraph1.Plots(0).PlotY(dataAnalysis.fenxi_data0)
             WaveformGraph1.Plots(1).PlotY(dataAnalysis.fenxi_data1)
@@ -548,6 +548,7 @@ Partial Public Class Frm12
             tormerel_graph0.AddCursors(2, Drawing.Color.FromArgb(255, 0, 255), 0)
             isOrigDataPlots = True
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly, "绘图失败")
         End Try
     End Sub
 

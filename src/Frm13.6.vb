@@ -82,6 +82,7 @@ Partial Public Class Frm13
             tormerel_graph0.AddCursors(2, Color.FromArgb(255, 0, 255), 0)
             isOrigDataPlots = True
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly, "绘图失败")
         End Try
     End Sub
 #End Region

@@ -60,7 +60,7 @@ Partial Public Class Frm14
     End Sub
 
     Private Sub ToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem2.Click
-        ' Any plotting failure is ignored and leaves isOrigDataPlots unchanged.
+        ' Any plotting failure is shown and leaves isOrigDataPlots unchanged.
         Try
             Me.WaveformGraph1.Plots(0).PlotY(dataAnalysis.fenxi_data0)
             Me.WaveformGraph1.Plots(1).PlotY(dataAnalysis.fenxi_data1)
@@ -71,7 +71,7 @@ Partial Public Class Frm14
             tormerel_graph0.AddCursors(2, Color.FromArgb(255, 0, 255), 0)
             isOrigDataPlots = True
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly, "绘图失败")
         End Try
     End Sub
 

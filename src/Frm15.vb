@@ -603,7 +603,7 @@ Public Class Frm15
     Private Sub ToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem2.Click
         Try
             ' The three imported channels are restored and the cursors re-added. Errors, such as
-            ' no import yet, are ignored.
+            ' no import yet, are shown.
             WaveformGraph1.Plots.Item(0).PlotY(dataAnalysis.fenxi_data0)
             WaveformGraph1.Plots.Item(1).PlotY(dataAnalysis.fenxi_data1)
             WaveformGraph1.Plots.Item(2).PlotY(dataAnalysis.fenxi_data2)
@@ -612,6 +612,7 @@ Public Class Frm15
 
             isOrigDataPlots = True
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly, "绘图失败")
         End Try
     End Sub
 

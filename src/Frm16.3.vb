@@ -345,7 +345,7 @@ Partial Public Class Frm16
             ' Button3 handlers clear it.
             isOrigDataPlots = True
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly, "绘图失败")
         End Try
     End Sub
 

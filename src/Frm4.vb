@@ -94,6 +94,7 @@ Partial Public Class Frm4
             WaveformGraph1.Plots(4).PlotY(dataAnalysis.fenxi_Mark)
             tormerel_graph0.AddCursors(3, Color.FromArgb(255, 0, 255), 0)
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly, "绘图失败")
         End Try
     End Sub
 

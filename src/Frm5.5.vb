@@ -351,7 +351,7 @@ Partial Public Class Frm5
 
     Private Sub 返回原始数据ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 返回原始数据ToolStripMenuItem.Click
         Try
-            ' Any error is swallowed, for example when no data is loaded yet. isOrigDataPlots then
+            ' Any error, for example when no data is loaded yet, is shown. isOrigDataPlots then
             ' stays as it was, because it is set last.
             Me.WaveformGraph1.Plots(1).PlotY(fenxi_data1)
             Me.WaveformGraph1.Plots(0).PlotY(fenxi_data0)
@@ -360,7 +360,7 @@ Partial Public Class Frm5
             Me.tormerel_graph0.AddCursors(2, Color.FromArgb(255, 0, 255), 0)
             isOrigDataPlots = True
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly, "绘图失败")
         End Try
 
     End Sub

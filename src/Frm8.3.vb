@@ -439,13 +439,13 @@ Partial Public Class Frm8
             End If
             Me.Cursor = Cursors.Arrow
             ' Cursors are re-added after replotting. If any step above throws, the earlier plots
-            ' stay drawn and isOrigDataPlots is left unchanged. ShowResult binds the graph menu to
-            ' XYGraph1, so it is bound back to the waveform graph first.
+            ' stay drawn, isOrigDataPlots is left unchanged and the error is shown. ShowResult
+            ' binds the graph menu to XYGraph1, so it is bound back to the waveform graph first.
             tormerel_graph0 = New TORMEREL_Graph_Menu(WaveformGraph1)
             tormerel_graph0.AddCursors(2, Color.FromArgb(255, 0, 255), 0)
             isOrigDataPlots = True
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly, "绘图失败")
         End Try
 
     End Sub

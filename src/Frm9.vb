@@ -99,6 +99,7 @@ Public Class Frm9
             Me.Cursor = Cursors.Arrow
             tormerel_graph0.AddCursors(2, Color.FromArgb(255, 0, 255), 0)
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly, "绘图失败")
         End Try
     End Sub
 
