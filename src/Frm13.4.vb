@@ -295,12 +295,11 @@ Partial Public Class Frm13
         Next
         '自动的竖直转速等于运动阶段的平均一阶侧偏角
         autoS1converInt = 0
-        ' Averages exactly 20 samples starting at begindex, so the run must hold at least begindex
-        ' + 20 samples.
-        For i = begindex To begindex + 19 Step 1
+        ' Averages up to 20 samples starting at begindex.
+        For i = begindex To Math.Min(begindex + 19, N - 1) Step 1
             autoS1converInt = autoS1converInt + Math.Abs(dataVx(i) / 3.6 / (dataYawVel(i) * Math.PI / 180))
         Next
-        autoS1converInt = autoS1converInt / 20
+        autoS1converInt = autoS1converInt / (Math.Min(begindex + 19, N - 1) - begindex + 1)
         '计算一阶侧偏角到二阶侧偏角的转换
         ReDim newdataY(N - begindex - 1)
         ReDim E1(N - begindex - 1)

@@ -467,12 +467,11 @@ Partial Public Class Frm6
             Next
             '求ckz处V的20点的平均值作为Rey0
             Rey0 = 0
-            ' Rey0 becomes the mean radius of the 20 samples from N onward. This needs N+19 < num,
-            ' or the index is out of range.
-            For i = N To N + 19
+            ' Rey0 becomes the mean radius of up to 20 samples from N onward.
+            For i = N To Math.Min(N + 19, num - 1)
                 Rey0 = Rey0 + Math.Abs((V(i) / 3.6 / (r(i) * Math.PI / 180)))
             Next
-            Rey0 = Rey0 / 20
+            Rey0 = Rey0 / (Math.Min(N + 19, num - 1) - N + 1)
 
             '由于Acm 变成了只是在(V>=ckz起始点)部分计算，丢弃了前面的点，所以数组大小和下标也改变了
             ReDim Acm(num - N - 1)

@@ -649,14 +649,14 @@ Partial Module dataAnalysis
         Next
 
         jy = 0
-        ' Averages 20 samples starting at the first speed at or above 10 km/h, so cs and hbjsd
-        ' need at least js + 20 entries. If no speed reaches 10, js stays 0.
-        For i = js To js + 19
+        ' Averages up to 20 samples starting at the first speed at or above 10 km/h. If no speed
+        ' reaches 10, js stays 0.
+        For i = js To Math.Min(js + 19, jsds - 1)
             '后2秒平均占空比
             jy += Math.Abs(cs(i) / 3.6 / (hbjsd(i) * Math.PI / 180))
         Next
 
-        jy /= 20
+        jy /= Math.Min(js + 19, jsds - 1) - js + 1
 
         ReDim Zyts(jsds - js - 1)
         ReDim cssds(jsds - js - 1)
