@@ -149,10 +149,7 @@ Partial Public Class Frm13
             NiHe.a2 = coefficencys(2)
             NiHe.a3 = coefficencys(3)
         Catch ex As Exception
-            NiHe.a0 = 0
-            NiHe.a1 = 0
-            NiHe.a2 = 0
-            NiHe.a3 = 0
+            Throw
         End Try
 
         '画拟合曲线

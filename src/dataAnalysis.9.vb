@@ -355,6 +355,7 @@ Partial Module dataAnalysis
                 upNiheXS = DOnihe(YupYdata, YupXdata)
 
             End If
+            Return True
         Catch ex As Exception
             ' On any exception only a message is shown, and both fits keep the values passed in.
             MsgBox(ex.Message, MsgBoxStyle.OkOnly)
@@ -430,6 +431,7 @@ Partial Module dataAnalysis
         Else
             upNiheXS = DOnihe(YupXdata, YupYdata)
         End If
+        Return True
     End Function
 
     Public Function CalNiHeRange(ByRef Xdata() As Double, ByRef Ydata() As Double, ByRef upNiheXS As NiHe, ByRef dnNiheXS As NiHe, ByVal Xfrom As Single, ByVal Xto As Single, Optional ByVal Fpnt As Boolean = False) As Boolean
@@ -498,6 +500,7 @@ Partial Module dataAnalysis
             '生成上拐点等x的NIhe
             upNiheXS = DOnihe(YupXdata, YupYdata)
         End If
+        Return True
     End Function
     Public Function CalNiHe1(ByRef Xdata() As Double, ByRef Ydata() As Double, ByRef upNiheXS As NiHe, ByRef dnNiheXS As NiHe, ByVal Pct As Single, Optional ByVal Fpnt As Boolean = False) As Boolean
         Dim YupXdata() As Double = New Double() {}
@@ -600,6 +603,7 @@ Partial Module dataAnalysis
                 dnNiheXS = DOnihe(YdownYdata, YdownXdata)
                 upNiheXS = DOnihe(YupYdata, YupXdata)
             End If
+            Return True
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OkOnly)
         End Try
