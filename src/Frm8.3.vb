@@ -527,7 +527,7 @@ Partial Public Class Frm8
             Wdoc = Nothing
             Wapp = Nothing
         Catch ex As Exception
-            MsgBox("报告生成失败，请关闭所有的WORD文档后重试！")
+            MsgBox("报告生成失败，请关闭所有的WORD文档后重试！" & vbCrLf & ex.Message)
         End Try
     End Sub
 
