@@ -58,25 +58,25 @@ Partial Public Class Frm12
             ' Without exactly two cursors, two are added and placed at index 0 and the last index,
             ' so the whole record is exported. The Tag values are the sample indices the range is
             ' read from.
-            If CType(dataAnalysis.fenxi_graph, NationalInstruments.UI.WindowsForms.XYGraph).Cursors.Count <> 2 Then
+            If dataAnalysis.fenxi_graph.Cursors.Count <> 2 Then
                 ToolStripMenuItem4_Click(ToolStripMenuItem4, New System.EventArgs)
-                CType(dataAnalysis.fenxi_graph, NationalInstruments.UI.WindowsForms.XYGraph).Cursors(0).XPosition = 0
-                CType(dataAnalysis.fenxi_graph, NationalInstruments.UI.WindowsForms.XYGraph).Cursors(0).Tag = 0
-                CType(dataAnalysis.fenxi_graph, NationalInstruments.UI.WindowsForms.XYGraph).Cursors(1).XPosition = CType(dataAnalysis.fenxi_graph.Plots(0), NationalInstruments.UI.XYPlot).GetXData.GetUpperBound(0)
-                CType(dataAnalysis.fenxi_graph, NationalInstruments.UI.WindowsForms.XYGraph).Cursors(1).Tag = CType(dataAnalysis.fenxi_graph.Plots(0), NationalInstruments.UI.XYPlot).GetXData.GetUpperBound(0)
+                dataAnalysis.fenxi_graph.Cursors(0).XPosition = 0
+                dataAnalysis.fenxi_graph.Cursors(0).Tag = 0
+                dataAnalysis.fenxi_graph.Cursors(1).XPosition = dataAnalysis.fenxi_graph.Plots(0).GetXData.GetUpperBound(0)
+                dataAnalysis.fenxi_graph.Cursors(1).Tag = dataAnalysis.fenxi_graph.Plots(0).GetXData.GetUpperBound(0)
             End If
 
             ' Fewer than 10 samples in plot 0 means nothing useful is loaded.
-            If CType(dataAnalysis.fenxi_graph.Plots(0), NationalInstruments.UI.XYPlot).GetYData.GetLength(0) < 10 Then
+            If dataAnalysis.fenxi_graph.Plots(0).GetYData.GetLength(0) < 10 Then
                 MsgBox("请先导入足够的数据，并用光标选择有效数据！")
                 Return False
             End If
 
             ' The Tag, not XPosition, supplies the sample index.
-            IX1 = Val(CType(dataAnalysis.fenxi_graph, NationalInstruments.UI.WindowsForms.XYGraph).Cursors(0).Tag)
-            IX2 = Val(CType(dataAnalysis.fenxi_graph, NationalInstruments.UI.WindowsForms.XYGraph).Cursors(1).Tag)
+            IX1 = Val(dataAnalysis.fenxi_graph.Cursors(0).Tag)
+            IX2 = Val(dataAnalysis.fenxi_graph.Cursors(1).Tag)
 
-            tyhD = CType(dataAnalysis.fenxi_graph.Plots(0), NationalInstruments.UI.XYPlot).GetXData
+            tyhD = dataAnalysis.fenxi_graph.Plots(0).GetXData
             ' Cursors may be in either order; swapping keeps IX1 <= IX2 for the loop below.
             If IX1 > IX2 Then
                 i = IX1 : IX1 = IX2 : IX2 = i
@@ -106,7 +106,7 @@ Partial Public Class Frm12
                 For ch = 0 To nPlots - 1
                     ' Only the Y value is kept. Every plot must hold at least IX2 + 1 points,
                     ' otherwise the exception ends in a False return.
-                    CType(dataAnalysis.fenxi_graph.Plots(ch), NationalInstruments.UI.XYPlot).GetDataPoint(i + IX1, dx, dy)
+                    dataAnalysis.fenxi_graph.Plots(ch).GetDataPoint(i + IX1, dx, dy)
                     tImage_double(ch, i) = dy
                 Next
             Next
@@ -124,7 +124,7 @@ Partial Public Class Frm12
 
         Try
             ' Any exception here, such as fewer than two plots, is treated the same as no data.
-            If CType(dataAnalysis.fenxi_graph.Plots(1), NationalInstruments.UI.XYPlot).GetXData.GetLength(0) < 10 Then
+            If dataAnalysis.fenxi_graph.Plots(1).GetXData.GetLength(0) < 10 Then
                 MsgBox("请先导入数据！")
                 Exit Sub
             End If
@@ -161,7 +161,7 @@ Partial Public Class Frm12
         Dim pathsave As String
         Dim Cs As New Csave
         Try
-            If CType(dataAnalysis.fenxi_graph.Plots(1), NationalInstruments.UI.XYPlot).GetXData.GetLength(0) < 10 Then
+            If dataAnalysis.fenxi_graph.Plots(1).GetXData.GetLength(0) < 10 Then
                 MsgBox("请先导入数据！")
                 Exit Sub
             End If

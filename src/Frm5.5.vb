@@ -484,7 +484,7 @@ Partial Public Class Frm5
         Dim fpath As String
         Try
             ' Fewer than 10 x points on plot 1, or any error reading it, counts as no data loaded.
-            If CType(dataAnalysis.fenxi_graph.Plots(1), NationalInstruments.UI.XYPlot).GetXData.GetLength(0) < 10 Then
+            If dataAnalysis.fenxi_graph.Plots(1).GetXData.GetLength(0) < 10 Then
                 MsgBox("请先导入数据！")
                 Exit Sub
             End If

@@ -48,19 +48,19 @@ Partial Public Class Frm5
                 dataAnalysis.fenxi_graph.Cursors.Item(0).XPosition = 0
                 ' The export range is read from the cursor Tags, not from XPosition, so each Tag
                 ' must be set to the same sample index as its cursor.
-                CType(dataAnalysis.fenxi_graph.Cursors.Item(0), ControlEntity).Tag = 0
-                dataAnalysis.fenxi_graph.Cursors.Item(1).XPosition = CType(dataAnalysis.fenxi_graph.Plots.Item(0), XYPlot).GetXData.GetUpperBound(0)
-                CType(dataAnalysis.fenxi_graph.Cursors.Item(1), ControlEntity).Tag = CType(dataAnalysis.fenxi_graph.Plots.Item(0), XYPlot).GetXData.GetUpperBound(0)
+                dataAnalysis.fenxi_graph.Cursors.Item(0).Tag = 0
+                dataAnalysis.fenxi_graph.Cursors.Item(1).XPosition = dataAnalysis.fenxi_graph.Plots.Item(0).GetXData.GetUpperBound(0)
+                dataAnalysis.fenxi_graph.Cursors.Item(1).Tag = dataAnalysis.fenxi_graph.Plots.Item(0).GetXData.GetUpperBound(0)
             End If
-            If CType(dataAnalysis.fenxi_graph.Plots.Item(0), XYPlot).GetYData.GetLength(0) < 10 Then
+            If dataAnalysis.fenxi_graph.Plots.Item(0).GetYData.GetLength(0) < 10 Then
                 MsgBox("请先导入足够的数据，并用光标选择有效数据！")
                 Return False
             Else
                 Dim tz0, tz1 As Long, tdata() As Double
                 ' Tags hold point indices. Val turns a Tag that is empty or not numeric into 0.
-                tz0 = Val(CType(dataAnalysis.fenxi_graph.Cursors.Item(0), ControlEntity).Tag)
-                tz1 = Val(CType(dataAnalysis.fenxi_graph.Cursors.Item(1), ControlEntity).Tag)
-                tdata = CType(dataAnalysis.fenxi_graph.Plots.Item(0), XYPlot).GetXData
+                tz0 = Val(dataAnalysis.fenxi_graph.Cursors.Item(0).Tag)
+                tz1 = Val(dataAnalysis.fenxi_graph.Cursors.Item(1).Tag)
+                tdata = dataAnalysis.fenxi_graph.Plots.Item(0).GetXData
                 ' Either cursor may be on the left; swapping keeps tz0 <= tz1.
                 If tz0 > tz1 Then
                     j = tz0
@@ -94,7 +94,7 @@ Partial Public Class Frm5
                     For i = 0 To mylen - 1
                         ' The point index is offset by tz0, so column 0 holds the sample at the
                         ' first cursor.
-                        CType(dataAnalysis.fenxi_graph.Plots.Item(i), XYPlot).GetDataPoint(j + tz0, tmpX, tmpY)
+                        dataAnalysis.fenxi_graph.Plots.Item(i).GetDataPoint(j + tz0, tmpX, tmpY)
                         mydata(i, j) = tmpY
                     Next
                 Next
@@ -112,7 +112,7 @@ Partial Public Class Frm5
         Try
             ' Plots.Item(1) throws when there are fewer than two plots, and that is reported as
             ' missing data.
-            If CType(dataAnalysis.fenxi_graph.Plots.Item(1), XYPlot).GetXData.GetLength(0) < 10 Then
+            If dataAnalysis.fenxi_graph.Plots.Item(1).GetXData.GetLength(0) < 10 Then
                 MsgBox("请先导入数据！")
                 Exit Sub
             End If
@@ -287,13 +287,13 @@ Partial Public Class Frm5
                 ' An index out of range, or fewer than three plots, is swallowed here and the
                 ' label keeps its previous text.
                 Try
-                    CType(WaveformGraph1.Plots(0), XYPlot).GetDataPoint(xIndex, xValue, yValue)
+                    WaveformGraph1.Plots(0).GetDataPoint(xIndex, xValue, yValue)
                     info = info & "X:" & xIndex.ToString("0.000") & vbCrLf
                     info = info & "dx:" & Math.Abs(refIndex - xIndex).ToString("0.000") & vbCrLf
                     info = info & "力矩:" & yValue.ToString("0.000") & vbCrLf
-                    CType(WaveformGraph1.Plots(1), XYPlot).GetDataPoint(xIndex, xValue, yValue)
+                    WaveformGraph1.Plots(1).GetDataPoint(xIndex, xValue, yValue)
                     info = info & "转角:" & yValue.ToString("0.000") & vbCrLf
-                    CType(WaveformGraph1.Plots(2), XYPlot).GetDataPoint(xIndex, xValue, yValue)
+                    WaveformGraph1.Plots(2).GetDataPoint(xIndex, xValue, yValue)
                     info = info & "车速:" & yValue.ToString("0.000") & vbCrLf
                     Labelgb99.Text = info
                     Labelgb99.Visible = True

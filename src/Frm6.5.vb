@@ -255,8 +255,8 @@ Partial Public Class Frm6
             Dim x_index1 As Long
             Dim x_index2 As Long
             Dim x_index As Long
-            x_index1 = Val(CType(dataAnalysis.fenxi_graph.Cursors(0), ControlEntity).Tag)
-            x_index2 = Val(CType(dataAnalysis.fenxi_graph.Cursors(1), ControlEntity).Tag)
+            x_index1 = Val(dataAnalysis.fenxi_graph.Cursors(0).Tag)
+            x_index2 = Val(dataAnalysis.fenxi_graph.Cursors(1).Tag)
             Dim xbase() As Double
             xbase = dataAnalysis.fenxi_graph.Plots(0).GetXData
             ' The cursors can be placed in either order, so the indices are swapped until x_index1

@@ -148,7 +148,7 @@ Partial Public Class Frm8
             ' Any failure, such as a missing plot or an index outside the data, leaves the
             ' label text and position unchanged.
             Try
-                CType(WaveformGraph1.Plots(0), NationalInstruments.UI.XYPlot).GetDataPoint(xori, xnew, y)
+                WaveformGraph1.Plots(0).GetDataPoint(xori, xnew, y)
                 strGraphCursorLabel &= "X:" & xori.ToString("0.000") & vbCrLf
                 strGraphCursorLabel &= "dx:" & Math.Abs(position - xori).ToString("0.000") & vbCrLf
                 strGraphCursorLabel &= "车速:" & y.ToString("0.000") & vbCrLf
@@ -156,16 +156,16 @@ Partial Public Class Frm8
                 ' Each later lookup uses the X value returned by the previous plot as its
                 ' sample index, so the readout lines up only when every plot's X values equal
                 ' its sample indices.
-                CType(WaveformGraph1.Plots(1), NationalInstruments.UI.XYPlot).GetDataPoint(CInt(xnew), xnew, y)
+                WaveformGraph1.Plots(1).GetDataPoint(CInt(xnew), xnew, y)
                 strGraphCursorLabel &= "转角:" & y.ToString("0.000") & vbCrLf
 
-                CType(WaveformGraph1.Plots(2), NationalInstruments.UI.XYPlot).GetDataPoint(CInt(xnew), xnew, y)
+                WaveformGraph1.Plots(2).GetDataPoint(CInt(xnew), xnew, y)
                 strGraphCursorLabel &= "力矩:" & y.ToString("0.000") & vbCrLf
 
-                CType(WaveformGraph1.Plots(3), NationalInstruments.UI.XYPlot).GetDataPoint(CInt(xnew), xnew, y)
+                WaveformGraph1.Plots(3).GetDataPoint(CInt(xnew), xnew, y)
                 strGraphCursorLabel &= "侧向加速度:" & y.ToString("0.000") & vbCrLf
 
-                CType(WaveformGraph1.Plots(4), NationalInstruments.UI.XYPlot).GetDataPoint(CInt(xnew), xnew, y)
+                WaveformGraph1.Plots(4).GetDataPoint(CInt(xnew), xnew, y)
                 strGraphCursorLabel &= "横摆角速度:" & y.ToString("0.000") & vbCrLf
 
                 ' Show cursor label for cursor move
