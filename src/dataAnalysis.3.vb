@@ -25,15 +25,17 @@ Partial Module dataAnalysis
         End If
 
         Dim index_range1 As Long, index_range2 As Long, index_range3 As Long
+        Dim time_data() As Double
+        time_data = fenxi_graph.Plots(0).GetXData
         ' Cursor X positions are converted to point indices into the
         ' plots.
-        index_range1 = ToPointIndex(fenxi_graph.Cursors.Item(0).XPosition)
-        index_range2 = ToPointIndex(fenxi_graph.Cursors.Item(1).XPosition)
+        index_range1 = ToPointIndex(fenxi_graph.Cursors.Item(0).XPosition, time_data)
+        index_range2 = ToPointIndex(fenxi_graph.Cursors.Item(1).XPosition, time_data)
 
         ' Only project 4 uses a third cursor. For the others index_range3 duplicates index_range2,
         ' so the sort only orders the first two.
         If project_index = 4 Then '不确定
-            index_range3 = ToPointIndex(fenxi_graph.Cursors.Item(2).XPosition)
+            index_range3 = ToPointIndex(fenxi_graph.Cursors.Item(2).XPosition, time_data)
         Else
             index_range3 = index_range2
         End If
@@ -49,9 +51,6 @@ Partial Module dataAnalysis
         If project_index = 4 Then '不确定
             index_range3 = lst_index_range(1)
         End If
-
-        Dim time_data() As Double
-        time_data = fenxi_graph.Plots(0).GetXData
 
         If index_range3 > time_data.GetUpperBound(0) Then
             index_range3 = time_data.GetUpperBound(0)
@@ -269,8 +268,7 @@ Partial Module dataAnalysis
         End Try
     End Sub
 
-    Private Function ToPointIndex(ByVal x As Double) As Long
-        Dim xs() As Double = fenxi_graph.Plots(0).GetXData
+    Private Function ToPointIndex(ByVal x As Double, ByVal xs() As Double) As Long
         Return CLng((x - xs(0)) / (xs(1) - xs(0)))
     End Function
 
