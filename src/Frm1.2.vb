@@ -56,7 +56,7 @@ Partial Public Class Frm1
         End If
     End Sub
 
-    Private Sub Frm1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Frm1_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         ' Closing always saves the column mapping through Button15.
         Button15_Click(sender, e)
     End Sub

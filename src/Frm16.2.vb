@@ -13,7 +13,7 @@ Partial Public Class Frm16
     End Sub
 
     ''' <summary>
-    ''' Hide keeps this form and its data alive; FormClosing does not run here.
+    ''' Hide keeps this form and its data alive; FormClosed does not run here.
     ''' </summary>
     Private Sub ToolStripMenuItem12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Frm5.Show()
@@ -76,10 +76,10 @@ Partial Public Class Frm16
     End Sub
 
     ''' <summary>
-    ''' The closing form and its FormClosingEventArgs are passed on, not a button and click
+    ''' The closed form and its FormClosedEventArgs are passed on, not a button and click
     ''' arguments, so Button15_Click_1 must not rely on those.
     ''' </summary>
-    Private Sub Frm8_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Frm8_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Button15_Click_1(sender, e)
     End Sub
 

@@ -60,7 +60,7 @@ Partial Public Class Frm2
     Private Sub ToolStripMenuItem12_Click(ByVal sender As System.Object, _
                                           ByVal e As System.EventArgs)
 
-        ' Hide rather than Close keeps this form's state and does not raise FormClosing, so the
+        ' Hide rather than Close keeps this form's state and does not raise FormClosed, so the
         ' handler run on exit is skipped here.
         Frm5.Show()
         Hide()
@@ -133,7 +133,7 @@ Partial Public Class Frm2
 
 
     '退出
-    Private Sub Frm2_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Frm2_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Closing runs the same routine as that button.
         Button15_Click_1(sender, e)
     End Sub

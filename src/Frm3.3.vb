@@ -19,7 +19,7 @@ Partial Public Class Frm3
 
 
     ''' <summary>
-    ''' Stores the four DataLoc entries in S30–S33 and saves them before Dispose. FormClosing also
+    ''' Stores the four DataLoc entries in S30–S33 and saves them before Dispose. FormClosed also
     ''' calls this, so closing from the title bar keeps the positions too.
     ''' </summary>
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
@@ -236,7 +236,7 @@ Partial Public Class Frm3
         result.ymouse = e.Y
     End Sub
 
-    Private Sub Frm3_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Frm3_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Button11_Click(sender, e)
     End Sub
 

@@ -108,7 +108,7 @@ Partial Public Class Frm4
         Me.Dispose()
     End Sub
 
-    Private Sub Frm4_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Frm4_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Button7_Click(sender, e)
     End Sub
 

@@ -173,7 +173,7 @@ Partial Public Class Frm5
     Private Sub SaveHead()
 
     End Sub
-    Private Sub Frm5_FormClosing(ByVal  sender As Object,  ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Frm5_FormClosed(ByVal  sender As Object,  ByVal e As FormClosedEventArgs) Handles Me.FormClosed
         ' Closing runs the same handler as Button2.
         Button2_Click_1(sender, e)
     End Sub

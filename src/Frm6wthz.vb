@@ -46,7 +46,7 @@ Partial Public Class Frm6
 
     End Sub
 
-    Private Sub Frm6_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Frm6_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Closing always persists the column mapping the same way as Button11.
         Button11_Click(sender, e)
 

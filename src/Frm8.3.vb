@@ -70,7 +70,7 @@ Partial Public Class Frm8
     ''' Closing goes through Button15, which saves slots 0 to 4 to S80 to S84 (read in Load) and
     ''' then disposes the form.
     ''' </summary>
-    Private Sub Frm8_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Frm8_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Button15_Click_1(sender, e)
     End Sub
 
