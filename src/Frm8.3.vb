@@ -192,11 +192,10 @@ Partial Public Class Frm8
             ' and leaves the readout as it was.
             Try
                 WaveformGraph1.Plots(0).GetDataPoint(XVal, XData, VY)
-                ' CInt rounds each cursor position to a whole number, halves to even (2.5 becomes
-                ' 2, 3.5 becomes 4), so the X and dx shown with three decimals are always whole
-                ' values.
-                Dim x0 As Integer = CInt(WaveformGraph1.Cursors(0).XPosition)
-                Dim x1 As Integer = CInt(WaveformGraph1.Cursors(1).XPosition)
+                ' The cursor positions are kept unrounded, so on a graph plotted with step fenxi_dt
+                ' the X and dx shown are times to three decimals.
+                Dim x0 As Double = WaveformGraph1.Cursors(0).XPosition
+                Dim x1 As Double = WaveformGraph1.Cursors(1).XPosition
                 ' The tooltip snaps to whichever cursor is nearer the sampled x; on a tie cursor 1
                 ' wins. Only the chosen cursor's Tag is updated.
                 If Abs(x0 - XData) < Abs(x1 - XData) Then

@@ -49,6 +49,18 @@ Public Class Frm8Tests
     End Sub
 
     <Fact>
+    Public Sub ADraggedCursorOnACycleReadsOutItsTime()
+        Ui.Run(Sub()
+                   Dim f As Frm8 = RunCycles(1)
+                   Dim g As WaveformGraph = Ui.Field(f, "WaveformGraph1")
+                   Dim r As NationalInstruments.UI.Range = g.XAxes(0).Range
+                   Dim at = Function(x As Double) (x - r.Minimum) / (r.Maximum - r.Minimum)
+                   Ui.Drag(g, at(g.Cursors(0).XPosition), 0.5, at(1.25), 0.5)
+                   Assert.StartsWith("X:1.250" & vbCrLf & "dx:" & Math.Abs(g.Cursors(1).XPosition - 1.25).ToString("0.000") & vbCrLf, f.Labelgb99.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub FourCyclesGiveSummaryAndFourthCycleCurve()
         Ui.Run(Sub()
                    Dim f As Frm8 = RunCycles(4)
