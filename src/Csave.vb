@@ -87,8 +87,9 @@ Public Class Csave
         Seek(99, FileLen(Application.StartupPath & "\save.in") + 1)
         For i = 0 To j - 1
             If DataType = 0 Then
+                ' DataType 0 stores 4-byte Single values, as Save1Point does and LoadFile reads.
                 onecolumn = ArrayOperation.CopyColumn(Save, i)
-                FilePut(99, onecolumn)
+                FilePut(99, Array.ConvertAll(onecolumn, Function(v As Double) CSng(v)))
             Else
                 onecolumn = ArrayOperation.CopyColumn(Save, i)
                 FilePut(99, onecolumn)
@@ -101,6 +102,8 @@ Public Class Csave
     Function OpenFile() As Boolean
         Try
             FileOpen(99, Application.StartupPath & "\save.in", OpenMode.Binary)
+            ' Save1Point appends after the header and any earlier data, as SaveData does.
+            Seek(99, LOF(99) + 1)
             Return True
         Catch ex As Exception
             Return False
@@ -231,7 +234,13 @@ Public Class Csave
 
 
             ReDim readdata(Nch0 - 1, Nsample - 1)
-            FileGet(99, readdata)
+            If DataType = 0 Then
+                Dim singles(Nch0 - 1, Nsample - 1) As Single
+                FileGet(99, singles)
+                Array.Copy(singles, readdata, singles.Length)
+            Else
+                FileGet(99, readdata)
+            End If
             FileClose(99)
 
             ' Success is reported as the string "0". Any other text is an error message.
