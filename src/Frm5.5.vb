@@ -77,6 +77,11 @@ Partial Public Class Frm5
     Private Sub DrawMS(ByVal index As Int32)
         Dim hp(-1, -1) As Double, xdata(), ydata() As Double, complexData() As ComplexDouble
         dataAnalysis.GetData(index, hp)
+        ' A run not identified yet has no data and is told the same as a short one.
+        If hp Is Nothing Then
+            MsgBox("没有识别数据或识别的数据不够，请检查！")
+            Exit Sub
+        End If
         xdata = ArrayOperation.CopyRow(hp, 0)
         ydata = ArrayOperation.CopyRow(hp, 1)
         ' An upper bound below 10 means fewer than 11 points. The user is told, and the graph is

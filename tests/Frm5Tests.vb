@@ -45,6 +45,11 @@ Public Class Frm5Tests
                    Assert.Equal(300, curve.Max(Function(c) c.Real), 3)
                    Assert.Equal(-300, curve.Min(Function(c) c.Real), 3)
                    Assert.Equal(3.5, curve.Max(Function(c) c.Imaginary), 2)
+
+                   ' No second run identified yet, as after a fresh start.
+                   dataAnalysis.SetData(2, Nothing)
+                   Ui.Click(f.ToolStripMenuItem9)
+                   Assert.Contains("没有识别数据或识别的数据不够，请检查！", Ui.Messages)
                End Sub)
     End Sub
 
