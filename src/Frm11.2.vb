@@ -158,9 +158,9 @@ Partial Public Class Frm11
             ' Since this is Double division, a zero interval gives infinity rather than an error.
             dx = 1.0 / fenxi_dt
 
-            ' Sized to the current plot count, but only channels 0 and 1 get a description, unit
-            ' and name below; the rest stay as constructed. With fewer than two plots, setting
-            ' CH(1) throws and the function returns False.
+            ' Sized to the current plot count; the six plots' channels get a description, unit
+            ' and name below. With fewer than six plots, setting CH(5) throws and the function
+            ' returns False.
             ReDim CH(Nplot - 1)
             ReDim chNum(Nplot - 1)
             Num = 1 '这里要指定数据段。默认是1
@@ -170,13 +170,12 @@ Partial Public Class Frm11
 
                 CH(i) = New ClassCH
             Next i
-            CH(0).Des = "转向盘转角 "  '中英文描述
-            CH(0).Units = "°"
-            CH(0).Name = "CH02"  '指定通道名称
-
-            CH(1).Des = "转向盘力矩 "  '中英文描述
-            CH(1).Units = "N.m"
-            CH(1).Name = "CH03"  '指定通道名称
+            CH(0).Des = "汽车前进车速 " : CH(0).Units = "km/h" : CH(0).Name = "CH01"
+            CH(1).Des = "转向盘转角 " : CH(1).Units = "°" : CH(1).Name = "CH02"
+            CH(2).Des = "转向盘力矩 " : CH(2).Units = "N.m" : CH(2).Name = "CH03"
+            CH(3).Des = "侧向加速度 " : CH(3).Units = "m/s^2" : CH(3).Name = "CH04"
+            CH(4).Des = "横摆角速度 " : CH(4).Units = "°/s" : CH(4).Name = "CH05"
+            CH(5).Des = "车身侧倾角 " : CH(5).Units = "°" : CH(5).Name = "CH06"
 
 
             A.Init(dx, CH, chNum, WaveFm, Num)

@@ -28,7 +28,7 @@ Partial Public Class Frm12
             ' Sample rate is the inverse of the analysis step, e.g. a step of 0.001 s gives 1000
             ' Hz.
             tSampleRate = 1 / dataAnalysis.fenxi_dt
-            ' One channel descriptor and index per plot. With fewer than two plots, Chs(1) throws
+            ' One channel descriptor and index per plot. With fewer than six plots, Chs(5) throws
             ' and the Catch returns False.
             ReDim Chs(nPlots - 1)
             ReDim ST(nPlots - 1)
@@ -38,18 +38,13 @@ Partial Public Class Frm12
                 ST(i) = i
                 Chs(i) = New ClassCH
             Next
-            ' Only the first two channels get a description, unit and name; the others keep
-            ' ClassCH defaults.
-            With Chs(0)
-                .Des = "转向盘转角 "
-                .Units = "°"
-                .Name = "CH02"
-            End With
-            With Chs(1)
-                .Des = "转向盘力矩 "
-                .Units = "N.m"
-                .Name = "CH03"
-            End With
+            ' Each of the six plots' channels gets its description, unit and name.
+            Chs(0).Des = "汽车前进车速 " : Chs(0).Units = "km/h" : Chs(0).Name = "CH01"
+            Chs(1).Des = "转向盘转角 " : Chs(1).Units = "°" : Chs(1).Name = "CH02"
+            Chs(2).Des = "转向盘力矩 " : Chs(2).Units = "N.m" : Chs(2).Name = "CH03"
+            Chs(3).Des = "侧向加速度 " : Chs(3).Units = "m/s^2" : Chs(3).Name = "CH04"
+            Chs(4).Des = "横摆角速度 " : Chs(4).Units = "°/s" : Chs(4).Name = "CH05"
+            Chs(5).Des = "车身侧倾角 " : Chs(5).Units = "°" : Chs(5).Name = "CH06"
 
 
             SaveCsv.Init(tSampleRate, Chs, ST, strbufferx, nSaveCH)

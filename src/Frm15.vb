@@ -162,14 +162,16 @@ Public Class Frm15
                 ch(k) = New ClassCH     ' Creates a new instance of classCH class
             Next
 
-            ' Only the first two channels get a description, unit and name. Any further channels
-            ' keep ClassCH defaults. Fewer than two plots throws here, and the method returns
-            ' False.
+            ' The three channels are the plots' speed, pitch and longitudinal acceleration, in the
+            ' units the channel dialog names.
             With ch(0)
-                .Des = "转向盘转角 " : .Units = "°" : .Name = "CH02"
+                .Des = "汽车前进车速 " : .Units = "km/h" : .Name = "CH01"
             End With
             With ch(1)
-                .Des = "转向盘力矩 " : .Units = "N.m" : .Name = "CH03"
+                .Des = "俯仰角 " : .Units = "°" : .Name = "CH02"
+            End With
+            With ch(2)
+                .Des = "纵向加速度 " : .Units = "m/s^2" : .Name = "CH03"
             End With
 
             '初始化 保存数据

@@ -62,8 +62,11 @@ Public Class Frm11Tests
                    Ui.AnswerFile(target)
                    Ui.Click(f.保存SToolStripButton)
                    Dim data(,) As Double = Nothing, n As Integer, rate As Double, sx() As Integer = Nothing, info() As String = Nothing
-                   Call New Csave().LoadFile(target, n, rate, data, sx, info)
+                   Dim saved As New Csave()
+                   Call saved.LoadFile(target, n, rate, data, sx, info)
                    Assert.Equal(6, data.GetLength(0))
+                   Assert.Equal({"CH01", "CH02", "CH03", "CH04", "CH05", "CH06"}, saved.Chinfo.Select(Function(c) c.chName.Trim()))
+                   Assert.Equal("km/h", saved.Chinfo(0).units.Trim())
                End Sub)
     End Sub
 End Class

@@ -75,6 +75,7 @@ Public Class Frm12Tests
                    Ui.AnswerFile(target)
                    Ui.Click(f.ToolStripButton8)
                    Assert.Equal(8, IO.File.ReadAllLines(target).Last().Split(ControlChars.Tab).Length) ' 序号, 时间 and six channels
+                   Assert.Contains(IO.File.ReadAllLines(target), Function(l) l.Contains(vbTab & "CH01:") AndAlso l.Contains("(km/h)" & vbTab & "CH02:") AndAlso l.Contains("CH06:"))
                End Sub)
     End Sub
 End Class

@@ -71,7 +71,11 @@ Public Class Frm15Tests
                    Ui.AnswerFile(target)
                    Ui.Click(f.保存SToolStripButton)
                    Dim data(,) As Double = Nothing, n As Integer, rate As Double, sx() As Integer = Nothing, info() As String = Nothing
-                   Call New Csave().LoadFile(target, n, rate, data, sx, info)
+                   Dim saved As New Csave()
+                   Call saved.LoadFile(target, n, rate, data, sx, info)
+                   ' Names and the ASCII units: Mono writes the Chinese descriptions and ° as other bytes.
+                   Assert.Equal({"CH01", "CH02", "CH03"}, saved.Chinfo.Select(Function(c) c.chName.Trim()))
+                   Assert.Equal({"km/h", "m/s^2"}, {saved.Chinfo(0).units.Trim(), saved.Chinfo(2).units.Trim()})
                    Assert.Equal(3, data.GetLength(0))
                    Assert.Equal(60, data(0, 0), 6)
                    Assert.All(Enumerable.Range(0, data.GetLength(1)), Sub(i) Assert.Equal(K * data(2, i), data(1, i), 2))
