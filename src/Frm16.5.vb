@@ -203,7 +203,7 @@ Partial Public Class Frm16
                 Next
                 If count = 0 Then
                     ' An empty bin repeats the previous bin's values. If bin 0 is empty, index -1
-                    ' raises an error, and the Catch then skips both fits and plots.
+                    ' raises an error, which the Catch shows before skipping both fits and plots.
                     list_while_y_sum(i) = list_while_y_sum(i - 1)
                     list_while_y_avg(i) = list_while_y_avg(i - 1)
                 Else
@@ -256,7 +256,8 @@ Partial Public Class Frm16
             XYGraph1.Plots.Item(2).PlotXY(list_while_y_sum, list_linear_x_ceil)
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly, "绘图失败")
+            Exit Sub
         End Try
 
         y_max = ArrayOperation.GetMax(x)
